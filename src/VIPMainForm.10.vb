@@ -1,0 +1,32 @@
+Partial Public Class VIPMainForm
+    Inherits System.Windows.Forms.Form
+
+    Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBoxVIPLogo.Click
+        VIPSplitContainer.CloseAllExceptMainForm()
+        VIPSplitContainer.ResetAllLabels()
+
+        VIPSplitContainer.LabelCopyRight.BackColor = Color.BlueViolet
+        VIPSplitContainer.LabelCopyRight.ForeColor = Color.Yellow
+
+
+        Dim VBVIPAbout As VIPAbout
+        VBVIPAbout = New VIPAbout
+        ' TopLevel must be False before Parent is set, because a top-level form cannot be placed
+        ' inside another control and the assignment would throw.
+        VBVIPAbout.TopLevel = False
+        VBVIPAbout.Dock = DockStyle.Fill
+        VBVIPAbout.Parent = VIPSplitContainer.SplitContainer1.Panel2
+        VBVIPAbout.WindowState = FormWindowState.Maximized
+        VBVIPAbout.Show()
+    End Sub
+    ''' <summary>
+    ''' Any mouse movement over either grid hides the hint, and nothing here shows it again.
+    ''' </summary>
+    Private Sub DataGridView1_MouseMove(sender As Object, e As MouseEventArgs) Handles DataGridView1.MouseMove
+        Me.LabelGrid.Visible = False
+    End Sub
+    Private Sub DataGridView2_MouseMove(sender As Object, e As MouseEventArgs) Handles DataGridView2.MouseMove
+        LabelGrid.Visible = False
+
+    End Sub
+End Class

@@ -1,0 +1,444 @@
+Imports VIP18.RALBEVOCore
+Imports VIP18.WelsalioDrawLine
+
+Partial Public Class VIPMainForm
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' SavePreviousProject sets ICancel to 1 only when the user answers Cancel, and only that
+    ''' answer keeps the window open.
+    ''' </summary>
+    Private Sub VIPMainForm_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+
+        ICancel = 0
+        Call SavePreviousProject()
+        If ICancel = 1 Then
+            e.Cancel = True
+        End If
+    End Sub
+
+    Private Sub MainForm_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+
+    End Sub
+
+    ''' <summary>
+    ''' ReturnFromDataChange stays True from here until the last initial values have been set, near
+    ''' the end of this method.
+    ''' </summary>
+    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ReturnFromDataChange = True
+
+        LabelYellowStatusBar.Visible = False
+        LabelGrid.Visible = False
+        groupOptimizationDetails.Visible = False
+        pictureOptimized.Visible = False
+        buttonDelete.Enabled = True
+        ' Item 0 must be added first: setting SelectedIndex to 0 on an empty ComboBox throws.
+        VIPSplitContainer.ComboBoxSeed.Items.Add(0)
+        VIPSplitContainer.ComboBoxSeed.SelectedIndex = 0
+
+        ' SetFormOutlook only sets window chrome on the dialogs, so it does not depend on the
+        ' project values set below.
+        Call SetFormOutlook()
+
+        Call DefaultGlobalValues()
+        Call Initialization()
+        TableSqueezed = False
+        ' PictureBox1 gets its final size here, so Draw is created after this call, over the sized
+        ' control.
+        Call SetControlPosition()
+        Draw = New WelsalioDrawLine(PictureBox1)
+        Call TableModulesLoad()
+        Call DrawModule()
+        VIPModulePreferences.radioCreateHardAsSpec.Checked = True
+        Call CreateHardAsSpec()
+        Call CreateSoftAsSpec()
+
+        formLoading = False
+        ' With no title, the prompt text is shown in the title box and NoTitle records that the
+        ' box holds no real title.
+        If Title = "" Then
+            ProjectTitleText.Text = "Type in a title to identify the project."
+            NoTitle = True
+        End If
+        labelUnderRALBEVOBanner.Text = "RALBEVO Guarantee: If any other software generates lower cost solutions for recognized and published benchmarks, we guarantee you a full refund!"
+        LabelYellowStatusBar.Text = "Optimized layout has not been generated yet."
+        ReturnFromDataChange = False
+
+        PictureBoxBanner.Cursor = Cursors.Hand
+        PictureBoxVIPLogo.Cursor = Cursors.Hand
+    End Sub
+
+    ''' <summary>
+    ''' Gives each child dialog a close box only, with no minimize or maximize box and no taskbar
+    ''' entry. These are VB default form instances, so the settings stay on the instances used
+    ''' later.
+    ''' </summary>
+    Private Sub SetFormOutlook()
+
+        Dim c As New VIPSplitContainer
+
+        With VIPAbout
+            .ControlBox = True
+            .MinimizeBox = False
+            .MaximizeBox = False
+            .ShowInTaskbar = False
+        End With
+
+        With VIPAnchor
+            .ControlBox = True
+            .MinimizeBox = False
+            .MaximizeBox = False
+            .ShowInTaskbar = False
+        End With
+
+        With VIPBoundary
+            .ControlBox = True
+            .MinimizeBox = False
+            .MaximizeBox = False
+            .ShowInTaskbar = False
+        End With
+
+        With VIPDistance
+            .ControlBox = True
+            .MinimizeBox = False
+            .MaximizeBox = False
+            .ShowInTaskbar = False
+        End With
+
+        With VIPDiscreteAspectRatio
+            .ControlBox = True
+            .MinimizeBox = False
+            .MaximizeBox = False
+            .ShowInTaskbar = False
+        End With
+
+        With VIPExport
+            .ControlBox = True
+            .MinimizeBox = False
+            .MaximizeBox = False
+            .ShowInTaskbar = False
+        End With
+
+        With VIPImportLayout
+            .ControlBox = True
+            .MinimizeBox = False
+            .MaximizeBox = False
+            .ShowInTaskbar = False
+        End With
+
+        With VIPMatrix
+            .ControlBox = True
+            .MinimizeBox = False
+            .MaximizeBox = False
+            .ShowInTaskbar = False
+        End With
+
+        With VIPModulesPD
+            .ControlBox = True
+            .MinimizeBox = False
+            .MaximizeBox = False
+            .ShowInTaskbar = False
+        End With
+
+        With VIPModulePreferences
+            .ControlBox = True
+            .MinimizeBox = False
+            .MaximizeBox = False
+            .ShowInTaskbar = False
+        End With
+
+        With VIPUnits
+            .ControlBox = True
+            .MinimizeBox = False
+            .MaximizeBox = False
+            .ShowInTaskbar = False
+        End With
+
+    End Sub
+
+    Private Sub Initialization()
+        ' The open and save dialogs use the same filter, so only *.VIP files are offered in both.
+        OpenFileDialog1.Filter = ("VIP-RALBEVO input(*.VIP) |*.VIP")
+        SaveFileDialog1.Filter = ("VIP-RALBEVO input(*.VIP) |*.VIP")
+
+        ConSym = True
+        Call StartProject()
+
+    End Sub
+
+    ''' <summary>
+    ''' Sizes the controls to the primary screen's working area, minus the splitter width and
+    ''' ScrollBarSpace. The bottom band is placed from the bottom up, then the title row, then the
+    ''' three middle columns, then the grid that fills the space between.
+    ''' </summary>
+    Private Sub SetControlPosition()
+
+        Dim p As Point
+        Dim pagecutWidth As Integer
+        Dim pagecutHeight As Integer
+        Dim mChildFormSizeX As Integer = 0
+        Dim mNewFormWidth As Integer
+        Dim mNewFormHeight As Integer
+        Dim SplitContainerWidth As Integer
+        Dim controlWidth As Integer
+
+        SplitContainerWidth = VIPSplitContainer.SplitContainer1.SplitterDistance
+        mChildFormSizeX = 5
+        controlWidth = 5
+        mChildFormSizeX = UserScreenWidth
+        ' Example: working width 1920, ScrollBarSpace 20, splitter 300 gives mNewFormWidth 1600.
+        mNewFormWidth = Screen.PrimaryScreen.WorkingArea.Width - ScrollBarSpace - SplitContainerWidth
+        mNewFormHeight = Screen.PrimaryScreen.WorkingArea.Height - SystemInformation.ToolWindowCaptionHeight - ScrollBarSpace
+
+        ToolStrip.Visible = False
+        labelToolTipPictureBox.Height = 25
+        buttonDisplayFullMatrix.Height = 23
+
+        ButtonExpandDataGrid.Text = "Hide Banner"
+        labelUnderRALBEVOBanner.Visible = True
+
+
+        labelUnderRALBEVOBanner.Width = mNewFormWidth
+        ' mChildFormSizeX is reused here to hold a text height. The values assigned to it above
+        ' are overwritten.
+        mChildFormSizeX = TextHeightOnControl(labelUnderRALBEVOBanner)
+        labelUnderRALBEVOBanner.Height = CType(Math.Round(mChildFormSizeX, 0) + 5, Integer)
+
+
+        p.X = controlWidth
+        p.Y = mNewFormHeight - labelUnderRALBEVOBanner.Height
+        labelUnderRALBEVOBanner.Location = p
+
+
+        ' Image must be set at design time, or reading its Width throws.
+        PictureBoxVIPLogo.Width = PictureBoxVIPLogo.Image.Width
+        PictureBoxVIPLogo.Height = PictureBoxVIPLogo.Image.Height
+
+
+        p.X = labelUnderRALBEVOBanner.Location.X
+        p.Y = labelUnderRALBEVOBanner.Location.Y - PictureBoxVIPLogo.Height
+        PictureBoxVIPLogo.Location = p
+        PictureBoxVIPLogo.Visible = True
+
+        PictureBoxBanner.Width = mNewFormWidth - PictureBoxVIPLogo.Width
+        PictureBoxBanner.Height = PictureBoxVIPLogo.Height
+
+        p.X = PictureBoxVIPLogo.Location.X + PictureBoxVIPLogo.Width
+        p.Y = PictureBoxVIPLogo.Location.Y
+        PictureBoxBanner.Location = p
+        PictureBoxBanner.Visible = True
+
+        LabelProjectFileDate.Width = 300
+        mChildFormSizeX = TextHeightOnControl(LabelProjectFileDate)
+        LabelProjectFileDate.Height = CType(Math.Round(mChildFormSizeX, 0) + 5, Integer)
+
+        p.X = mNewFormWidth + controlWidth - LabelProjectFileDate.Width
+        p.Y = PictureBoxBanner.Location.Y - LabelProjectFileDate.Height - 5
+        LabelProjectFileDate.Location = p
+
+        LabelProjectFileName.Width = mNewFormWidth - LabelProjectFileDate.Width
+        LabelProjectFileName.Height = LabelProjectFileDate.Height
+        p.X = PictureBoxVIPLogo.Location.X
+        p.Y = LabelProjectFileDate.Location.Y
+        LabelProjectFileName.Location = p
+
+
+        LabelToolTipDataGrid.Width = labelUnderRALBEVOBanner.Width
+        LabelToolTipDataGrid.Height = labelUnderRALBEVOBanner.Height
+
+
+        p.X = PictureBoxVIPLogo.Location.X
+        p.Y = LabelProjectFileName.Location.Y - LabelToolTipDataGrid.Height
+        LabelToolTipDataGrid.Location = p
+
+
+        ' controlWidth is still 5 here and serves as the left and top margin. It is reassigned
+        ' below, so every use of the margin must come before that.
+        p.X = controlWidth
+        p.Y = controlWidth
+        LabelProjectTitleCaption.Location = p
+        LabelProjectTitleCaption.Width = 130
+        LabelProjectTitleCaption.Height = 30
+
+        ProjectTitleText.Height = LabelProjectTitleCaption.Height
+        ProjectTitleText.Width = mNewFormWidth - LabelProjectTitleCaption.Width
+
+        p.X = LabelProjectTitleCaption.Location.X + LabelProjectTitleCaption.Width
+        p.Y = LabelProjectTitleCaption.Location.Y - 3
+        ProjectTitleText.Location = p
+
+
+        ' Gap between the three middle columns: 1 px for every 10 px of width above 800. With 1600
+        ' it is 85, and at a width of 750 it drops to 0.
+        pagecutWidth = CInt(5 + (mNewFormWidth - 800) / 10)
+
+        ' Width of each outer column: PictureBox1 and DataGridView2 share what is left after the
+        ' two gaps and the middle panel. With 1600, gap 85 and a panel 200 wide, this is 614.
+        controlWidth = CInt(((mNewFormWidth - (2 * pagecutWidth) - PanelModeSnapsizeEtc.Width) / 2) - 1)
+
+        labelToolTipPictureBox.Width = controlWidth
+        p.X = LabelProjectTitleCaption.Location.X
+        p.Y = LabelProjectTitleCaption.Location.Y + LabelProjectTitleCaption.Height + 5
+        labelToolTipPictureBox.Location = p
+
+        p.X = labelToolTipPictureBox.Location.X
+        p.Y = labelToolTipPictureBox.Location.Y + labelToolTipPictureBox.Height + 5
+        PictureBox1.Location = p
+
+        PictureBox1.Width = controlWidth
+        ' LabelToolTipDataGrid must already be placed, because the middle row is a third of its Y
+        ' position.
+        PictureBox1.Height = CType(Math.Round(LabelToolTipDataGrid.Location.Y / 3, 0), Integer)
+
+        PanelModeSnapsizeEtc.Height = PictureBox1.Height
+
+        DataGridView2.Width = controlWidth
+        DataGridView2.Height = PictureBox1.Height
+
+        pagecutHeight = GroupBoxModuleControl.Height
+        GroupBoxModuleControl.Height = PictureBox1.Height + 5
+        ' The group sits flush with PictureBox1's right edge, inside the drawing area.
+        p.X = PictureBox1.Location.X + PictureBox1.Width - GroupBoxModuleControl.Width
+        p.Y = PictureBox1.Location.Y - 5
+        GroupBoxModuleControl.Location = p
+
+        ' Spreads seven buttons, each assumed as tall as buttonNext, with eight equal gaps.
+        ' Example: group 305 high and buttons 23 high give a gap of 18. The value read into
+        ' pagecutHeight just above is discarded.
+        pagecutHeight = CType(((GroupBoxModuleControl.Height - (7 * buttonNext.Height)) / 8), Integer)
+        buttonNext.Top = pagecutHeight + 5
+        buttonPrev.Top = buttonNext.Top + buttonNext.Height + pagecutHeight
+        ButtonModuleZoomOut.Top = buttonPrev.Top + buttonPrev.Height + pagecutHeight
+        Button3.Top = ButtonModuleZoomOut.Top + ButtonModuleZoomOut.Height + pagecutHeight
+        buttonZoomAll.Top = Button3.Top + Button3.Height + pagecutHeight
+        buttonDelete.Top = buttonZoomAll.Top + buttonZoomAll.Height + pagecutHeight
+        ButtonCreate.Top = buttonDelete.Top + buttonDelete.Height + pagecutHeight
+
+        p.X = PictureBox1.Location.X + PictureBox1.Width + pagecutWidth
+        p.Y = PictureBox1.Location.Y
+        PanelModeSnapsizeEtc.Location = p
+
+
+        p.X = CInt(PictureBox1.Location.X + (PictureBox1.Width / 2) - (LabelGrid.Width / 2))
+        p.Y = CType((PictureBox1.Location.Y + PictureBox1.Height) - (1.5 * LabelGrid.Height), Integer)
+        LabelGrid.Location = p
+        LabelGrid.Text = "x,y"
+
+        p.X = PanelModeSnapsizeEtc.Location.X + PanelModeSnapsizeEtc.Width + pagecutWidth
+        p.Y = PictureBox1.Location.Y
+        DataGridView2.Location = p
+
+
+        p.X = labelToolTipPictureBox.Location.X
+        p.Y = labelToolTipPictureBox.Location.Y - 7
+        groupOptimizationDetails.Location = p
+        groupOptimizationDetails.Width = PictureBox1.Width
+        groupOptimizationDetails.Height = PictureBox1.Height
+        ' This final Location replaces the one set a few lines up, so the group covers PictureBox1
+        ' exactly.
+        groupOptimizationDetails.Location = PictureBox1.Location
+
+        ' Centres the details panel inside the group.
+        PanelOptimizationDetails.Top = CType(groupOptimizationDetails.Height / 2 - PanelOptimizationDetails.Height / 2, Integer)
+        PanelOptimizationDetails.Left = CType(groupOptimizationDetails.Width / 2 - PanelOptimizationDetails.Width / 2, Integer)
+
+
+        p.X = DataGridView2.Location.X
+        p.Y = labelToolTipPictureBox.Location.Y
+        LabelToolTipDatgridview2.Location = p
+        LabelToolTipDatgridview2.Width = DataGridView2.Width
+        LabelToolTipDatgridview2.Height = labelToolTipPictureBox.Height
+
+        ' pictureOptimized takes the right column at the same size as the group, covering
+        ' DataGridView2.
+        p.X = DataGridView2.Location.X
+        p.Y = groupOptimizationDetails.Location.Y
+        pictureOptimized.Location = p
+
+        pictureOptimized.Width = groupOptimizationDetails.Width
+        pictureOptimized.Height = groupOptimizationDetails.Height
+
+        ' Uses ProjectTitleText's earlier width, so it must run before the next line widens the
+        ' title box to end at DataGridView2's right edge.
+        ToolStrip.Width = DataGridView2.Location.X + DataGridView2.Width + 5 - ProjectTitleText.Width - 5
+        ProjectTitleText.Width = (DataGridView2.Location.X + DataGridView2.Width) - ProjectTitleText.Location.X
+
+        LabelNoDataToDisplay.Width = (PictureBox1.Width - GroupBoxModuleControl.Width) - 5
+        LabelNoDataToDisplay.Visible = True
+        ' Centres the label within the part of PictureBox1 left of GroupBoxModuleControl.
+        p.X = CType(PictureBox1.Location.X + ((PictureBox1.Width - GroupBoxModuleControl.Width) / 2) - (LabelNoDataToDisplay.Width / 2), Integer)
+        p.Y = CType(PictureBox1.Location.Y + (PictureBox1.Height / 2), Integer)
+
+        LabelNoDataToDisplay.Location = p
+        LabelNoDataToDisplay.Text = "No module exists. Click "" + "" button to create a module."
+
+        buttonDisplayFullMatrix.Text = "!"
+
+        DataGridView1.Width = labelUnderRALBEVOBanner.Width
+        p.X = labelUnderRALBEVOBanner.Location.X
+
+        p.Y = PictureBox1.Location.Y + PictureBox1.Height + ScrollBarSpace
+        DataGridView1.Location = p
+        ' DataGridView1 fills the space from below the middle row down to 5 px above
+        ' LabelToolTipDataGrid.
+        DataGridView1.Height = LabelToolTipDataGrid.Location.Y - DataGridView1.Location.Y - 5
+
+        ' Created only after pictureOptimized has its final size and location.
+        DrawOptimalDisplay = New WelsalioDrawLine(pictureOptimized)
+
+        ButtonExpandDataGrid.Text = "Hide Banner"
+        ' Places the button inside the right end of the DataGridView2 caption, 2 px from its edge.
+        p.X = LabelToolTipDatgridview2.Location.X + LabelToolTipDatgridview2.Width - 2 - buttonDisplayFullMatrix.Width
+        p.Y = LabelToolTipDatgridview2.Location.Y + 1
+        buttonDisplayFullMatrix.Location = p
+
+
+    End Sub
+    ''' <summary>
+    ''' Asks to save only when Nblocks is above 1 and the project is unsaved. Any runtime error sets
+    ''' FileSaveError and returns, leaving ICancel as it was.
+    ''' </summary>
+    Public Sub SavePreviousProject()
+        On Error GoTo Err_VIPMainForm_FormClosing
+        '*************************************************
+        'NAME : SavePreviousProject()
+        'ATTRIBUTES: NONE()
+        'PURPOSE: Save previous project
+        '*************************************************
+        Dim msg As String
+        ICancel = 0
+        If Nblocks > 1 And ProjectSaved = False Then
+            msg = "Save previous project?"  ' Define message.
+            ' Yes, No and Cancel buttons with a question icon and Yes as the default. Any answer
+            ' other than Yes or Cancel leaves ICancel at 0.
+            style = vbYesNoCancel + vbQuestion + vbDefaultButton1    ' Define buttons.
+            response = MsgBox(msg, style)
+
+            If response = vbYes Then
+                ' The file dialog opens only when there is no file name yet or Save As was chosen.
+                ' Otherwise the project is written back to FileInVIP.
+                If FileInVIP = "" Or SaveAsClicked = True Then
+                    SaveFileDialog1.Filter = ("VIP-RALBEVO input(*.VIP) |*.VIP")
+                    SaveFileDialog1.ShowDialog()
+                    ' An empty name means the dialog gave no file, so nothing is saved and ICancel
+                    ' stays 0.
+                    If SaveFileDialog1.FileName = "" Then
+                        Exit Sub
+                    End If
+                    FileInVIP = SaveFileDialog1.FileName
+                End If
+                ' msg is reused to hold the result of the save.
+                msg = SavePL0120517(FileInVIP)
+
+            ElseIf response = vbCancel Then
+                ICancel = 1
+                VIPSplitContainer.ResetAllLabels()
+            End If
+        End If
+        Exit Sub
+Err_VIPMainForm_FormClosing:
+        FileSaveError = True
+    End Sub
+
+End Class

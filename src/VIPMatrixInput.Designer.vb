@@ -1,0 +1,540 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class VIPMatrix
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(VIPMatrix))
+        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.ConnIncr = New System.Windows.Forms.TextBox()
+        Me.Check1 = New System.Windows.Forms.CheckBox()
+        Me.OptionCost = New System.Windows.Forms.RadioButton()
+        Me.OptionUnitCost = New System.Windows.Forms.RadioButton()
+        Me.OptionFlow = New System.Windows.Forms.RadioButton()
+        Me.GroupBoxBanner = New System.Windows.Forms.GroupBox()
+        Me.Picture00 = New System.Windows.Forms.PictureBox()
+        Me.Picture07 = New System.Windows.Forms.PictureBox()
+        Me.Picture06 = New System.Windows.Forms.PictureBox()
+        Me.Picture05 = New System.Windows.Forms.PictureBox()
+        Me.Picture02 = New System.Windows.Forms.PictureBox()
+        Me.Picture03 = New System.Windows.Forms.PictureBox()
+        Me.Picture01 = New System.Windows.Forms.PictureBox()
+        Me.Picture04 = New System.Windows.Forms.PictureBox()
+        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
+        Me.GroupBox3Import = New System.Windows.Forms.GroupBox()
+        Me.ButtonImport = New System.Windows.Forms.Button()
+        Me.OptionImportElementByElement = New System.Windows.Forms.RadioButton()
+        Me.Option62 = New System.Windows.Forms.RadioButton()
+        Me.Option61 = New System.Windows.Forms.RadioButton()
+        Me.Option60 = New System.Windows.Forms.RadioButton()
+        Me.GroupBox1MatrixType = New System.Windows.Forms.GroupBox()
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.GroupBox2InputOptions = New System.Windows.Forms.GroupBox()
+        Me.LabelZoomOut = New System.Windows.Forms.Label()
+        Me.PictureBoxZoomOut = New System.Windows.Forms.PictureBox()
+        Me.LabelZoomIn = New System.Windows.Forms.Label()
+        Me.PictureBoxZoomIn = New System.Windows.Forms.PictureBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.LabelIncrementTip = New System.Windows.Forms.Label()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBoxBanner.SuspendLayout()
+        CType(Me.Picture00, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Picture07, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Picture06, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Picture05, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Picture02, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Picture03, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Picture01, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Picture04, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox3Import.SuspendLayout()
+        Me.GroupBox1MatrixType.SuspendLayout()
+        Me.GroupBox2InputOptions.SuspendLayout()
+        CType(Me.PictureBoxZoomOut, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxZoomIn, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'DataGridView1
+        '
+        Me.DataGridView1.AllowUserToAddRows = False
+        Me.DataGridView1.AllowUserToDeleteRows = False
+        Me.DataGridView1.BackgroundColor = System.Drawing.SystemColors.ControlLightLight
+        Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle1.BackColor = System.Drawing.SystemColors.Window
+        DataGridViewCellStyle1.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.875!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle1.ForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle1.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle1.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DataGridView1.DefaultCellStyle = DataGridViewCellStyle1
+        Me.DataGridView1.EnableHeadersVisualStyles = False
+        Me.DataGridView1.Location = New System.Drawing.Point(9, 33)
+        Me.DataGridView1.Margin = New System.Windows.Forms.Padding(6)
+        Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.RowHeadersWidth = 65
+        DataGridViewCellStyle2.ForeColor = System.Drawing.Color.Black
+        DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DataGridView1.RowsDefaultCellStyle = DataGridViewCellStyle2
+        Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
+        Me.DataGridView1.ShowCellErrors = False
+        Me.DataGridView1.ShowRowErrors = False
+        Me.DataGridView1.Size = New System.Drawing.Size(1422, 865)
+        Me.DataGridView1.TabIndex = 8
+        '
+        'CheckBox1
+        '
+        Me.CheckBox1.AutoSize = True
+        Me.CheckBox1.Location = New System.Drawing.Point(15, 54)
+        Me.CheckBox1.Margin = New System.Windows.Forms.Padding(6)
+        Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Size = New System.Drawing.Size(211, 29)
+        Me.CheckBox1.TabIndex = 9
+        Me.CheckBox1.Text = "Impose symmetry"
+        Me.CheckBox1.UseVisualStyleBackColor = True
+        '
+        'ConnIncr
+        '
+        Me.ConnIncr.Location = New System.Drawing.Point(190, 176)
+        Me.ConnIncr.Margin = New System.Windows.Forms.Padding(6)
+        Me.ConnIncr.Name = "ConnIncr"
+        Me.ConnIncr.Size = New System.Drawing.Size(60, 31)
+        Me.ConnIncr.TabIndex = 1
+        Me.ConnIncr.Text = "1"
+        Me.ConnIncr.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Check1
+        '
+        Me.Check1.AutoSize = True
+        Me.Check1.Location = New System.Drawing.Point(15, 132)
+        Me.Check1.Margin = New System.Windows.Forms.Padding(6)
+        Me.Check1.Name = "Check1"
+        Me.Check1.Size = New System.Drawing.Size(231, 29)
+        Me.Check1.TabIndex = 2
+        Me.Check1.Text = "Cell Auto Increment"
+        Me.Check1.UseVisualStyleBackColor = True
+        '
+        'OptionCost
+        '
+        Me.OptionCost.AutoSize = True
+        Me.OptionCost.Checked = True
+        Me.OptionCost.Location = New System.Drawing.Point(32, 187)
+        Me.OptionCost.Margin = New System.Windows.Forms.Padding(6)
+        Me.OptionCost.Name = "OptionCost"
+        Me.OptionCost.Size = New System.Drawing.Size(166, 29)
+        Me.OptionCost.TabIndex = 2
+        Me.OptionCost.TabStop = True
+        Me.OptionCost.Text = "Cost  (ALFA)"
+        Me.OptionCost.UseVisualStyleBackColor = True
+        '
+        'OptionUnitCost
+        '
+        Me.OptionUnitCost.AutoSize = True
+        Me.OptionUnitCost.Location = New System.Drawing.Point(32, 110)
+        Me.OptionUnitCost.Margin = New System.Windows.Forms.Padding(6)
+        Me.OptionUnitCost.Name = "OptionUnitCost"
+        Me.OptionUnitCost.Size = New System.Drawing.Size(166, 29)
+        Me.OptionUnitCost.TabIndex = 1
+        Me.OptionUnitCost.Text = "Unit Cost (U)"
+        Me.OptionUnitCost.UseVisualStyleBackColor = True
+        '
+        'OptionFlow
+        '
+        Me.OptionFlow.AutoSize = True
+        Me.OptionFlow.Location = New System.Drawing.Point(32, 40)
+        Me.OptionFlow.Margin = New System.Windows.Forms.Padding(6)
+        Me.OptionFlow.Name = "OptionFlow"
+        Me.OptionFlow.Size = New System.Drawing.Size(127, 29)
+        Me.OptionFlow.TabIndex = 0
+        Me.OptionFlow.Text = "Flow  (F)"
+        Me.OptionFlow.UseVisualStyleBackColor = True
+        '
+        'GroupBoxBanner
+        '
+        Me.GroupBoxBanner.BackColor = System.Drawing.SystemColors.Control
+        Me.GroupBoxBanner.Controls.Add(Me.Picture00)
+        Me.GroupBoxBanner.Controls.Add(Me.Picture07)
+        Me.GroupBoxBanner.Controls.Add(Me.Picture06)
+        Me.GroupBoxBanner.Controls.Add(Me.Picture05)
+        Me.GroupBoxBanner.Controls.Add(Me.Picture02)
+        Me.GroupBoxBanner.Controls.Add(Me.Picture03)
+        Me.GroupBoxBanner.Controls.Add(Me.Picture01)
+        Me.GroupBoxBanner.Controls.Add(Me.Picture04)
+        Me.GroupBoxBanner.Location = New System.Drawing.Point(24, 1048)
+        Me.GroupBoxBanner.Margin = New System.Windows.Forms.Padding(6)
+        Me.GroupBoxBanner.Name = "GroupBoxBanner"
+        Me.GroupBoxBanner.Padding = New System.Windows.Forms.Padding(6)
+        Me.GroupBoxBanner.Size = New System.Drawing.Size(1448, 250)
+        Me.GroupBoxBanner.TabIndex = 6
+        Me.GroupBoxBanner.TabStop = False
+        Me.GroupBoxBanner.Text = "Cost Matrix"
+        '
+        'Picture00
+        '
+        Me.Picture00.BackColor = System.Drawing.Color.White
+        Me.Picture00.Location = New System.Drawing.Point(16, 37)
+        Me.Picture00.Margin = New System.Windows.Forms.Padding(6)
+        Me.Picture00.Name = "Picture00"
+        Me.Picture00.Size = New System.Drawing.Size(1420, 206)
+        Me.Picture00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.Picture00.TabIndex = 7
+        Me.Picture00.TabStop = False
+        '
+        'Picture07
+        '
+        Me.Picture07.Image = CType(resources.GetObject("Picture07.Image"), System.Drawing.Image)
+        Me.Picture07.Location = New System.Drawing.Point(470, 73)
+        Me.Picture07.Margin = New System.Windows.Forms.Padding(6)
+        Me.Picture07.Name = "Picture07"
+        Me.Picture07.Size = New System.Drawing.Size(104, 112)
+        Me.Picture07.TabIndex = 6
+        Me.Picture07.TabStop = False
+        '
+        'Picture06
+        '
+        Me.Picture06.Image = CType(resources.GetObject("Picture06.Image"), System.Drawing.Image)
+        Me.Picture06.Location = New System.Drawing.Point(586, 102)
+        Me.Picture06.Margin = New System.Windows.Forms.Padding(6)
+        Me.Picture06.Name = "Picture06"
+        Me.Picture06.Size = New System.Drawing.Size(104, 112)
+        Me.Picture06.TabIndex = 5
+        Me.Picture06.TabStop = False
+        '
+        'Picture05
+        '
+        Me.Picture05.Image = CType(resources.GetObject("Picture05.Image"), System.Drawing.Image)
+        Me.Picture05.Location = New System.Drawing.Point(340, 50)
+        Me.Picture05.Margin = New System.Windows.Forms.Padding(6)
+        Me.Picture05.Name = "Picture05"
+        Me.Picture05.Size = New System.Drawing.Size(104, 112)
+        Me.Picture05.TabIndex = 4
+        Me.Picture05.TabStop = False
+        '
+        'Picture02
+        '
+        Me.Picture02.Image = CType(resources.GetObject("Picture02.Image"), System.Drawing.Image)
+        Me.Picture02.Location = New System.Drawing.Point(974, 102)
+        Me.Picture02.Margin = New System.Windows.Forms.Padding(6)
+        Me.Picture02.Name = "Picture02"
+        Me.Picture02.Size = New System.Drawing.Size(142, 112)
+        Me.Picture02.TabIndex = 1
+        Me.Picture02.TabStop = False
+        '
+        'Picture03
+        '
+        Me.Picture03.Image = CType(resources.GetObject("Picture03.Image"), System.Drawing.Image)
+        Me.Picture03.Location = New System.Drawing.Point(762, 102)
+        Me.Picture03.Margin = New System.Windows.Forms.Padding(6)
+        Me.Picture03.Name = "Picture03"
+        Me.Picture03.Size = New System.Drawing.Size(150, 112)
+        Me.Picture03.TabIndex = 2
+        Me.Picture03.TabStop = False
+        '
+        'Picture01
+        '
+        Me.Picture01.Image = CType(resources.GetObject("Picture01.Image"), System.Drawing.Image)
+        Me.Picture01.Location = New System.Drawing.Point(166, 37)
+        Me.Picture01.Margin = New System.Windows.Forms.Padding(6)
+        Me.Picture01.Name = "Picture01"
+        Me.Picture01.Size = New System.Drawing.Size(136, 112)
+        Me.Picture01.TabIndex = 0
+        Me.Picture01.TabStop = False
+        '
+        'Picture04
+        '
+        Me.Picture04.Image = CType(resources.GetObject("Picture04.Image"), System.Drawing.Image)
+        Me.Picture04.Location = New System.Drawing.Point(24, 37)
+        Me.Picture04.Margin = New System.Windows.Forms.Padding(6)
+        Me.Picture04.Name = "Picture04"
+        Me.Picture04.Size = New System.Drawing.Size(104, 112)
+        Me.Picture04.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.Picture04.TabIndex = 3
+        Me.Picture04.TabStop = False
+        '
+        'OpenFileDialog1
+        '
+        Me.OpenFileDialog1.FileName = "OpenFileDialog1"
+        '
+        'GroupBox3Import
+        '
+        Me.GroupBox3Import.Controls.Add(Me.ButtonImport)
+        Me.GroupBox3Import.Controls.Add(Me.OptionImportElementByElement)
+        Me.GroupBox3Import.Controls.Add(Me.Option62)
+        Me.GroupBox3Import.Controls.Add(Me.Option61)
+        Me.GroupBox3Import.Controls.Add(Me.Option60)
+        Me.GroupBox3Import.Location = New System.Drawing.Point(1479, 759)
+        Me.GroupBox3Import.Margin = New System.Windows.Forms.Padding(6)
+        Me.GroupBox3Import.Name = "GroupBox3Import"
+        Me.GroupBox3Import.Padding = New System.Windows.Forms.Padding(6)
+        Me.GroupBox3Import.Size = New System.Drawing.Size(328, 532)
+        Me.GroupBox3Import.TabIndex = 9
+        Me.GroupBox3Import.TabStop = False
+        Me.GroupBox3Import.Text = "Import"
+        '
+        'ButtonImport
+        '
+        Me.ButtonImport.Location = New System.Drawing.Point(32, 470)
+        Me.ButtonImport.Margin = New System.Windows.Forms.Padding(6)
+        Me.ButtonImport.Name = "ButtonImport"
+        Me.ButtonImport.Size = New System.Drawing.Size(242, 50)
+        Me.ButtonImport.TabIndex = 7
+        Me.ButtonImport.Text = "Import"
+        Me.ButtonImport.UseVisualStyleBackColor = True
+        '
+        'OptionImportElementByElement
+        '
+        Me.OptionImportElementByElement.AutoSize = True
+        Me.OptionImportElementByElement.Location = New System.Drawing.Point(16, 359)
+        Me.OptionImportElementByElement.Margin = New System.Windows.Forms.Padding(6)
+        Me.OptionImportElementByElement.Name = "OptionImportElementByElement"
+        Me.OptionImportElementByElement.Size = New System.Drawing.Size(232, 29)
+        Me.OptionImportElementByElement.TabIndex = 6
+        Me.OptionImportElementByElement.TabStop = True
+        Me.OptionImportElementByElement.Text = "Element by element"
+        Me.OptionImportElementByElement.UseVisualStyleBackColor = True
+        '
+        'Option62
+        '
+        Me.Option62.AutoSize = True
+        Me.Option62.Location = New System.Drawing.Point(16, 266)
+        Me.Option62.Margin = New System.Windows.Forms.Padding(6)
+        Me.Option62.Name = "Option62"
+        Me.Option62.Size = New System.Drawing.Size(185, 29)
+        Me.Option62.TabIndex = 5
+        Me.Option62.TabStop = True
+        Me.Option62.Text = "Lower Triangle"
+        Me.Option62.UseVisualStyleBackColor = True
+        '
+        'Option61
+        '
+        Me.Option61.AutoSize = True
+        Me.Option61.Location = New System.Drawing.Point(16, 173)
+        Me.Option61.Margin = New System.Windows.Forms.Padding(6)
+        Me.Option61.Name = "Option61"
+        Me.Option61.Size = New System.Drawing.Size(185, 29)
+        Me.Option61.TabIndex = 4
+        Me.Option61.TabStop = True
+        Me.Option61.Text = "Upper Triangle"
+        Me.Option61.UseVisualStyleBackColor = True
+        '
+        'Option60
+        '
+        Me.Option60.AutoSize = True
+        Me.Option60.Location = New System.Drawing.Point(16, 80)
+        Me.Option60.Margin = New System.Windows.Forms.Padding(6)
+        Me.Option60.Name = "Option60"
+        Me.Option60.Size = New System.Drawing.Size(149, 29)
+        Me.Option60.TabIndex = 3
+        Me.Option60.TabStop = True
+        Me.Option60.Text = "Full Matrix "
+        Me.Option60.UseVisualStyleBackColor = True
+        '
+        'GroupBox1MatrixType
+        '
+        Me.GroupBox1MatrixType.Controls.Add(Me.OptionFlow)
+        Me.GroupBox1MatrixType.Controls.Add(Me.OptionUnitCost)
+        Me.GroupBox1MatrixType.Controls.Add(Me.OptionCost)
+        Me.GroupBox1MatrixType.Location = New System.Drawing.Point(1479, 16)
+        Me.GroupBox1MatrixType.Margin = New System.Windows.Forms.Padding(6)
+        Me.GroupBox1MatrixType.Name = "GroupBox1MatrixType"
+        Me.GroupBox1MatrixType.Padding = New System.Windows.Forms.Padding(6)
+        Me.GroupBox1MatrixType.Size = New System.Drawing.Size(328, 261)
+        Me.GroupBox1MatrixType.TabIndex = 10
+        Me.GroupBox1MatrixType.TabStop = False
+        Me.GroupBox1MatrixType.Text = "Matrix Type "
+        '
+        'ToolTip1
+        '
+        Me.ToolTip1.AutomaticDelay = 50
+        Me.ToolTip1.AutoPopDelay = 50
+        Me.ToolTip1.InitialDelay = 50
+        Me.ToolTip1.ReshowDelay = 10
+        '
+        'GroupBox2InputOptions
+        '
+        Me.GroupBox2InputOptions.Controls.Add(Me.LabelZoomOut)
+        Me.GroupBox2InputOptions.Controls.Add(Me.PictureBoxZoomOut)
+        Me.GroupBox2InputOptions.Controls.Add(Me.LabelZoomIn)
+        Me.GroupBox2InputOptions.Controls.Add(Me.PictureBoxZoomIn)
+        Me.GroupBox2InputOptions.Controls.Add(Me.CheckBox1)
+        Me.GroupBox2InputOptions.Controls.Add(Me.Label1)
+        Me.GroupBox2InputOptions.Controls.Add(Me.ConnIncr)
+        Me.GroupBox2InputOptions.Controls.Add(Me.Check1)
+        Me.GroupBox2InputOptions.Location = New System.Drawing.Point(1479, 346)
+        Me.GroupBox2InputOptions.Margin = New System.Windows.Forms.Padding(6)
+        Me.GroupBox2InputOptions.Name = "GroupBox2InputOptions"
+        Me.GroupBox2InputOptions.Padding = New System.Windows.Forms.Padding(6)
+        Me.GroupBox2InputOptions.Size = New System.Drawing.Size(328, 344)
+        Me.GroupBox2InputOptions.TabIndex = 12
+        Me.GroupBox2InputOptions.TabStop = False
+        Me.GroupBox2InputOptions.Text = "Input Options"
+        '
+        'LabelZoomOut
+        '
+        Me.LabelZoomOut.AutoSize = True
+        Me.LabelZoomOut.Location = New System.Drawing.Point(56, 298)
+        Me.LabelZoomOut.Name = "LabelZoomOut"
+        Me.LabelZoomOut.Size = New System.Drawing.Size(102, 25)
+        Me.LabelZoomOut.TabIndex = 11
+        Me.LabelZoomOut.Text = "Zoom out"
+        '
+        'PictureBoxZoomOut
+        '
+        Me.PictureBoxZoomOut.Image = CType(resources.GetObject("PictureBoxZoomOut.Image"), System.Drawing.Image)
+        Me.PictureBoxZoomOut.Location = New System.Drawing.Point(15, 292)
+        Me.PictureBoxZoomOut.Name = "PictureBoxZoomOut"
+        Me.PictureBoxZoomOut.Size = New System.Drawing.Size(41, 36)
+        Me.PictureBoxZoomOut.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.PictureBoxZoomOut.TabIndex = 10
+        Me.PictureBoxZoomOut.TabStop = False
+        '
+        'LabelZoomIn
+        '
+        Me.LabelZoomIn.AutoSize = True
+        Me.LabelZoomIn.Location = New System.Drawing.Point(56, 250)
+        Me.LabelZoomIn.Name = "LabelZoomIn"
+        Me.LabelZoomIn.Size = New System.Drawing.Size(89, 25)
+        Me.LabelZoomIn.TabIndex = 11
+        Me.LabelZoomIn.Text = "Zoom in"
+        '
+        'PictureBoxZoomIn
+        '
+        Me.PictureBoxZoomIn.Image = CType(resources.GetObject("PictureBoxZoomIn.Image"), System.Drawing.Image)
+        Me.PictureBoxZoomIn.Location = New System.Drawing.Point(15, 244)
+        Me.PictureBoxZoomIn.Name = "PictureBoxZoomIn"
+        Me.PictureBoxZoomIn.Size = New System.Drawing.Size(41, 36)
+        Me.PictureBoxZoomIn.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.PictureBoxZoomIn.TabIndex = 10
+        Me.PictureBoxZoomIn.TabStop = False
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(10, 182)
+        Me.Label1.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(173, 25)
+        Me.Label1.TabIndex = 3
+        Me.Label1.Text = "Increment/click ="
+        '
+        'LabelIncrementTip
+        '
+        Me.LabelIncrementTip.BackColor = System.Drawing.Color.FloralWhite
+        Me.LabelIncrementTip.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.LabelIncrementTip.ForeColor = System.Drawing.Color.Blue
+        Me.LabelIncrementTip.Location = New System.Drawing.Point(32, 904)
+        Me.LabelIncrementTip.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.LabelIncrementTip.Name = "LabelIncrementTip"
+        Me.LabelIncrementTip.Size = New System.Drawing.Size(1400, 30)
+        Me.LabelIncrementTip.TabIndex = 3
+        Me.LabelIncrementTip.Text = "Right-click inecrements the celle value. & vblf & Right-click decrements the cell" & _
+    "e value."
+        Me.LabelIncrementTip.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.DataGridView1)
+        Me.GroupBox1.Controls.Add(Me.LabelIncrementTip)
+        Me.GroupBox1.Location = New System.Drawing.Point(16, 16)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(1440, 952)
+        Me.GroupBox1.TabIndex = 12
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "GroupBox1"
+        '
+        'VIPMatrix
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(192.0!, 192.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
+        Me.AutoScroll = True
+        Me.ClientSize = New System.Drawing.Size(2724, 1783)
+        Me.Controls.Add(Me.GroupBox3Import)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.GroupBox2InputOptions)
+        Me.Controls.Add(Me.GroupBox1MatrixType)
+        Me.Controls.Add(Me.GroupBoxBanner)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Margin = New System.Windows.Forms.Padding(6)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "VIPMatrix"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "VIP-RALBEVO Matrices Input and Import"
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBoxBanner.ResumeLayout(False)
+        CType(Me.Picture00, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Picture07, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Picture06, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Picture05, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Picture02, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Picture03, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Picture01, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Picture04, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox3Import.ResumeLayout(False)
+        Me.GroupBox3Import.PerformLayout()
+        Me.GroupBox1MatrixType.ResumeLayout(False)
+        Me.GroupBox1MatrixType.PerformLayout()
+        Me.GroupBox2InputOptions.ResumeLayout(False)
+        Me.GroupBox2InputOptions.PerformLayout()
+        CType(Me.PictureBoxZoomOut, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxZoomIn, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents OptionFlow As System.Windows.Forms.RadioButton
+    Friend WithEvents OptionCost As System.Windows.Forms.RadioButton
+    Friend WithEvents OptionUnitCost As System.Windows.Forms.RadioButton
+    Friend WithEvents ConnIncr As System.Windows.Forms.TextBox
+    Friend WithEvents Check1 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBoxBanner As System.Windows.Forms.GroupBox
+    Friend WithEvents Picture07 As System.Windows.Forms.PictureBox
+    Friend WithEvents Picture06 As System.Windows.Forms.PictureBox
+    Friend WithEvents Picture05 As System.Windows.Forms.PictureBox
+    Friend WithEvents Picture04 As System.Windows.Forms.PictureBox
+    Friend WithEvents Picture03 As System.Windows.Forms.PictureBox
+    Friend WithEvents Picture02 As System.Windows.Forms.PictureBox
+    Friend WithEvents Picture01 As System.Windows.Forms.PictureBox
+    Friend WithEvents Picture00 As System.Windows.Forms.PictureBox
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox3Import As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonImport As System.Windows.Forms.Button
+    Friend WithEvents OptionImportElementByElement As System.Windows.Forms.RadioButton
+    Friend WithEvents Option62 As System.Windows.Forms.RadioButton
+    Friend WithEvents Option61 As System.Windows.Forms.RadioButton
+    Friend WithEvents Option60 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox1MatrixType As System.Windows.Forms.GroupBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents GroupBox2InputOptions As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents LabelIncrementTip As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelZoomOut As System.Windows.Forms.Label
+    Friend WithEvents PictureBoxZoomOut As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelZoomIn As System.Windows.Forms.Label
+    Friend WithEvents PictureBoxZoomIn As System.Windows.Forms.PictureBox
+End Class

@@ -1,0 +1,401 @@
+Imports System.Management
+Imports System.Runtime.InteropServices
+
+Partial Public Class VIPSplitContainer
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PanelFile As System.Windows.Forms.Panel
+    Friend WithEvents PannelAttributes As System.Windows.Forms.Panel
+    Friend WithEvents LabelPrintModuleProperties As System.Windows.Forms.Label
+    Friend WithEvents LabelPrintOutputData As System.Windows.Forms.Label
+    Friend WithEvents LabelExport As System.Windows.Forms.Label
+    Friend WithEvents LabelPadding As System.Windows.Forms.Label
+    Friend WithEvents PanelConstraints As System.Windows.Forms.Panel
+    Friend WithEvents LabelDistanceBounds As System.Windows.Forms.Label
+    Friend WithEvents PanelOptimization As System.Windows.Forms.Panel
+    Friend WithEvents LabelAnalyze As System.Windows.Forms.Label
+    Friend WithEvents PanelHelp As System.Windows.Forms.Panel
+    Friend WithEvents LabelAuthorize As System.Windows.Forms.Label
+    Friend WithEvents LabelLicenseInfo As System.Windows.Forms.Label
+    Friend WithEvents LabelCopyRight As System.Windows.Forms.Label
+    Friend WithEvents LabelPCIdentification As System.Windows.Forms.Label
+
+#Region " Distance between centers  " 
+    Private Sub LabelDistanceBounds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' ****************************************************************************
+        '
+        ' PURPOSE:  Displays (VIPDistance.dlg)
+        '
+        ' ARGUMENTS:
+        '     sender    Control clicked
+        '     e         Click event
+        CloseAllExceptMainForm()
+        ResetAllLabels()
+        LabelDistanceBounds.BackColor = ColorBSelectedLabel
+        LabelDistanceBounds.ForeColor = ColorFselectedLabel
+        If Not (Nblocks > 1) Then
+            MsgBox("Enter module properties for at least two modules before specifying the constraints.")
+            ResetAllLabels()
+        Else
+            Dim frm As New VIPDistance
+            LabelClicked = sender
+            OpenCLOSOForm(frm)
+            ProjectSaved = False
+        End If
+    End Sub
+
+    Private Sub PictureBox5_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+       PictureBox5.MouseMove
+        With VIPMainForm
+            .PictureBoxBanner.Image = My.Resources.BannerEnclosure
+        End With
+    End Sub
+
+    Private Sub PictureBox6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBox6.Click
+        LabelDistanceBounds_Click(LabelDistanceBounds, e)
+    End Sub
+
+    Private Sub PictureBox6_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+        PictureBox6.MouseMove
+        With VIPMainForm
+            .PictureBoxBanner.Image = My.Resources.BannerDistance
+        End With
+    End Sub
+
+    Private Sub PictureBox8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBox8.Click
+        LabelAnalyze_Click(LabelAnalyze, e)
+    End Sub
+
+    Private Sub PictureBox8_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+       PictureBox8.MouseMove
+        With VIPMainForm
+            .PictureBoxBanner.Image = My.Resources.BannerAnalyse
+        End With
+    End Sub
+
+    Private Sub PictureBox9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBox9.Click
+        LabelPrintModuleProperties_Click(LabelPrintModuleProperties, e)
+    End Sub
+
+    Private Sub PictureBox10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+         PictureBox10.Click
+        LabelCopyRight_Click(LabelCopyRight, e)
+    End Sub
+
+    Private Sub PictureBox7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBox7.Click
+        LabelOptimize_Click(LabelOptimize, e)
+    End Sub
+
+    Private Sub PictureBox7_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+      PictureBox7.MouseMove
+        With VIPMainForm
+            .PictureBoxBanner.Image = My.Resources.BannerOptimize
+        End With
+    End Sub
+
+    Private Sub TextWeight_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+TextWeight.TextChanged
+        If Not ValidateNumeric(TextWeight.Text) Then
+            TextWeight.Text = "1.0"
+        End If
+    End Sub
+
+
+    Private Sub PictureBox11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBox11.Click
+        LabelLicenseInfo_Click(LabelLicenseInfo, e)
+    End Sub
+
+    Private Sub PictureBox12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBox12.Click
+        LabelAuthorize_Click(LabelAuthorize, e)
+    End Sub
+
+    Private Sub PictureBox13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBox13.Click
+        LabelPCIdentification_Click(LabelPCIdentification, e)
+    End Sub
+
+    Private Sub PictureBox14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    PictureBox14.Click
+        LabelHeadingHome_Click(LabelHeadingHome, e)
+    End Sub
+
+
+    Private Sub PictureBox21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox21.Click
+        LabelExport_Click(LabelExport, e)
+    End Sub
+
+    Private Sub PictureBox16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox16.Click
+        LabelPrintOutputData_Click(LabelPrintOutputData, e)
+    End Sub
+
+    Private Sub PictureBox15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox15.Click
+        LabelPrintLayout_Click(LabelPrintLayout, e)
+    End Sub
+
+    Private Sub PictureBox20_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+    PictureBox20.MouseMove
+        With VIPMainForm
+            .PictureBoxBanner.Image = My.Resources.BannerSeed
+        End With
+    End Sub
+
+    Private Sub PictureBox19_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+        PictureBox19.MouseMove
+        With VIPMainForm
+            .PictureBoxBanner.BackgroundImageLayout = ImageLayout.Center
+            .PictureBoxBanner.Image = My.Resources.CostFunctions
+        End With
+    End Sub
+
+    Private Sub PictureBox17_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+    PictureBox17.MouseMove
+        With VIPMainForm
+            .PictureBoxBanner.BackgroundImageLayout = ImageLayout.Center
+            .PictureBoxBanner.Image = My.Resources.CostFunctions
+        End With
+    End Sub
+
+    Private Sub PictureBox18_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+PictureBox18.MouseMove
+        With VIPMainForm
+            .PictureBoxBanner.Image = My.Resources.RALBEVO_2006_Banner_Distance_Norms
+        End With
+    End Sub
+
+#End Region
+
+#Region " Constraints Headings  "
+
+    'Display the header labels and their associated panel box labels
+
+    Private Sub LabelHeadingHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        '****************************************************************************
+        '
+        'PURPOSE: To go back to the original screen
+        '
+        'ARGUMENTS:
+        '    sender    Control clicked
+        '    e         Click event
+        CloseAllExceptMainForm()
+        ResetAllLabels()
+        VIPMainForm.RadioButtonInputMode.Checked = True
+    End Sub
+
+    Public Sub HideAllPannels()
+        PanelConstraints.Hide()
+        PanelOptimization.Hide()
+        PanelHelp.Hide()
+        PanelFile.Hide()
+    End Sub
+
+    Public Sub LabelHeadingModuleAttributes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        '****************************************************************************
+        '
+        'PURPOSE: To show (Attributes input) window when clicked on Label1
+        '
+        'ARGUMENTS:
+        '    sender    Control clicked
+        '    e         Click event
+        If PannelAttributes.Visible Then
+            PannelAttributes.Visible = False
+        Else
+            HideAllPannels()
+            PannelAttributes.Visible = True
+        End If
+    End Sub
+
+
+    Private Sub LabelConstraints_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        '****************************************************************************
+        '
+        'PURPOSE: To show (Constraints control) window when clicked on Label5
+        '
+        'ARGUMENTS:
+        '    sender    Control clicked
+        '    e         Click event
+        If PanelConstraints.Visible Then
+            PanelConstraints.Visible = False
+        Else
+            HideAllPannels()
+            PanelConstraints.Visible = True
+        End If
+    End Sub
+
+    Private Sub LabelOptimization_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        '****************************************************************************
+        '
+        'PURPOSE: To show (Optimization control) window when clicked on LabelOptimization
+        '
+        'ARGUMENTS:
+        '    sender    Control clicked
+        '    e         Click event
+        If PanelOptimization.Visible Then
+            PanelOptimization.Visible = False
+        Else
+            HideAllPannels()
+            PanelOptimization.Visible = True
+        End If
+    End Sub
+
+    Private Sub LabelOutput_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        '****************************************************************************
+        '
+        'PURPOSE: To show (Output control) window when clicked on LabelOutput
+        '
+        'ARGUMENTS:
+        '    sender    Control clicked
+        '    e         Click event
+
+        HideAllPannels()
+        If PanelFile.Visible Then
+            PanelFile.Visible = False
+        Else
+            HideAllPannels()
+            PanelFile.Visible = True
+        End If
+    End Sub
+
+    Private Sub LabelLicense_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        '****************************************************************************
+        '
+        'PURPOSE: To show (license) window when clicked on license label
+        '
+        'ARGUMENTS:
+        '    sender    Control clicked
+        '    e         Click event
+        If PanelHelp.Visible Then
+            PanelHelp.Visible = False
+        Else
+            HideAllPannels()
+            PanelHelp.Visible = True
+        End If
+    End Sub
+
+    Private Sub LabelHeadingBenchmarks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        '****************************************************************************
+        '
+        'PURPOSE: To show (Benchmark) window when clicked on Label15Benchmark Click
+        '
+        'ARGUMENTS:
+        '    sender    Control clicked
+        '    e         Click event
+        If PanelBenchmark.Visible Then
+            PanelBenchmark.Visible = False
+        Else
+            HideAllPannels()
+            PanelBenchmark.Visible = True
+        End If
+    End Sub
+
+#End Region
+
+#Region " Output menu "
+
+    Private Sub LabelPreference_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+        LabelPreference.MouseMove
+        VIPMainForm.PictureBoxBanner.Image = VIPMainForm.PictureBoxStoreVIPPreference.Image
+    End Sub
+
+
+    Private Sub LabelExport_MouseMove(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        VIPMainForm.PictureBoxBanner.Image = VIPMainForm.PictureBoxStoreVIPBanner.Image
+    End Sub
+
+    Private Sub LabelPrintOutputData_MouseMove(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        LabelPrintLayout.MouseMove
+        VIPMainForm.PictureBoxBanner.Image = VIPMainForm.PictureBoxStoreVIPBanner.Image
+    End Sub
+
+    Private Sub LabelCopyRight_MouseMove(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        VIPMainForm.PictureBoxBanner.Image = VIPMainForm.PictureBoxStoreVIPBanner.Image
+    End Sub
+
+    Private Sub ToolStripButtonAnalyze_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        ToolStripButtonAnalyze.Click
+        LabelAnalyze_Click(LabelAnalyze, e)
+    End Sub
+
+#End Region
+
+#Region " Generate AR Set "
+
+    Private Sub LabelGenerateAR_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+        LabelGenerateAR.Click
+
+        CloseAllExceptMainForm()
+        ResetAllLabels()
+        LabelPreference.BackColor = ColorBSelectedLabel
+        LabelPreference.ForeColor = ColorFselectedLabel
+        Dim frm As New VIPDiscreteAspectRatio
+        LabelClicked = sender
+        OpenCLOSOForm(frm)
+        ProjectSaved = False
+    End Sub
+
+    Private Sub PictureBox22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBoxGenerateARSet.Click
+        LabelGenerateAR_Click(LabelGenerateAR, e)
+    End Sub
+
+
+#End Region
+
+#Region "Import. Export -and matrices banners"
+
+    Private Sub LabelImport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+        LabelImport.Click
+        CloseAllExceptMainForm()
+        ResetAllLabels()
+        LabelImport.BackColor = ColorBSelectedLabel
+        LabelImport.ForeColor = ColorFselectedLabel
+        Dim frm As New VIPImportModules
+        LabelClicked = sender
+        OpenCLOSOForm(frm)
+        ProjectSaved = False
+
+    End Sub
+    Private Sub PictureBoxImport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+        PictureBoxImport.Click
+        LabelImport_Click(LabelImport, e)
+    End Sub
+
+    Private Sub LabelPadding_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Nblocks < 2 Then
+            MsgBox("You need at least 2 modules to display the matrix")
+        Else
+            CloseAllExceptMainForm()
+            ResetAllLabels()
+            LabelPadding.BackColor = ColorBSelectedLabel
+            LabelPadding.ForeColor = ColorFselectedLabel
+            Dim frm As New VIPModulePadding
+            LabelClicked = sender
+            OpenCLOSOForm(frm)
+            ProjectSaved = False
+        End If
+    End Sub
+
+    Private Sub PictureBoxMatrices_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBoxMatrices.Click
+        LabelMatrices_Click(LabelMatrices, e)
+    End Sub
+
+    Private Sub LabelGenerateAR_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+        PictureBoxGenerateARSet.MouseMove, LabelGenerateAR.MouseMove
+        VIPMainForm.PictureBoxBanner.Image = VIPMainForm.PictureBoxGenerateARSet.Image
+
+    End Sub
+
+    Private Sub LabelMatrices_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+        PictureBoxMatrices.MouseMove, LabelMatrices.MouseMove
+        VIPMainForm.PictureBoxBanner.Image = VIPMainForm.PictureBoxBannerMatrices.Image
+    End Sub
+
+#End Region
+
+End Class
