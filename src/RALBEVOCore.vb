@@ -323,7 +323,7 @@ Module RALBEVOCore
     End Sub
     ''' <summary>
     ''' Returns the text before the first backslash of the current directory, e.g. "C:" for
-    ''' "C:\Work".
+    ''' "C:\Work", or "" when it holds none.
     ''' </summary>
     Public Function CurrentDrive() As String
 
@@ -331,6 +331,7 @@ Module RALBEVOCore
 
         CurrentDir = CurDir()
         DrivePos = InStr(1, CurrentDir, "\", vbTextCompare) - 1
+        If DrivePos < 0 Then DrivePos = 0
         CurrentDrive = Left(CurrentDir, DrivePos)
 
     End Function

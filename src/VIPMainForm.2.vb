@@ -428,8 +428,7 @@ Partial Public Class VIPMainForm
                     End If
                     FileInVIP = SaveFileDialog1.FileName
                 End If
-                ' msg is reused to hold the result of the save.
-                msg = SavePL0120517(FileInVIP)
+                SavePL0120517(FileInVIP)
 
             ElseIf response = vbCancel Then
                 ICancel = 1

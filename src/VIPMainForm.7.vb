@@ -11,7 +11,7 @@ Partial Public Class VIPMainForm
 #Region "Toolbar and Menu Update Routines"
 
     'This code is to reset all labels on menu toolbar
-    Private Sub mnuNew_Click(ByVal sender As System.Object, _
+    Friend Sub mnuNew_Click(ByVal sender As System.Object, _
         ByVal e As System.EventArgs)
 
         Dim msg As String, style As String, Response As String
@@ -423,7 +423,7 @@ FileSaveErrorExit:
 
     End Sub
 
-    Private Sub buttonPDPoints_Click(sender As Object, e As EventArgs)
+    Friend Sub buttonPDPoints_Click(sender As Object, e As EventArgs)
 
         Dim msg As String
 
@@ -500,7 +500,7 @@ FileSaveErrorExit:
 
     End Sub
 
-    Private Sub buttonBoundary_Click(sender As Object, e As EventArgs)
+    Friend Sub buttonBoundary_Click(sender As Object, e As EventArgs)
 
         If Nblocks <= 0 Then
             MsgBox("No modules found. Enter module properties before sketching the boundary.")
@@ -523,7 +523,7 @@ FileSaveErrorExit:
 
     End Sub
 
-    Private Sub buttonPlacement_Click(sender As Object, e As EventArgs)
+    Friend Sub buttonPlacement_Click(sender As Object, e As EventArgs)
         Dim msg As String
 
         If RadioButtonOutputMode.Checked = True Then
@@ -573,7 +573,7 @@ FileSaveErrorExit:
         ProjectSaved = False
 
     End Sub
-    Private Sub buttonDistances_Click(ByVal sender As System.Object, _
+    Friend Sub buttonDistances_Click(ByVal sender As System.Object, _
     ByVal e As System.EventArgs)
 
         ' The constraints in this form relate modules to each other, so at least two are required.

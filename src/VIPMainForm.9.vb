@@ -246,7 +246,7 @@ Partial Public Class VIPMainForm
         PictureBoxBanner.Image = PictureBoxStoreVIPBanner.Image
 
     End Sub
-    Private Sub LabelToolTipDatgridview2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelToolTipDatgridview2.Click
+    Friend Sub LabelToolTipDatgridview2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelToolTipDatgridview2.Click
         ' The label is hidden in output mode, so clicks are ignored there.
         If Not (LabelToolTipDatgridview2.Visible) Then Exit Sub
         ' The matrix screen needs at least two modules.
@@ -449,7 +449,7 @@ Partial Public Class VIPMainForm
         VIPAbout.Show()
 
     End Sub
-    Private Sub PrintToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Friend Sub PrintToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         VIPSplitContainer.ResetAllLabels()
         VIPSplitContainer.LabelPrintModuleProperties.BackColor = Color.BlueViolet
         VIPSplitContainer.LabelPrintModuleProperties.ForeColor = Color.Yellow
@@ -475,7 +475,7 @@ Partial Public Class VIPMainForm
     Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         VIPImportModules.ShowDialog()
     End Sub
-    Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Friend Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         ' An empty FileInVIP means no project file, so there is no output file to open.
         If FileInVIP = "" Then

@@ -4,7 +4,7 @@ Imports Microsoft.Win32
 Partial Public Class VIPSplitContainer
     Inherits System.Windows.Forms.Form
 
-    Sub LabelAnalyze_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Sub LabelAnalyze_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelAnalyze.Click
         Dim VIPOptimalOutputForm As Form
 
         Call CloseAllExceptMainForm()
@@ -32,7 +32,7 @@ Partial Public Class VIPSplitContainer
         Call OpenCLOSOForm(VIPOptimalOutputForm)
     End Sub
 
-    Private Sub LabelCopyRight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelCopyRight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelCopyRight.Click
         Dim AboutForm As Form
         Call CloseAllExceptMainForm()
         Call ResetAllLabels()
@@ -43,7 +43,7 @@ Partial Public Class VIPSplitContainer
         Call OpenCLOSOForm(AboutForm)
     End Sub
 
-    Private Sub LabelLicenseInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelLicenseInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelLicenseInfo.Click
         Dim LicenseForm As Form
 
         Call CloseAllExceptMainForm()
@@ -75,7 +75,7 @@ Partial Public Class VIPSplitContainer
         End Select
     End Sub
 
-    Private Sub LabelPCIdentification_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelPCIdentification_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelPCIdentification.Click
         Dim CPUID As String
         Dim HDSerial As String
         Dim MACAddress As String
@@ -113,7 +113,7 @@ Partial Public Class VIPSplitContainer
         MsgBox("Your PC Identification file has been created by the name " & CPUID & ".TXT in Folder " & VIPMainForm.FolderBrowserDialog1.SelectedPath)
     End Sub
 
-    Private Sub LabelAuthorize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelAuthorize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelAuthorize.Click
         Dim AuthorizeForm As Form
 
         Call CloseAllExceptMainForm()
@@ -214,7 +214,7 @@ Partial Public Class VIPSplitContainer
         Next
     End Sub
 
-    Private Sub CopyToolStripButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CopyToolStripButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonSaveAs.Click
         Call SaveAsIconClicked()
         Call ResetAllLabels()
         Call CloseAllExceptMainForm()
@@ -222,30 +222,30 @@ Partial Public Class VIPSplitContainer
         LabelHeadingHome.ForeColor = ColorFselectedLabel
     End Sub
 
-    Private Sub ToolStripButtonNew_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStripButtonNew_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonNew.Click
         Call NewIconClicked()
         Call ResetAllLabels()
         LabelHeadingHome.BackColor = ColorBSelectedLabel
         LabelHeadingHome.ForeColor = ColorFselectedLabel
     End Sub
 
-    Private Sub ToolStripButtonOpen_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStripButtonOpen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonOpen.Click
         Call OpenIconClicked()
         Call ResetAllLabels()
         Call CloseAllExceptMainForm()
     End Sub
 
-    Private Sub ToolStripButtonSave_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStripButtonSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonSave.Click
         Call SaveIconClicked()
         Call ResetAllLabels()
     End Sub
 
-    Private Sub ToolStripButtonImportModuleData_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStripButtonImportModuleData_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonImportModuleData.Click
         Call ImportModuleDataIconClicked()
         Call ResetAllLabels()
     End Sub
 
-    Private Sub ComboBoxBenchmark_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxBenchmark_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxBenchmark.SelectedIndexChanged
         Dim FileInVIPCurrent As String
         Dim BenchmarkSelected As Integer
 
@@ -331,7 +331,7 @@ Partial Public Class VIPSplitContainer
         LabelHeadingHome.Select()
     End Sub
 
-    Private Sub ComboBoxSeed_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxSeed_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxSeed.SelectedIndexChanged
         ' An index of -1 means nothing is selected; falling back to 0 keeps RalbeVoOrder
         ' non-negative here.
         If ComboBoxSeed.SelectedIndex < 0 Then
@@ -340,7 +340,7 @@ Partial Public Class VIPSplitContainer
         ' RalbeVoOrder is the item index itself, so item i must stand for seed order i.
         RalbeVoOrder = ComboBoxSeed.SelectedIndex
     End Sub
-    Private Sub ComboBoxSeed_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxSeed_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxSeed.TextChanged
         ' A lone "-" is the start of typing "-1", so it is left alone rather than reset to 0.
         If ComboBoxSeed.Text = "-" Then Exit Sub
         ' -1 is stored directly in RalbeVoOrder without changing the selected item.
@@ -357,7 +357,7 @@ Partial Public Class VIPSplitContainer
             ComboBoxSeed.SelectedIndex = 0
         End If
     End Sub
-    Private Sub ComboBoxSeed_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ComboBoxSeed_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ComboBoxSeed.MouseMove
         ' Grows the item list when Nblocks has grown, so every seed up to 2 * Nblocks has an item
         ' to select.
         If ComboBoxSeed.Items.Count < 2 * Nblocks + 1 Then
@@ -400,7 +400,7 @@ Partial Public Class VIPSplitContainer
         VIPMainForm.PictureBoxBanner.Image = My.Resources.BannerAnalyse
     End Sub
 
-    Private Sub ToolStripButtonRun_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonRun_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButtonRun.Click
         ' The Run button reuses the Optimize label's click handler, passing that label as sender.
         Call LabelOptimize_Click(LabelOptimize, e)
     End Sub
@@ -419,7 +419,7 @@ Partial Public Class VIPSplitContainer
                 TextWeight.Text = "1.0"
         End Select
     End Sub
-    Private Sub LabelSeed_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub LabelSeed_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LabelSeed.MouseMove
         VIPMainForm.PictureBoxBanner.Image = My.Resources.BannerSeed
     End Sub
 

@@ -21,7 +21,7 @@ Partial Public Class VIPSplitContainer
     Friend WithEvents LabelPCIdentification As System.Windows.Forms.Label
 
 #Region " Distance between centers  " 
-    Private Sub LabelDistanceBounds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelDistanceBounds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelDistanceBounds.Click
         ' ****************************************************************************
         '
         ' PURPOSE:  Displays (VIPDistance.dlg)
@@ -174,7 +174,7 @@ PictureBox18.MouseMove
 
     'Display the header labels and their associated panel box labels
 
-    Private Sub LabelHeadingHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelHeadingHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingHome.Click
         '****************************************************************************
         '
         'PURPOSE: To go back to the original screen
@@ -194,7 +194,7 @@ PictureBox18.MouseMove
         PanelFile.Hide()
     End Sub
 
-    Public Sub LabelHeadingModuleAttributes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub LabelHeadingModuleAttributes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingModuleAttributes.Click
         '****************************************************************************
         '
         'PURPOSE: To show (Attributes input) window when clicked on Label1
@@ -211,7 +211,7 @@ PictureBox18.MouseMove
     End Sub
 
 
-    Private Sub LabelConstraints_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelConstraints_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingConstraints.Click
         '****************************************************************************
         '
         'PURPOSE: To show (Constraints control) window when clicked on Label5
@@ -227,7 +227,7 @@ PictureBox18.MouseMove
         End If
     End Sub
 
-    Private Sub LabelOptimization_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelOptimization_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingOptimization.Click
         '****************************************************************************
         '
         'PURPOSE: To show (Optimization control) window when clicked on LabelOptimization
@@ -243,7 +243,7 @@ PictureBox18.MouseMove
         End If
     End Sub
 
-    Private Sub LabelOutput_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelOutput_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingOutput.Click
         '****************************************************************************
         '
         'PURPOSE: To show (Output control) window when clicked on LabelOutput
@@ -261,7 +261,7 @@ PictureBox18.MouseMove
         End If
     End Sub
 
-    Private Sub LabelLicense_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelLicense_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingLicense.Click
         '****************************************************************************
         '
         'PURPOSE: To show (license) window when clicked on license label
@@ -277,7 +277,7 @@ PictureBox18.MouseMove
         End If
     End Sub
 
-    Private Sub LabelHeadingBenchmarks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelHeadingBenchmarks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingBenchmarks.Click
         '****************************************************************************
         '
         'PURPOSE: To show (Benchmark) window when clicked on Label15Benchmark Click
@@ -303,7 +303,7 @@ PictureBox18.MouseMove
     End Sub
 
 
-    Private Sub LabelExport_MouseMove(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelExport_MouseMove(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelExport.MouseMove
         VIPMainForm.PictureBoxBanner.Image = VIPMainForm.PictureBoxStoreVIPBanner.Image
     End Sub
 
@@ -312,7 +312,7 @@ PictureBox18.MouseMove
         VIPMainForm.PictureBoxBanner.Image = VIPMainForm.PictureBoxStoreVIPBanner.Image
     End Sub
 
-    Private Sub LabelCopyRight_MouseMove(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelCopyRight_MouseMove(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelCopyRight.MouseMove
         VIPMainForm.PictureBoxBanner.Image = VIPMainForm.PictureBoxStoreVIPBanner.Image
     End Sub
 
@@ -365,7 +365,7 @@ PictureBox18.MouseMove
         LabelImport_Click(LabelImport, e)
     End Sub
 
-    Private Sub LabelPadding_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelPadding_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelPadding.Click
         If Nblocks < 2 Then
             MsgBox("You need at least 2 modules to display the matrix")
         Else

@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class VIPSplitContainer
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -1330,4 +1346,32 @@ Partial Class VIPSplitContainer
 
     End Sub
 
+    Friend WithEvents ComboBoxBenchmark As System.Windows.Forms.ComboBox
+    Friend WithEvents File1 As System.Windows.Forms.Label
+    Friend WithEvents LabelAnchor As System.Windows.Forms.Label
+    Friend WithEvents LabelBoundaryConstraints As System.Windows.Forms.Label
+    Friend WithEvents LabelDistanceNorm As System.Windows.Forms.Label
+    Friend WithEvents LabelEnclosureAspectRatios As System.Windows.Forms.Label
+    Friend WithEvents LabelHeadingBenchmarks As System.Windows.Forms.Label
+    Friend WithEvents LabelHeadingConstraints As System.Windows.Forms.Label
+    Friend WithEvents LabelHeadingLicense As System.Windows.Forms.Label
+    Friend WithEvents LabelHeadingModuleAttributes As System.Windows.Forms.Label
+    Friend WithEvents LabelHeadingOptimization As System.Windows.Forms.Label
+    Friend WithEvents LabelHeadingOutput As System.Windows.Forms.Label
+    Friend WithEvents LabelPDPoints As System.Windows.Forms.Label
+    Friend WithEvents LabelSeed As System.Windows.Forms.Label
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents ToolStripButtonImportModuleData As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonNew As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonOpen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonRun As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonSaveAs As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripTop As System.Windows.Forms.ToolStrip
+    Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
 End Class

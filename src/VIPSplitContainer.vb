@@ -9,7 +9,7 @@ Partial Public Class VIPSplitContainer
     Friend WithEvents LabelHeadingHome As System.Windows.Forms.Label
 
 
-    Public Sub LabelOptimize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub LabelOptimize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelOptimize.Click
 
         Dim j, ipos As Integer
         Dim k As Short
@@ -480,4 +480,106 @@ Partial Public Class VIPSplitContainer
 
     End Sub 'LabelOptimize_Click
     
+    Friend check As Boolean
+    Private reader As StreamReader
+
+    ''' <summary>
+    ''' The start: VIPDir is the program's folder, VIPAppDir is created, the combos get their items
+    ''' before VIPMainForm loads (its Load selects them), VIPMainForm is docked, and the licence is
+    ''' checked after DefaultGlobalValues has named the licence file.
+    ''' </summary>
+    Private Sub VIPSplitContainer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        VIPDir = Application.StartupPath
+        If Not Directory.Exists(VIPAppDir) Then Directory.CreateDirectory(VIPAppDir)
+        DistanceNorm.Items.AddRange(New Object() {"Rectilinear", "Euclidean", "Squared Euclidean"})
+        ComboBoxCostType.Items.AddRange(New Object() {"Cost", "Cost with Area Weight"})
+        ComboBoxBenchmark.Items.AddRange(New Object() {"Select a benchmark problem", "L003", "L004B", "L008", "L008FX", "L011-KEA91-11", "L012PD", "L020", "L028", "L050", "L075", "L100", "L125A", "L125B"})
+        ComboBoxBenchmark.SelectedIndex = 0
+        DistanceNorm.SelectedIndex = 0
+        ComboBoxCostType.SelectedIndex = 0
+        OpenCLOSOForm(VIPMainForm)
+        RALBEVOAuthorizationCheck()
+    End Sub
+
+    Sub OpenCLOSOForm(ByVal frm As Form)
+        frm.TopLevel = False
+        frm.Dock = DockStyle.Fill
+        frm.Parent = SplitContainer1.Panel2
+        frm.WindowState = FormWindowState.Maximized
+        frm.Show()
+    End Sub
+
+    Sub NewIconClicked()
+        VIPMainForm.mnuNew_Click(ToolStripButtonNew, EventArgs.Empty)
+    End Sub
+
+    Sub OpenIconClicked()
+        VIPMainForm.SavePreviousProject()
+        If ICancel = 1 Then Exit Sub
+        OpenFileDialog1.Filter = "VIP-RALBEVO input(*.VIP) |*.VIP"
+        OpenFileDialog1.FileName = ""
+        If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        FileInVIP = OpenFileDialog1.FileName
+        VIPMainForm.OpenVIPFile120517()
+    End Sub
+
+    Sub SaveIconClicked()
+        VIPMainForm.menuSave()
+    End Sub
+
+    Sub SaveAsIconClicked()
+        VIPMainForm.SaveAsClicked = True
+        VIPMainForm.menuSave()
+        VIPMainForm.SaveAsClicked = False
+    End Sub
+
+    Sub ImportModuleDataIconClicked()
+        LabelImport_Click(LabelImport, EventArgs.Empty)
+    End Sub
+
+    Public Sub LabelAnchor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelAnchor.Click
+        CloseAllExceptMainForm()
+        LabelClicked = LabelAnchor
+        VIPMainForm.buttonPlacement_Click(sender, e)
+    End Sub
+
+    Private Sub LabelPDPoints_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelPDPoints.Click
+        LabelClicked = LabelPDPoints
+        VIPMainForm.buttonPDPoints_Click(sender, e)
+    End Sub
+
+    Private Sub LabelBoundaryConstraints_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelBoundaryConstraints.Click
+        LabelClicked = LabelBoundaryConstraints
+        VIPMainForm.buttonBoundary_Click(sender, e)
+    End Sub
+
+    Private Sub LabelEnclosureAspectRatios_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelEnclosureAspectRatios.Click
+        CloseAllExceptMainForm()
+        LabelClicked = LabelEnclosureAspectRatios
+        VIPMainForm.buttonDistances_Click(sender, e)
+    End Sub
+
+    Private Sub LabelExport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelExport.Click
+        CloseAllExceptMainForm()
+        ResetAllLabels()
+        LabelExport.BackColor = ColorBSelectedLabel
+        LabelExport.ForeColor = ColorFselectedLabel
+        LabelClicked = LabelExport
+        OpenCLOSOForm(New VIPExport)
+    End Sub
+
+    Private Sub LabelPrintOutputData_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelPrintOutputData.Click
+        ResetAllLabels()
+        VIPMainForm.MenuItem10_Click(sender, e)
+    End Sub
+
+    Private Sub LabelPrintModuleProperties_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelPrintModuleProperties.Click
+        VIPMainForm.PrintToolStripButton_Click(sender, e)
+    End Sub
+
+    Private Sub LabelMatrices_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelMatrices.Click
+        LabelClicked = LabelMatrices
+        VIPMainForm.LabelToolTipDatgridview2_Click(sender, e)
+    End Sub
+
 End Class 'VIPSplitContainer

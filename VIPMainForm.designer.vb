@@ -1,0 +1,4 @@
+Partial Class VIPMainForm
+    Private Sub InitializeComponent()
+    End Sub
+End Class

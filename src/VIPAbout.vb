@@ -1,0 +1,3 @@
+Public Class VIPAbout
+
+End Class

@@ -1,0 +1,3 @@
+Public Class VIPDistance
+
+End Class

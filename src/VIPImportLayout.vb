@@ -1,0 +1,3 @@
+Public Class VIPImportLayout
+
+End Class

@@ -1,0 +1,3 @@
+Public Class VIPImportModules
+
+End Class

@@ -1,0 +1,3 @@
+Public Class VIPModulePadding
+
+End Class
