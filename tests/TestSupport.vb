@@ -2,7 +2,7 @@
 ' the message boxes and dialogs (managed forms under Mono) that a handler opens.
 Imports VIP18.My
 
-Public Module TestSupport
+Friend Module TestSupport
 
     Public ReadOnly Property Forms As MyProject.MyForms
         Get
@@ -18,6 +18,28 @@ Public Module TestSupport
         Return main
     End Function
 
+    ' A new, empty project, as the tool strip's New makes it (any save question answered No).
+    Public Sub NewProject()
+        StartMain()
+        Answering(Sub() Forms.VIPSplitContainer.NewIconClicked(), Sub(f) Click(f, "No"))
+        ProjectSaved = True
+    End Sub
+
+    ' Adds a module through the "+" button: hard (length x width) when area is 0, else soft.
+    Public Sub AddModule(length As Single, width As Single, Optional area As Single = 0)
+        BUSDefaults(6) = If(area = 0, 1, 2)
+        BUSDefaults(1) = length : BUSDefaults(2) = width
+        If area > 0 Then BUSDefaults(3) = area : BUSDefaults(4) = 0.5 : BUSDefaults(5) = 2
+        Forms.VIPMainForm.ButtonCreate.PerformClick()
+    End Sub
+
+    ' A user's click on a grid cell: it becomes current and CellMouseClick is raised.
+    Public Sub ClickCell(grid As DataGridView, col As Integer, row As Integer)
+        grid.CurrentCell = grid(col, row)
+        Dim m = GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        m.Invoke(grid, {New DataGridViewCellMouseEventArgs(col, row, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))})
+    End Sub
+
     ' Runs action; each message box or common dialog that opens meanwhile is passed to answer
     ' (default: close it), and its text is kept in the returned list.
     Public Function Answering(action As Action, Optional answer As Action(Of Form) = Nothing) As List(Of String)
@@ -29,7 +51,7 @@ Public Module TestSupport
                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                     If known.Contains(f) OrElse Not f.Modal Then Continue For
                     known.Add(f)
-                    seen.Add(String.Join(" ", f.Controls.Cast(Control)().Select(Function(c) c.Text)) & " " & f.Text)
+                    seen.Add(TextOf(f))
                     If answer Is Nothing Then f.Close() Else answer(f)
                 Next
             End Sub
@@ -40,6 +62,14 @@ Public Module TestSupport
             timer.Stop()
         End Try
         Return seen
+    End Function
+
+    ' The text a dialog shows: a message box's message (Mono keeps it in a field), else its
+    ' controls' texts.
+    Function TextOf(f As Form) As String
+        Dim fld = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If fld IsNot Nothing Then Return CStr(fld.GetValue(f))
+        Return f.Text & " " & String.Join(" ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text))
     End Function
 
     ' Clicks the button of a message box whose text is given ("&Yes", "OK", ...).

@@ -1,4 +1,0 @@
-Partial Class VIPMainForm
-    Private Sub InitializeComponent()
-    End Sub
-End Class

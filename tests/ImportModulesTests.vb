@@ -1,0 +1,102 @@
+' Job 19: module data and matrices exported by VIPExport come back through VIPImportModules.
+Imports System.Reflection
+
+Public Class ImportModulesTests
+    Const Folder As String = "/tmp/vipimporttest"
+
+    <Fact>
+    Public Sub ExportedModulesAndMatricesComeBackInANewProject()
+        Dim main = StartMain()
+        Dim SavedDefaults As Single() = BUSDefaults.Clone
+        Answering(Sub() main.NewIconClicked(), Sub(f) Click(f, "No"))
+        ' Two hard and two soft modules, made with the program's "+" button.
+        For Each M In New Single()() {New Single() {1, 10, 5}, New Single() {1, 8, 4}, New Single() {2, 50, 0.5, 2}, New Single() {2, 30, 0.8, 1.25}}
+            BUSDefaults(6) = M(0)
+            If M(0) = 1 Then BUSDefaults(1) = M(1) : BUSDefaults(2) = M(2) Else BUSDefaults(3) = M(1) : BUSDefaults(4) = M(2) : BUSDefaults(5) = M(3)
+            Forms.VIPMainForm.ButtonCreate.PerformClick()
+        Next
+        BUSDefaults = SavedDefaults
+        MatrixFlow(1, 2) = 5 : MatrixFlow(2, 1) = 5 : MatrixFlow(1, 3) = 4 : MatrixUnit(1, 3) = 3 : MatrixUnit(4, 2) = 2.5
+        Dim Modules As Single(,) = BlocksDat.Clone, Flows As Single(,) = MatrixFlow.Clone, Units As Single(,) = MatrixUnit.Clone
+
+        Directory.CreateDirectory(Folder)
+        FileInVIP = Folder & "/proj.VIP"
+        Raise(main.LabelExport, "OnClick")
+        Dim Export = Application.OpenForms.OfType(Of VIPExport)().Single()
+        Raise(Export.ButtonExportMatrix, "OnMouseEnter")
+        Answering(Sub()
+                      Export.ButtonExportModule.PerformClick()
+                      Export.ButtonFlowMatrix.PerformClick()
+                      Export.ButtonUnitCostMatrix.PerformClick()
+                  End Sub)
+
+        Answering(Sub() main.NewIconClicked(), Sub(f) Click(f, "No"))
+        Assert.Equal(0, Nblocks)
+        main.ImportModuleDataIconClicked()
+        Dim Import = Application.OpenForms.OfType(Of VIPImportModules)().Single()
+        Answering(Sub() Import.ButtonImportModules.PerformClick(), Choosing(Folder & "/proj_Dims.CSV"))
+        Answering(Sub() Import.ButtonImportFlowMatrix.PerformClick(), Choosing(Folder & "/proj-FlowMatrix.CSV"))
+        Answering(Sub() Import.ButtonImportUnitCostMatrix.PerformClick(), Choosing(Folder & "/proj-UnitCostMatrix.CSV"))
+
+        Assert.Equal(4, Nblocks)
+        For I = 1 To 4
+            For J = 0 To 17
+                Assert.Equal(Modules(I, J), BlocksDat(I, J))
+            Next
+            For J = 1 To 4
+                Assert.Equal(Flows(I, J), MatrixFlow(I, J))
+                Assert.Equal(Units(I, J), MatrixUnit(I, J))
+            Next
+        Next
+        Assert.Equal(12.0!, MatrixCost(1, 3))
+        Assert.Equal("Soft", Forms.VIPMainForm.DataGridView1(0, 2).Value)
+        Assert.Equal(5.0!, Forms.VIPMainForm.DataGridView2(2, 1).Value)
+        Assert.True(ModuleHasBeenModified And Not ProjectSaved)
+        main.CloseAllExceptMainForm()
+    End Sub
+
+    <Fact>
+    Public Sub AFileNotInTheFormatGetsAMessageAndChangesNothing()
+        Dim main = StartMain()
+        Directory.CreateDirectory(Folder)
+        File.WriteAllText(Folder & "/bad.CSV", "Module,Length,Width" & vbCrLf & "A,10,5" & vbCrLf)
+        If Nblocks = 0 Then Forms.VIPMainForm.ButtonCreate.PerformClick()
+        Dim Count = Nblocks, Modules As Single(,) = BlocksDat.Clone, Flows As Single(,) = MatrixFlow.Clone
+        main.ImportModuleDataIconClicked()
+        Dim Import = Application.OpenForms.OfType(Of VIPImportModules)().Single()
+        Dim Seen = Answering(Sub() Import.ButtonImportModules.PerformClick(), Choosing(Folder & "/bad.CSV"))
+        Seen.AddRange(Answering(Sub() Import.ButtonImportFlowMatrix.PerformClick(), Choosing(Folder & "/bad.CSV")))
+        Assert.Contains("is not a module dimension file", Seen(1))
+        Assert.Contains("is not a ""Flow"" matrix", Seen(3))
+        Assert.Equal(Count, Nblocks)
+        Assert.Equal(Modules, BlocksDat)
+        Assert.Equal(Flows, MatrixFlow)
+        main.CloseAllExceptMainForm()
+    End Sub
+
+    ' Answers the file dialog with FileName (typed into its file-name box, then Open) and closes
+    ' any message box.
+    Private Function Choosing(FileName As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim All = Descendants(f)
+                   Dim Box = All.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                   If Box Is Nothing Then f.Close() : Return
+                   Box.Text = FileName
+                   All.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+               End Sub
+    End Function
+
+    Private Function Descendants(c As Control) As List(Of Control)
+        Dim L As New List(Of Control)
+        For Each x As Control In c.Controls
+            L.Add(x)
+            L.AddRange(Descendants(x))
+        Next
+        Return L
+    End Function
+
+    ' Raises a control's event the way a user does (Labels have no PerformClick).
+    Private Sub Raise(c As Control, OnEvent As String)
+        GetType(Control).GetMethod(OnEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+End Class
