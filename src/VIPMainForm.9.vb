@@ -405,14 +405,14 @@ Partial Public Class VIPMainForm
                     e.Graphics.DrawString("Variable", f, brash, a + 190, b + 20 + 40 * (II - perPage * prCount))
                 End If
 
-                e.Graphics.DrawString(Math.Round(BlocksDat(II, 6), 3), f, brash, a + 270, b + 20 + 40 * (II - perPage * prCount))
-                e.Graphics.DrawString(Math.Round(BlocksDat(II, 7), 3), f, brash, a + 330, b + 20 + 40 * (II - perPage * prCount))
-                e.Graphics.DrawString(Math.Round(BlocksDat(II, 8), 3), f, brash, a + 385, b + 20 + 40 * (II - perPage * prCount))
-                e.Graphics.DrawString(Math.Round(BlocksDat(II, 9), 3), f, brash, a + 440, b + 20 + 40 * (II - perPage * prCount))
-                e.Graphics.DrawString(Math.Round(BlocksDat(II, 10), 3), f, brash, a + 495, b + 20 + 40 * (II - perPage * prCount))
-                e.Graphics.DrawString(Math.Round(BlocksDat(II, 11), 3), f, brash, a + 555, b + 20 + 40 * (II - perPage * prCount))
-                e.Graphics.DrawString(Math.Round(BlocksDat(II, 12), 3), f, brash, a + 630, b + 20 + 40 * (II - perPage * prCount))
-                e.Graphics.DrawString(Math.Round(BlocksDat(II, 13), 3), f, brash, a + 695, b + 20 + 40 * (II - perPage * prCount))
+                e.Graphics.DrawString(Math.Round(BlocksDat(II, 9), 3), f, brash, a + 270, b + 20 + 40 * (II - perPage * prCount))
+                e.Graphics.DrawString(Math.Round(BlocksDat(II, 3), 3), f, brash, a + 330, b + 20 + 40 * (II - perPage * prCount))
+                e.Graphics.DrawString(Math.Round(BlocksDat(II, 4), 3), f, brash, a + 385, b + 20 + 40 * (II - perPage * prCount))
+                e.Graphics.DrawString(Math.Round(BlocksDat(II, 1), 3), f, brash, a + 440, b + 20 + 40 * (II - perPage * prCount))
+                e.Graphics.DrawString(Math.Round(BlocksDat(II, 2), 3), f, brash, a + 495, b + 20 + 40 * (II - perPage * prCount))
+                e.Graphics.DrawString(Math.Round(BlocksDat(II, 10), 3), f, brash, a + 555, b + 20 + 40 * (II - perPage * prCount))
+                e.Graphics.DrawString(Math.Round(BlocksDat(II, 11), 3), f, brash, a + 630, b + 20 + 40 * (II - perPage * prCount))
+                e.Graphics.DrawString(Math.Round(BlocksDat(II, 12), 3), f, brash, a + 695, b + 20 + 40 * (II - perPage * prCount))
                 ' Stops after the last module, so the final page may hold fewer than 22 rows.
                 If Not (II < Nblocks) Then Exit For
             Next II

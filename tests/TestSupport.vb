@@ -14,6 +14,8 @@ Friend Module TestSupport
     Public Function StartMain() As VIPSplitContainer
         Dim main = Forms.VIPSplitContainer
         If Not main.Visible Then main.Show()
+        ' The tests' folder stands for the program's folder, where the build puts the benchmarks.
+        VIPDir = Path.GetDirectoryName(GetType(VIPSplitContainer).Assembly.Location)
         Application.DoEvents()
         Return main
     End Function
