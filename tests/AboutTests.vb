@@ -1,10 +1,6 @@
 ' Job 27: Copyright and the logo open VIPAbout in the right panel; HOME closes it.
 Public Class AboutTests
 
-    Private Shared Sub ClickOn(c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-        Application.DoEvents()
-    End Sub
 
     <Fact> Public Sub CopyrightAndLogoShowBuildAndLicenceHolder()
         Dim main = StartMain()

@@ -5,9 +5,6 @@ Imports System.Reflection
 Public Class DistanceTests
 
     ' Raises the label's Click as a user click does, through whatever joins the handler.
-    Private Shared Sub ClickOn(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
 
     <Fact>
     Public Sub BoundsEnteredInFormAreSavedAndReopened()

@@ -8,10 +8,6 @@ Public Class OutputTests
 
     Const Folder = "/tmp/vipoutput"
 
-    Shared Sub ClickOn(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     ' The evaluation version's 3-module problem (8x8, 4x12, 12x4) with flows, saved as P3.VIP.
     Shared Function Project() As VIPSplitContainer
         NewProject()

@@ -60,17 +60,75 @@ Public Class ShellTests
         Assert.Equal(12.0!, BlocksDat(2, 4))
     End Sub
 
-    ' Answers a file dialog (a managed form under Mono) with a path.
-    Private Sub TypeFileName(f As Form, file As String)
-        Dim all = New List(Of Control)
-        Dim walk As Action(Of Control) = Sub(c)
-                                             all.Add(c)
-                                             For Each k As Control In c.Controls : walk(k) : Next
-                                         End Sub
-        walk(f)
-        If Not all.OfType(Of ComboBox).Any() Then Click(f, "Yes") : Return
-        all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
-        all.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Save" OrElse b.Text.Replace("&", "") = "Open").PerformClick()
+    <Fact> Public Sub OptimizationSettings_AreCheckedAndSavedWithTheProject()
+        NewProject()
+        AddModule(8, 8)
+        AddModule(4, 12)
+        Main.DistanceNorm.SelectedIndex = 2
+        Main.ComboBoxCostType.SelectedIndex = 1
+        Assert.True(Main.TextWeight.Enabled)
+        Main.TextWeight.Text = "heavy"
+        Assert.Equal("1.0", Main.TextWeight.Text)
+        Main.TextWeight.Text = "0.5"
+        FileInVIP = Path.Combine(Path.GetTempPath(), "vipsettings.VIP")
+        Answering(Sub() Main.SaveIconClicked())
+        Assert.Equal(3, RalbeVoFunction)
+        NewProject()
+        Main.DistanceNorm.SelectedIndex = 0
+        Main.ComboBoxCostType.SelectedIndex = 0
+        FileInVIP = Path.Combine(Path.GetTempPath(), "vipsettings.VIP")
+        MF.OpenVIPFile120517()
+        Assert.Equal(2, Main.DistanceNorm.SelectedIndex)
+        Assert.Equal(1, Main.ComboBoxCostType.SelectedIndex)
+        Assert.Equal(0.5, Val(Main.TextWeight.Text))
+    End Sub
+
+    <Fact> Public Sub License_WithoutLicenceSaysSoAndWithOneShowsIt()
+        Assert.Contains("License file not found.", Answering(Sub() ClickOn(Main.LabelLicenseInfo)))
+        Assert.Null(Embedded(Of VIPLicense)())
+        AuthorizationFlag = True
+        Try
+            ClickOn(Main.LabelLicenseInfo)
+            Assert.NotNull(Embedded(Of VIPLicense)())
+        Finally
+            AuthorizationFlag = False
+            ClickOn(Main.LabelHeadingHome)
+        End Try
+    End Sub
+
+    <Fact> Public Sub Authorize_RefusesWrongNameAndCorruptFile()
+        ClickOn(Main.LabelAuthorize)
+        Dim form = Embedded(Of VIPAuthorize)()
+        Dim dir = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "viplic")).FullName
+        File.WriteAllText(Path.Combine(dir, "OTHER.LIC"), "licence")
+        File.WriteAllText(Path.Combine(dir, "RALBEVO18.LIC"), "licence")
+        Try
+            Dim said = Answering(Sub() form.ButtonAuthorize.PerformClick(), Sub(f) TypeFileName(f, Path.Combine(dir, "OTHER.LIC")))
+            Assert.Contains("This is not a valid authorization file", said)
+            said = Answering(Sub() form.ButtonAuthorize.PerformClick(), Sub(f) TypeFileName(f, Path.Combine(dir, "RALBEVO18.LIC")))
+            Assert.Contains("Authorization file Is corrupted.", said)
+            Assert.False(AuthorizationFlag)
+        Finally
+            File.Delete(FullLicenseFileName)
+            RALBEVOAuthorizationCheck()
+            ClickOn(Main.LabelHeadingHome)
+        End Try
+    End Sub
+
+    <Fact> Public Sub Headings_ShowTheirPanelsAndHomeClosesScreens()
+        Main.HideAllPannels()
+        ClickOn(Main.LabelHeadingConstraints)
+        Assert.True(Main.PanelConstraints.Visible)
+        ClickOn(Main.LabelHeadingOptimization)
+        Assert.True(Main.PanelOptimization.Visible)
+        Assert.False(Main.PanelConstraints.Visible)
+        ClickOn(Main.LabelHeadingOptimization)
+        Assert.False(Main.PanelOptimization.Visible)
+        ClickOn(Main.LabelCopyRight)
+        Assert.NotNull(Embedded(Of VIPAbout)())
+        ClickOn(Main.LabelHeadingHome)
+        Assert.Null(Embedded(Of VIPAbout)())
+        Assert.True(MF.RadioButtonInputMode.Checked)
     End Sub
 
 End Class

@@ -82,4 +82,22 @@ Friend Module TestSupport
         f.Close()
     End Sub
 
+    ' Answers a file dialog (a managed form under Mono) with a path.
+    Public Sub TypeFileName(f As Form, file As String)
+        Dim all = New List(Of Control)
+        Dim walk As Action(Of Control) = Sub(c)
+                                             all.Add(c)
+                                             For Each k As Control In c.Controls : walk(k) : Next
+                                         End Sub
+        walk(f)
+        If Not all.OfType(Of ComboBox).Any() Then Click(f, "Yes") : Return
+        all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+        all.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Save" OrElse b.Text.Replace("&", "") = "Open").PerformClick()
+    End Sub
+
+    ' A user's click on a control (its Click event, as the mouse raises it).
+    Public Sub ClickOn(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
 End Module
