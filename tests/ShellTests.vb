@@ -27,12 +27,20 @@ Public Class ShellTests
         Assert.Equal(3, Nblocks)
         Assert.Equal("Soft", MF.DataGridView1(0, 2).Value)
         ClickCell(MF.DataGridView1, 4, 0)
-        MF.DataGridView1(4, 0).Value = "10"
+        MF.DataGridView1.EditingControl.Text = "10"
+        MF.DataGridView1.EndEdit()
         Assert.Equal(10.0!, BlocksDat(1, 3))
         Assert.Equal(80.0!, BlocksDat(1, 9))
         MF.DataGridView2(2, 1).Value = "5"
         Assert.Equal(5.0!, MatrixFlow(1, 2))
         Assert.Equal(5.0!, MatrixCost(2, 1))
+        Answering(Sub() ClickCell(MF.DataGridView1, 0, 2),
+                  Sub(f)
+                      Dim hd = CType(f, VIPHardDimensions)
+                      hd.textHardModuleLength.Text = "6" : hd.textHardModuleWidth.Text = "5"
+                      hd.ButtonSave.PerformClick()
+                  End Sub)
+        Assert.Equal({0.0!, 6.0!, 5.0!}, {BlocksDat(3, 16), BlocksDat(3, 3), BlocksDat(3, 4)})
         idCurrentModuleMainForm = 3
         Answering(Sub() MF.buttonDelete.PerformClick(), Sub(f) Click(f, "Yes"))
         Assert.Equal(2, Nblocks)
