@@ -1,11 +1,15 @@
 #!/bin/bash
 # Builds the program, its stand-ins and the tests, then runs the tests under Xvfb and Mono.
-set -eo pipefail
+# The verdict is the runner's summary: Mono may crash while it tears down the X connection
+# after the last test.
+set -e
 cd "$(dirname "$0")"
 dotnet build tests/VIP18.Tests.vbproj -nologo -v q
-export MONO_IOMAP=all XDG_CONFIG_HOME=/tmp/vip18cfg PATH="$PWD/stubs/bin:$PATH"
+export MONO_IOMAP=all XDG_CONFIG_HOME=/tmp/vip18cfg$$ PATH="$PWD/stubs/bin:$PATH"
 stubs/printer-setup.sh
 cd tests/bin/Debug
-timeout 1200 xvfb-run -a mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe VIP18.Tests.dll -parallel none -noappdomain -noshadow | tee /tmp/vip18-tests.log
-grep -oE 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+' /tmp/vip18-tests.log | tail -1 |
-  awk -F'[:, ]+' '{print "tests: " $2-$6-$4 " passed, " $6+$4 " failed"}'
+timeout 1200 xvfb-run -a mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe VIP18.Tests.dll -parallel none -noappdomain -noshadow > tests.log 2>&1 || true
+grep -v '^ *at ' tests.log
+summary=$(grep -oE 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+' tests.log | tail -1)
+[ -n "$summary" ] || { echo "the test run ended without a summary"; exit 1; }
+echo "$summary" | awk -F'[:, ]+' '{print "tests: " $2-$6-$4 " passed, " $6+$4 " failed"; exit ($6+$4 > 0 || $2 == 0)}'

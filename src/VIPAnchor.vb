@@ -128,7 +128,7 @@ Public Class VIPAnchor
         DataGridViewAnchor.Columns(3).Width = 60 + 2
         DataGridViewAnchor.Columns(4).Width = 60 + 2
         DataGridViewAnchor.Columns(5).Width = 34 + 1
-        DataGridViewAnchor.Columns(6).Width = 1
+        DataGridViewAnchor.Columns(6).Width = 5
 
     End Sub
     Sub CreateAnchoredModulesGridRow()

@@ -45,7 +45,7 @@ Partial Class VIPBoundary
         Me.pictureBoundary.Cursor = System.Windows.Forms.Cursors.Cross
         Me.pictureBoundary.Location = New System.Drawing.Point(6, 6)
         Me.pictureBoundary.Name = "pictureBoundary"
-        Me.pictureBoundary.Size = New System.Drawing.Size(620, 480)
+        Me.pictureBoundary.Size = New System.Drawing.Size(600, 420)
         Me.pictureBoundary.TabIndex = 0
         Me.pictureBoundary.TabStop = False
         '
@@ -55,10 +55,10 @@ Partial Class VIPBoundary
         Me.DataGridViewBoundary.AllowUserToResizeRows = False
         Me.DataGridViewBoundary.BackgroundColor = System.Drawing.Color.Ivory
         Me.DataGridViewBoundary.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColumnNo, Me.ColumnX, Me.ColumnY})
-        Me.DataGridViewBoundary.Location = New System.Drawing.Point(636, 6)
+        Me.DataGridViewBoundary.Location = New System.Drawing.Point(6, 464)
         Me.DataGridViewBoundary.Name = "DataGridViewBoundary"
         Me.DataGridViewBoundary.RowHeadersVisible = False
-        Me.DataGridViewBoundary.Size = New System.Drawing.Size(250, 300)
+        Me.DataGridViewBoundary.Size = New System.Drawing.Size(250, 170)
         Me.DataGridViewBoundary.TabIndex = 1
         '
         'ColumnNo
@@ -82,52 +82,52 @@ Partial Class VIPBoundary
         '
         'buttonCloseBoundary
         '
-        Me.buttonCloseBoundary.Location = New System.Drawing.Point(636, 316)
+        Me.buttonCloseBoundary.Location = New System.Drawing.Point(266, 464)
         Me.buttonCloseBoundary.Name = "buttonCloseBoundary"
-        Me.buttonCloseBoundary.Size = New System.Drawing.Size(250, 30)
+        Me.buttonCloseBoundary.Size = New System.Drawing.Size(160, 30)
         Me.buttonCloseBoundary.TabIndex = 2
         Me.buttonCloseBoundary.Text = "Close Boundary"
         Me.buttonCloseBoundary.UseVisualStyleBackColor = True
         '
         'buttonUndo
         '
-        Me.buttonUndo.Location = New System.Drawing.Point(636, 352)
+        Me.buttonUndo.Location = New System.Drawing.Point(266, 500)
         Me.buttonUndo.Name = "buttonUndo"
-        Me.buttonUndo.Size = New System.Drawing.Size(122, 30)
+        Me.buttonUndo.Size = New System.Drawing.Size(77, 30)
         Me.buttonUndo.TabIndex = 3
         Me.buttonUndo.Text = "Undo"
         Me.buttonUndo.UseVisualStyleBackColor = True
         '
         'buttonClear
         '
-        Me.buttonClear.Location = New System.Drawing.Point(764, 352)
+        Me.buttonClear.Location = New System.Drawing.Point(349, 500)
         Me.buttonClear.Name = "buttonClear"
-        Me.buttonClear.Size = New System.Drawing.Size(122, 30)
+        Me.buttonClear.Size = New System.Drawing.Size(77, 30)
         Me.buttonClear.TabIndex = 4
         Me.buttonClear.Text = "Clear"
         Me.buttonClear.UseVisualStyleBackColor = True
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(636, 396)
+        Me.Label1.Location = New System.Drawing.Point(266, 540)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(122, 22)
+        Me.Label1.Size = New System.Drawing.Size(100, 22)
         Me.Label1.TabIndex = 5
         Me.Label1.Text = "Grid/Snap Size"
         '
         'textGridSize
         '
-        Me.textGridSize.Location = New System.Drawing.Point(764, 393)
+        Me.textGridSize.Location = New System.Drawing.Point(370, 537)
         Me.textGridSize.Name = "textGridSize"
-        Me.textGridSize.Size = New System.Drawing.Size(122, 22)
+        Me.textGridSize.Size = New System.Drawing.Size(56, 22)
         Me.textGridSize.TabIndex = 6
         '
         'labelGrid
         '
         Me.labelGrid.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.labelGrid.Location = New System.Drawing.Point(636, 428)
+        Me.labelGrid.Location = New System.Drawing.Point(266, 570)
         Me.labelGrid.Name = "labelGrid"
-        Me.labelGrid.Size = New System.Drawing.Size(250, 22)
+        Me.labelGrid.Size = New System.Drawing.Size(160, 22)
         Me.labelGrid.TabIndex = 7
         Me.labelGrid.Text = "0, 0"
         Me.labelGrid.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -136,9 +136,9 @@ Partial Class VIPBoundary
         '
         Me.LabelPictureBoxTips.BackColor = System.Drawing.SystemColors.Info
         Me.LabelPictureBoxTips.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.LabelPictureBoxTips.Location = New System.Drawing.Point(6, 494)
+        Me.LabelPictureBoxTips.Location = New System.Drawing.Point(6, 432)
         Me.LabelPictureBoxTips.Name = "LabelPictureBoxTips"
-        Me.LabelPictureBoxTips.Size = New System.Drawing.Size(880, 26)
+        Me.LabelPictureBoxTips.Size = New System.Drawing.Size(600, 26)
         Me.LabelPictureBoxTips.TabIndex = 8
         Me.LabelPictureBoxTips.Text = "Click the vertices of the boundary; click the first vertex or Close Boundary to close it."
         Me.LabelPictureBoxTips.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -147,7 +147,7 @@ Partial Class VIPBoundary
         '
         Me.AutoScroll = True
         Me.BackColor = System.Drawing.Color.Gainsboro
-        Me.ClientSize = New System.Drawing.Size(894, 528)
+        Me.ClientSize = New System.Drawing.Size(612, 640)
         Me.Controls.Add(Me.LabelPictureBoxTips)
         Me.Controls.Add(Me.labelGrid)
         Me.Controls.Add(Me.textGridSize)

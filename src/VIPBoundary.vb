@@ -62,19 +62,24 @@ Public Class VIPBoundary
     ''' then widens with its modules.
     ''' </summary>
     Public Shared Sub CalculateBoundaryMinMax()
-        BoxOf(ColumnsXY, NUsersColumn, NUsersColumn = 0, BoundaryXMin, BoundaryYMin, BoundaryXMax, BoundaryYMax)
+        Dim Side As Single = 0
+        If NUsersColumn = 0 Then Side = Math.Max(CSng(Math.Sqrt(2 * ModulesArea())), 10)
+        BoxOf(ColumnsXY, NUsersColumn, Side, BoundaryXMin, BoundaryYMin, BoundaryXMax, BoundaryYMax)
     End Sub
 
-    Private Shared Sub BoxOf(P(,) As Single, N As Integer, WithSquare As Boolean, ByRef X0 As Single, ByRef Y0 As Single, ByRef X1 As Single, ByRef Y1 As Single)
-        X0 = 0 : Y0 = 0 : X1 = 0 : Y1 = 0
-        If WithSquare Then
-            Dim Area As Single = 0
-            For k As Integer = 1 To Nblocks
-                Area = Area + BlocksDat(k, 3) * BlocksDat(k, 4)
-            Next
-            X1 = Math.Max(CSng(Math.Sqrt(2 * Area)), 10)
-            Y1 = X1
-        End If
+    Private Shared Function ModulesArea() As Single
+        Dim Area As Single = 0
+        For k As Integer = 1 To Nblocks
+            Area = Area + BlocksDat(k, 3) * BlocksDat(k, 4)
+        Next
+        Return Area
+    End Function
+
+    ''' <summary>
+    ''' The box of 0, 0, the square from 0 to Side and the first N points of P.
+    ''' </summary>
+    Private Shared Sub BoxOf(P(,) As Single, N As Integer, Side As Single, ByRef X0 As Single, ByRef Y0 As Single, ByRef X1 As Single, ByRef Y1 As Single)
+        X0 = 0 : Y0 = 0 : X1 = Side : Y1 = Side
         For k As Integer = 1 To N
             X0 = Math.Min(X0, P(k, 1)) : X1 = Math.Max(X1, P(k, 1))
             Y0 = Math.Min(Y0, P(k, 2)) : Y1 = Math.Max(Y1, P(k, 2))
@@ -83,8 +88,9 @@ Public Class VIPBoundary
 
     Private Sub Redraw()
         Dim X0, Y0, X1, Y1 As Single
-        ' The view holds the modules' square and the vertices, with a fifth more room to draw in.
-        BoxOf(XY, NXY, True, X0, Y0, X1, Y1)
+        ' The view holds the vertices and a square of four times the modules' area, with a fifth
+        ' more room to draw in.
+        BoxOf(XY, NXY, Math.Max(2 * CSng(Math.Sqrt(ModulesArea())), 10), X0, Y0, X1, Y1)
         Dim M As Single = Math.Max(X1 - X0, Y1 - Y0) / 5
         drawBoundary.xMin = X0 - M
         drawBoundary.yMin = Y0 - M
@@ -175,14 +181,11 @@ Public Class VIPBoundary
         End If
         IsClosed = True
         Changed()
-        Dim AreaBlocks As Single = 0, AreaModules As Single = 0
+        Dim AreaBlocks As Single = 0
         For k As Integer = 1 To NBlocksTmp
             AreaBlocks = AreaBlocks + Blocks(k, 3) * Blocks(k, 4)
         Next
-        For k As Integer = 1 To Nblocks
-            AreaModules = AreaModules + BlocksDat(k, 3) * BlocksDat(k, 4)
-        Next
-        LabelPictureBoxTips.Text = "Boundary closed: area" & Str(AreaBlocks) & " in" & Str(NBlocksTmp) & " blocks. Area of all modules:" & Str(AreaModules)
+        LabelPictureBoxTips.Text = "Boundary closed: area" & Str(AreaBlocks) & " in" & Str(NBlocksTmp) & " blocks. Area of all modules:" & Str(ModulesArea())
     End Sub
 
     ''' <summary>

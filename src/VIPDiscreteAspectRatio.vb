@@ -224,6 +224,8 @@ Public Class VIPDiscreteAspectRatio
             dataGridViewAspectRatio.Item(setID - 1, Index - 1).Value = Math.Round(highValue, 3)
         End If
 
+        ' The current cell's editor still holds its text from before the fill; show the new value.
+        dataGridViewAspectRatio.RefreshEdit()
         ' Generating a set beyond the current count raises NDiscreteSets to include it.
         If RALBEVOCore.NDiscreteSets < setID Then
             RALBEVOCore.NDiscreteSets = setID

@@ -1,10 +1,7 @@
 ' Job 13: upper bounds on distances between modules (VIPDistance), entered through the form
 ' opened by the Distance Bounds label, kept through Save and Open.
-Imports System.Reflection
 
 Public Class DistanceTests
-
-    ' Raises the label's Click as a user click does, through whatever joins the handler.
 
     <Fact>
     Public Sub BoundsEnteredInFormAreSavedAndReopened()

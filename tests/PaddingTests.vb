@@ -1,10 +1,7 @@
 ' Job 10: padding of hard modules (VIPModulePadding), entered through the form opened by the
 ' Padding label, kept through Save and Open.
-Imports System.Reflection
 
 Public Class PaddingTests
-
-    ' Raises the label's Click as a user click does, through whatever joins the handler.
 
     <Fact>
     Public Sub PaddingEnteredInFormIsSavedAndReopened()
