@@ -27,7 +27,7 @@ Public Class VIPImportLayout
             Rows.Add(F)
         Next
         If Rows.Count = 0 Then
-            MsgBox("Unable to import the layout: the module IDs in the file do not fit the " & Str(Nblocks) & " modules of this project.")
+            MsgBox("Unable to import the layout: the module IDs in the file do not fit the " & Nblocks & " modules of this project.")
             Exit Sub
         End If
         For Each F In Rows

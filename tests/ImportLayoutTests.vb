@@ -17,30 +17,26 @@ Public Class ImportLayoutTests
         Return main.SplitContainer1.Panel2.Controls.OfType(Of VIPOptimalOutput)().Single()
     End Function
 
-    ' Import in Analyze: the dialog gets the file and OK (Cancel if it stays open); message boxes
-    ' are closed and their texts returned.
-    Private Function Import(analyzed As VIPOptimalOutput, rows As String) As List(Of String)
+    Private Function LayoutFile(rows As String) As String
         Dim file = Path.Combine(Path.GetTempPath(), "vipimport", "Layout.CSV")
         IO.File.WriteAllText(file, "Module ID, X-Coordinate of LLC, Y-Coordinate of LLC, Length(along X), Width (along Y), " & vbLf & rows)
-        Forms.VIPImportLayout = Nothing
-        Return Answering(Sub() analyzed.buttonImportLayout.PerformClick(),
-            Sub(f)
-                Dim il = TryCast(f, VIPImportLayout)
-                If il Is Nothing Then f.Close() : Return
-                il.textLayoutFile.Text = file
-                il.BeginInvoke(Sub()
-                                   il.ButtonSave.PerformClick()
-                                   If il.Visible Then il.ButtonCancel.PerformClick()
-                               End Sub)
-            End Sub)
+        Return file
     End Function
 
     <Fact> Public Sub ImportSetsModulesAndRecomputesCostRejectsForeignIds()
         Dim analyzed = Analyze()
-        Dim said = Import(analyzed, "2,8,0,2,2" & vbLf & "3,8,4,2,2" & vbLf)
-        Assert.Contains(said, Function(t) t.Contains("do not fit"))
+        Dim dialog As New VIPImportLayout
+        dialog.textLayoutFile.Text = LayoutFile("2,8,0,2,2" & vbLf & "3,8,4,2,2" & vbLf)
+        Assert.Contains(Answering(Sub() ClickOn(dialog.ButtonSave)), Function(t) t.Contains("do not fit"))
         Assert.Equal(5.0!, XYcen(2, 1))
-        Import(analyzed, "1,0,0,4,2" & vbLf & "2,8,0,2,2" & vbLf & vbLf & " Layout Parameters" & vbLf)
+        Dim file = LayoutFile("1,0,0,4,2" & vbLf & "2,8,0,2,2" & vbLf & vbLf & " Layout Parameters" & vbLf)
+        Answering(Sub() analyzed.buttonImportLayout.PerformClick(),
+                  Sub(f)
+                      Dim il = TryCast(f, VIPImportLayout)
+                      If il Is Nothing Then f.Close() : Return
+                      il.textLayoutFile.Text = file
+                      il.ButtonSave.PerformClick()
+                  End Sub)
         Assert.Equal(9.0!, XYcen(2, 1))
         Assert.Equal(35.0, Val(analyzed.ListOptimal.Items(4).SubItems(2).Text))
         analyzed.buttonRestore.PerformClick()

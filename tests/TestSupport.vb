@@ -51,7 +51,7 @@ Friend Module TestSupport
         AddHandler timer.Tick,
             Sub()
                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                    If known.Contains(f) OrElse Not f.Modal Then Continue For
+                    If known.Contains(f) OrElse Not (f.Modal AndAlso f.Visible AndAlso f.IsHandleCreated) Then Continue For
                     known.Add(f)
                     seen.Add(TextOf(f))
                     If answer Is Nothing Then f.Close() Else answer(f)
