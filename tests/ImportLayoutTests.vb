@@ -12,7 +12,8 @@ Public Class ImportLayoutTests
         FileInVIP = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "vipimport")).FullName, "L.VIP")
         File.WriteAllText(Path.ChangeExtension(FileInVIP, ".PLT"), "PLOT" & vbLf & "15,15,15,15,12,0" & vbLf &
             "1,4,2" & vbLf & "2,2,2" & vbLf & "1,2,1" & vbLf & "2,5,1" & vbLf & "0" & vbLf)
-        ModuleHasBeenModified = False : MatrixHasBeenModified = False
+        ModuleHasBeenModified = False : MatrixHasBeenModified = False : PDHasBeenModified = False
+        AnchorHasBeenModified = False : BoundaryHasBeenModified = False
         main.LabelAnalyze_Click(main.LabelAnalyze, EventArgs.Empty)
         Return main.SplitContainer1.Panel2.Controls.OfType(Of VIPOptimalOutput)().Single()
     End Function
