@@ -5,10 +5,6 @@ Public Class AttributeTests
     Private ReadOnly Main As VIPSplitContainer = StartMain()
     Private ReadOnly MF As VIPMainForm = Forms.VIPMainForm
 
-    Private Function Shown(Of T As Form)() As T
-        Return Main.SplitContainer1.Panel2.Controls.OfType(Of T)().LastOrDefault()
-    End Function
-
     ' Closes the open screen with HOME, answering its save question Yes; returns what was said.
     Private Function GoHome() As List(Of String)
         Return Answering(Sub() ClickOn(Main.LabelHeadingHome), Sub(f) Click(f, "Yes"))
@@ -18,14 +14,14 @@ Public Class AttributeTests
         NewProject()
         AddModule(8, 8)
         ClickOn(Main.LabelPreference)
-        Dim frm = Shown(Of VIPModulePreferences)()
+        Dim frm = Embedded(Of VIPModulePreferences)()
         ClickOn(frm.radioCreateSoftAsSpec)
         frm.textMinAR.Text = "0.8" : frm.textMaxAR.Text = "1.6" : frm.textModuleArea.Text = ""
         Assert.Contains("Error:Module Area not specified", GoHome())
         Assert.Equal(1.0!, BUSDefaults(6))
         frm.textModuleArea.Text = "60"
         GoHome()
-        Assert.Null(Shown(Of VIPModulePreferences)())
+        Assert.Null(Embedded(Of VIPModulePreferences)())
         Assert.Equal({2.0!, 60.0!, 0.8!, 1.6!}, {BUSDefaults(6), BUSDefaults(3), BUSDefaults(4), BUSDefaults(5)})
         MF.ButtonCreate.PerformClick()
         Assert.Equal("Soft", MF.DataGridView1(0, 1).Value)
@@ -35,7 +31,7 @@ Public Class AttributeTests
     <Fact> Public Sub GenerateAR_GeneratedAndTypedSetsAreStored()
         NewProject()
         ClickOn(Main.LabelGenerateAR)
-        Dim frm = Shown(Of VIPDiscreteAspectRatio)()
+        Dim frm = Embedded(Of VIPDiscreteAspectRatio)()
         frm.textMinimumValue.Text = "1" : frm.textMaximumValue.Text = "2" : frm.textIncrement.Text = "0.5"
         frm.buttonGenerate.PerformClick()
         frm.textMaximumValue.Text = "0.5"
@@ -57,10 +53,10 @@ Public Class AttributeTests
         NewProject()
         AddModule(8, 8)
         Assert.Contains("You need at least 2 modules to display the matrix", Answering(Sub() ClickOn(Main.LabelMatrices)))
-        Assert.Null(Shown(Of VIPMatrix)())
+        Assert.Null(Embedded(Of VIPMatrix)())
         AddModule(4, 12) : AddModule(12, 4)
         ClickOn(Main.LabelMatrices)
-        Dim frm = Shown(Of VIPMatrix)()
+        Dim frm = Embedded(Of VIPMatrix)()
         Dim grid = frm.DataGridView1
         ClickOn(frm.OptionUnitCost)
         grid.CurrentCell = grid(1, 0)
@@ -74,7 +70,7 @@ Public Class AttributeTests
         Dim said = Answering(Sub() frm.ButtonImport.PerformClick(), Sub(f) TypeFileName(f, csv))
         Assert.Contains("Full matrix with 3 rows has been imported.", said)
         GoHome()
-        Assert.Null(Shown(Of VIPMatrix)())
+        Assert.Null(Embedded(Of VIPMatrix)())
         Assert.Equal({4.0!, 2.0!, 5.0!, 5.0!}, {MatrixFlow(1, 2), MatrixFlow(1, 3), MatrixFlow(2, 3), MatrixFlow(3, 2)})
         Assert.Equal({2.5!, 2.5!, 1.0!}, {MatrixUnit(1, 2), MatrixUnit(2, 1), MatrixUnit(1, 3)})
         Assert.Equal({10.0!, 10.0!, 2.0!}, {MatrixCost(1, 2), MatrixCost(2, 1), MatrixCost(1, 3)})
@@ -84,12 +80,12 @@ Public Class AttributeTests
         NewProject()
         AddModule(8, 8) : AddModule(4, 12)
         ClickOn(Main.LabelPDPoints)
-        Dim frm = Shown(Of VIPModulesPD)()
+        Dim frm = Embedded(Of VIPModulesPD)()
         frm.PickCombo.SelectedIndex = 2
         Answering(Sub() ClickOn(Main.LabelHeadingHome), Sub(f) Click(f, "No"))
         Assert.Equal(0.0!, BlocksDat(2, 5))
         ClickOn(Main.LabelPDPoints)
-        frm = Shown(Of VIPModulesPD)()
+        frm = Embedded(Of VIPModulesPD)()
         frm.PickCombo.SelectedIndex = 1 ' Lower Left Corner
         frm.DropCombo.SelectedIndex = 3 ' Upper Right Corner
         Assert.Contains("Save changes to PD points?", GoHome())
@@ -104,15 +100,15 @@ Public Class AttributeTests
         Assert.Contains("Enter module properties for at least two modules before specifying the constraints.", Answering(Sub() ClickOn(Main.LabelEnclosureAspectRatios)))
         AddModule(4, 12)
         ClickOn(Main.LabelEnclosureAspectRatios)
-        Dim frm = Shown(Of VIPEnclosure)()
+        Dim frm = Embedded(Of VIPEnclosure)()
         ClickOn(frm.radioEnclosureAR)
         Assert.True(frm.textEnclosureAR.Enabled)
         frm.textEnclosureAR.Text = "1.5"
         GoHome()
         Assert.Equal(1.5!, RalbeVoEnclosure)
         ClickOn(Main.LabelEnclosureAspectRatios)
-        Assert.Equal("1.5", Shown(Of VIPEnclosure)().textEnclosureAR.Text)
-        ClickOn(Shown(Of VIPEnclosure)().radioNone)
+        Assert.Equal("1.5", Embedded(Of VIPEnclosure)().textEnclosureAR.Text)
+        ClickOn(Embedded(Of VIPEnclosure)().radioNone)
         GoHome()
         Assert.Equal(0.0!, RalbeVoEnclosure)
     End Sub

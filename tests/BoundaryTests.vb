@@ -7,14 +7,10 @@ Public Class BoundaryTests
     Private ReadOnly Main As VIPSplitContainer = StartMain()
     Private ReadOnly MF As VIPMainForm = Forms.VIPMainForm
 
-    Private Shared Sub Raise(c As Control, method As String, e As EventArgs)
-        GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
     ' A user's click on a label, then the form it opened in Panel2.
     Private Function Open(Of T As Form)(label As Label) As T
-        Raise(label, "OnClick", EventArgs.Empty)
-        Return Main.SplitContainer1.Panel2.Controls.OfType(Of T)().Last()
+        ClickOn(label)
+        Return Embedded(Of T)()
     End Function
 
     ' A mouse click on a form's picture at drawing coordinates x, y, mapped by the form's own drawing.

@@ -1,6 +1,4 @@
 ' Job 19: module data and matrices exported by VIPExport come back through VIPImportModules.
-Imports System.Reflection
-
 Public Class ImportModulesTests
     Const Folder As String = "/tmp/vipimporttest"
 
@@ -8,7 +6,7 @@ Public Class ImportModulesTests
     Public Sub ExportedModulesAndMatricesComeBackInANewProject()
         Dim main = StartMain()
         Dim SavedDefaults As Single() = BUSDefaults.Clone
-        Answering(Sub() main.NewIconClicked(), Sub(f) Click(f, "No"))
+        NewProject()
         ' Two hard and two soft modules, made with the program's "+" button.
         For Each M In New Single()() {New Single() {1, 10, 5}, New Single() {1, 8, 4}, New Single() {2, 50, 0.5, 2}, New Single() {2, 30, 0.8, 1.25}}
             BUSDefaults(6) = M(0)
@@ -21,22 +19,22 @@ Public Class ImportModulesTests
 
         Directory.CreateDirectory(Folder)
         FileInVIP = Folder & "/proj.VIP"
-        Raise(main.LabelExport, "OnClick")
+        ClickOn(main.LabelExport)
         Dim Export = Application.OpenForms.OfType(Of VIPExport)().Single()
-        Raise(Export.ButtonExportMatrix, "OnMouseEnter")
+        Raise(Export.ButtonExportMatrix, "OnMouseEnter", EventArgs.Empty)
         Answering(Sub()
                       Export.ButtonExportModule.PerformClick()
                       Export.ButtonFlowMatrix.PerformClick()
                       Export.ButtonUnitCostMatrix.PerformClick()
                   End Sub)
 
-        Answering(Sub() main.NewIconClicked(), Sub(f) Click(f, "No"))
+        NewProject()
         Assert.Equal(0, Nblocks)
         main.ImportModuleDataIconClicked()
         Dim Import = Application.OpenForms.OfType(Of VIPImportModules)().Single()
-        Answering(Sub() Import.ButtonImportModules.PerformClick(), Choosing(Folder & "/proj_Dims.CSV"))
-        Answering(Sub() Import.ButtonImportFlowMatrix.PerformClick(), Choosing(Folder & "/proj-FlowMatrix.CSV"))
-        Answering(Sub() Import.ButtonImportUnitCostMatrix.PerformClick(), Choosing(Folder & "/proj-UnitCostMatrix.CSV"))
+        Answering(Sub() Import.ButtonImportModules.PerformClick(), Sub(f) TypeFileName(f, Folder & "/proj_Dims.CSV"))
+        Answering(Sub() Import.ButtonImportFlowMatrix.PerformClick(), Sub(f) TypeFileName(f, Folder & "/proj-FlowMatrix.CSV"))
+        Answering(Sub() Import.ButtonImportUnitCostMatrix.PerformClick(), Sub(f) TypeFileName(f, Folder & "/proj-UnitCostMatrix.CSV"))
 
         Assert.Equal(4, Nblocks)
         For I = 1 To 4
@@ -64,39 +62,13 @@ Public Class ImportModulesTests
         Dim Count = Nblocks, Modules As Single(,) = BlocksDat.Clone, Flows As Single(,) = MatrixFlow.Clone
         main.ImportModuleDataIconClicked()
         Dim Import = Application.OpenForms.OfType(Of VIPImportModules)().Single()
-        Dim Seen = Answering(Sub() Import.ButtonImportModules.PerformClick(), Choosing(Folder & "/bad.CSV"))
-        Seen.AddRange(Answering(Sub() Import.ButtonImportFlowMatrix.PerformClick(), Choosing(Folder & "/bad.CSV")))
+        Dim Seen = Answering(Sub() Import.ButtonImportModules.PerformClick(), Sub(f) TypeFileName(f, Folder & "/bad.CSV"))
+        Seen.AddRange(Answering(Sub() Import.ButtonImportFlowMatrix.PerformClick(), Sub(f) TypeFileName(f, Folder & "/bad.CSV")))
         Assert.Contains("is not a module dimension file", Seen(1))
         Assert.Contains("is not a ""Flow"" matrix", Seen(3))
         Assert.Equal(Count, Nblocks)
         Assert.Equal(Modules, BlocksDat)
         Assert.Equal(Flows, MatrixFlow)
         main.CloseAllExceptMainForm()
-    End Sub
-
-    ' Answers the file dialog with FileName (typed into its file-name box, then Open) and closes
-    ' any message box.
-    Private Function Choosing(FileName As String) As Action(Of Form)
-        Return Sub(f)
-                   Dim All = Descendants(f)
-                   Dim Box = All.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-                   If Box Is Nothing Then f.Close() : Return
-                   Box.Text = FileName
-                   All.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
-               End Sub
-    End Function
-
-    Private Function Descendants(c As Control) As List(Of Control)
-        Dim L As New List(Of Control)
-        For Each x As Control In c.Controls
-            L.Add(x)
-            L.AddRange(Descendants(x))
-        Next
-        Return L
-    End Function
-
-    ' Raises a control's event the way a user does (Labels have no PerformClick).
-    Private Sub Raise(c As Control, OnEvent As String)
-        GetType(Control).GetMethod(OnEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 End Class

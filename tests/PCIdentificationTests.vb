@@ -1,6 +1,4 @@
 ' Job 26: PC Identification writes <CPU id>.TXT (CPU id, disk serial, MAC) into the picked folder.
-Imports System.Reflection
-
 Public Class PCIdentificationTests
 
     <Fact>
@@ -9,8 +7,7 @@ Public Class PCIdentificationTests
         Dim folder = Directory.CreateDirectory("/tmp/vippcid").FullName
         For Each f In Directory.GetFiles(folder) : File.Delete(f) : Next
         Forms.VIPMainForm.FolderBrowserDialog1.SelectedPath = folder
-        Dim clickLabel = Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).
-            Invoke(main.LabelPCIdentification, {EventArgs.Empty})
+        Dim clickLabel = Sub() ClickOn(main.LabelPCIdentification)
 
         Answering(clickLabel, Sub(f) Click(f, "Cancel"))
         Assert.Empty(Directory.GetFiles(folder))

@@ -6,10 +6,6 @@ Public Class ShellTests
     Private ReadOnly Main As VIPSplitContainer = StartMain()
     Private ReadOnly MF As VIPMainForm = Forms.VIPMainForm
 
-    Private Function Embedded(Of T As Form)() As T
-        Return Main.SplitContainer1.Panel2.Controls.OfType(Of T)().LastOrDefault()
-    End Function
-
     <Fact> Public Sub Start_DocksMainFormInPanel2InEvaluationMode()
         Assert.Same(Main.SplitContainer1.Panel2, MF.Parent)
         Assert.Equal(DockStyle.Fill, MF.Dock)

@@ -95,9 +95,19 @@ Friend Module TestSupport
         all.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Save" OrElse b.Text.Replace("&", "") = "Open").PerformClick()
     End Sub
 
-    ' A user's click on a control (its Click event, as the mouse raises it).
-    Public Sub ClickOn(c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    ' Raises a control's event the way the mouse does (method: "OnClick", "OnMouseDown", ...).
+    Public Sub Raise(c As Control, method As String, e As EventArgs)
+        GetType(Control).GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {e})
     End Sub
+
+    ' A user's click on a control (labels have no PerformClick).
+    Public Sub ClickOn(c As Control)
+        Raise(c, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ' The screen of type T last opened in the main window's right panel, or Nothing.
+    Public Function Embedded(Of T As Form)() As T
+        Return Forms.VIPSplitContainer.SplitContainer1.Panel2.Controls.OfType(Of T)().LastOrDefault()
+    End Function
 
 End Module
