@@ -33,6 +33,8 @@ Partial Public Class VIPMainForm
             Me.DataGridView1.Columns(I - 1).Width = CoW
             Me.DataGridView1.Columns(I - 1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             Me.DataGridView1.Columns(I - 1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
+            ' Type, mobility and orientation are toggled by clicks and never typed.
+            Me.DataGridView1.Columns(I - 1).ReadOnly = I <= 3
         Next
 
         For I = 1 To Nblocks

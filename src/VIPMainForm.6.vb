@@ -227,28 +227,11 @@ Partial Public Class VIPMainForm
         ' Columns below 4 hold toggled values and the area, and they are not checked here.
         If e.ColumnIndex < 4 Then Exit Sub
         If MC.IsInEditMode = True Then
-            ' A non-numeric edit is not cancelled. Instead, the editing text is replaced with the
-            ' value held in BlocksDat for module e.RowIndex + 1.
+            ' A non-numeric edit is refused and cancelled, so the cell comes back to the value
+            ' held in BlocksDat for module e.RowIndex + 1.
             If ValidateNumeric(EC.Text) = False Then
-
-                Select Case e.ColumnIndex
-                    Case 4
-                        EC.Text = BlocksDat((e.RowIndex + 1), 9)
-                    Case 5
-                        EC.Text = BlocksDat((e.RowIndex + 1), 3)
-                    Case 6
-                        EC.Text = BlocksDat((e.RowIndex + 1), 3)
-                    Case 7
-                        EC.Text = BlocksDat((e.RowIndex + 1), 1)
-                    Case 8
-                        EC.Text = BlocksDat((e.RowIndex + 1), 2)
-                    Case 9
-                        EC.Text = BlocksDat((e.RowIndex + 1), 10)
-                    Case 10
-                        EC.Text = BlocksDat((e.RowIndex + 1), 11)
-                    Case 11
-                        EC.Text = BlocksDat((e.RowIndex + 1), 12)
-                End Select
+                e.Cancel = True
+                DataGridView1.CancelEdit()
             End If
         End If
     End Sub

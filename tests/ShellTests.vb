@@ -27,6 +27,11 @@ Public Class ShellTests
         MF.DataGridView1.EndEdit()
         Assert.Equal(10.0!, BlocksDat(1, 3))
         Assert.Equal(80.0!, BlocksDat(1, 9))
+        ClickCell(MF.DataGridView1, 4, 0)
+        MF.DataGridView1.EditingControl.Text = "abc"
+        MF.DataGridView1.EndEdit()
+        Assert.Equal(10.0, Val(MF.DataGridView1(4, 0).Value))
+        Assert.Equal(80.0!, BlocksDat(1, 9))
         MF.DataGridView2(2, 1).Value = "5"
         Assert.Equal(5.0!, MatrixFlow(1, 2))
         Assert.Equal(5.0!, MatrixCost(2, 1))
@@ -128,6 +133,10 @@ Public Class ShellTests
         Assert.False(Main.PanelConstraints.Visible)
         ClickOn(Main.LabelHeadingOptimization)
         Assert.False(Main.PanelOptimization.Visible)
+        ClickOn(Main.LabelHeadingOutput)
+        Assert.True(Main.PanelFile.Visible)
+        ClickOn(Main.LabelHeadingOutput)
+        Assert.False(Main.PanelFile.Visible)
         ClickOn(Main.LabelCopyRight)
         Assert.NotNull(Embedded(Of VIPAbout)())
         ClickOn(Main.LabelHeadingHome)
