@@ -160,7 +160,8 @@ Public Class VIPDiscreteAspectRatio
             RALBEVOCore.NDiscreteSets = 0
         End If
     End Sub
-    Private Sub AspectRatioSetGenerator()
+    ''' <summary>Returns False when a value is refused and no set is generated.</summary>
+    Private Function AspectRatioSetGenerator() As Boolean
         Dim setID As Integer
         Dim lowValue As Single
         Dim highValue As Single
@@ -177,19 +178,19 @@ Public Class VIPDiscreteAspectRatio
         ' the lowest.
         If lowValue <= 0.01 Then
             MsgBox("Invalid Minimum Value")
-            Exit Sub
+            Return False
         End If
         ' maximum value 
         highValue = Val(textMaximumValue.Text)
         If highValue <= lowValue Then
             MsgBox("Invalid Maximum Value")
-            Exit Sub
+            Return False
         End If
         '  increment
         increment = Val(textIncrement.Text)
         If increment <= 0.01 Then
             MsgBox("Invalid Increment")
-            Exit Sub
+            Return False
         End If
 
         ' Only one column is added, so setID may be at most one past the existing columns.
@@ -230,8 +231,8 @@ Public Class VIPDiscreteAspectRatio
         If RALBEVOCore.NDiscreteSets < setID Then
             RALBEVOCore.NDiscreteSets = setID
         End If
-
-    End Sub
+        Return True
+    End Function
     Private Sub upDownSetID_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
             Handles upDownSetID.ValueChanged
         ' This clamps the set ID to the range 1 to ARGenMaxSets. Other handlers that change the
@@ -250,7 +251,7 @@ Public Class VIPDiscreteAspectRatio
         ChangesOccurredInThisForm = True
     End Sub
     Private Sub buttonGenerate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles buttonGenerate.Click
-        AspectRatioSetGenerator()
+        If Not AspectRatioSetGenerator() Then Exit Sub
         ' This moves on to the next set, so repeated clicks fill consecutive columns. At
         ' ARGenMaxSets the clamp keeps the same set.
         upDownSetID.Value = upDownSetID.Value + 1

@@ -252,7 +252,6 @@ PictureBox18.MouseMove
         '    sender    Control clicked
         '    e         Click event
 
-        HideAllPannels()
         If PanelFile.Visible Then
             PanelFile.Visible = False
         Else

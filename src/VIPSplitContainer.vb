@@ -503,6 +503,8 @@ Partial Public Class VIPSplitContainer
 
     Sub OpenCLOSOForm(ByVal frm As Form)
         frm.TopLevel = False
+        ' A form that sizes itself to its contents (VIPModulePreferences) would fight the dock.
+        frm.AutoSize = False
         frm.Dock = DockStyle.Fill
         frm.Parent = SplitContainer1.Panel2
         frm.WindowState = FormWindowState.Maximized

@@ -32,10 +32,14 @@ Public Class AttributeTests
         NewProject()
         ClickOn(Main.LabelGenerateAR)
         Dim frm = Embedded(Of VIPDiscreteAspectRatio)()
-        frm.textMinimumValue.Text = "1" : frm.textMaximumValue.Text = "2" : frm.textIncrement.Text = "0.5"
+        ' A refused value generates nothing and keeps the set ID.
+        frm.textMinimumValue.Text = "0" : frm.textMaximumValue.Text = "2" : frm.textIncrement.Text = "0.5"
+        Assert.Contains("Invalid Minimum Value", Answering(Sub() frm.buttonGenerate.PerformClick()))
+        frm.textMinimumValue.Text = "1"
         frm.buttonGenerate.PerformClick()
         frm.textMaximumValue.Text = "0.5"
         Assert.Contains("Invalid Maximum Value", Answering(Sub() frm.buttonGenerate.PerformClick()))
+        Assert.Equal(2D, frm.upDownSetID.Value)
         Dim grid = frm.dataGridViewAspectRatio
         For Each row In {0, 1}
             ClickCell(grid, 1, row)
