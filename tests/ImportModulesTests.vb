@@ -28,11 +28,17 @@ Public Class ImportModulesTests
                       Export.ButtonUnitCostMatrix.PerformClick()
                   End Sub)
 
-        NewProject()
-        Assert.Equal(0, Nblocks)
+        ' The open project's flows and unit costs are not carried over to the imported modules.
+        SavePL0120517(FileInVIP)
         main.ImportModuleDataIconClicked()
         Dim Import = Application.OpenForms.OfType(Of VIPImportModules)().Single()
         Answering(Sub() Import.ButtonImportModules.PerformClick(), Sub(f) TypeFileName(f, Folder & "/proj_Dims.CSV"))
+        For I = 1 To 4
+            For J = 1 To 4
+                Assert.Equal(0.0!, MatrixFlow(I, J))
+                Assert.Equal(1.0!, MatrixUnit(I, J))
+            Next
+        Next
         Answering(Sub() Import.ButtonImportFlowMatrix.PerformClick(), Sub(f) TypeFileName(f, Folder & "/proj-FlowMatrix.CSV"))
         Answering(Sub() Import.ButtonImportUnitCostMatrix.PerformClick(), Sub(f) TypeFileName(f, Folder & "/proj-UnitCostMatrix.CSV"))
 
