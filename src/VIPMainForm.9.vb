@@ -345,6 +345,9 @@ Partial Public Class VIPMainForm
         Try
 
             If Nblocks = 0 Then Exit Sub
+            ' Mono lays the page out in hundredths of an inch but draws it in points; its Graphics is
+            ' reused from page to page, so the scale is set rather than multiplied.
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
             Dim f As Font
             Dim perPage As Integer = 22
             Dim numPage As Integer = 0

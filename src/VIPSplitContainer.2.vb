@@ -477,6 +477,7 @@ Partial Public Class VIPSplitContainer
     Private Sub PrintTextFileHandler(ByVal sender As Object, ByVal ppeArgs As System.Drawing.Printing.PrintPageEventArgs)
         Dim printFont As New System.Drawing.Font("Arial", 10)
         Dim g As Graphics = ppeArgs.Graphics
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then g.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
 
         Dim linesPerPage As Single
         Dim yPos As Single

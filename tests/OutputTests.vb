@@ -80,11 +80,15 @@ Public Class OutputTests
     <Fact>
     Public Sub PrintModuleDataPrintsEachModule()
         Dim main = Project()
+        For i = 4 To 25 : AddModule(5, 4) : Next
         Dim text = Printed(Sub() ClickOn(main.LabelPrintModuleProperties))
         Assert.Contains("Plant three (Module Data)", text)
-        ' ID, type, mobility, orientation, area, length, width, X, Y (Mono prints in points, so
-        ' the aspect-ratio columns fall beyond the page's edge)
-        Assert.Matches("3 +Hard +Movable +Fixed +48 +12 +4 +0 +0", text)
+        ' ID, type, mobility, orientation, area, length, width, X, Y, AR-LB, AR-UB, AR-Set
+        Assert.Matches("AR-LB +AR-UB +AR-Set", text)
+        Assert.Matches("3 +Hard +Movable +Fixed +48 +12 +4 +0 +0 +0.333 +0.333 +0", text)
+        ' 22 modules a page: page 1 holds 1-22, page 2 23-25.
+        Assert.Equal({String.Join(" ", Enumerable.Range(1, 22)), "23 24 25"}, text.Split(vbFormFeed).Take(2).Select(
+                     Function(p) String.Join(" ", Regex.Matches(p, "(?m)^ *([0-9]+) +(Hard|Soft)").Cast(Of Match)().Select(Function(m) m.Groups(1).Value))))
     End Sub
 
     <Fact>
@@ -97,10 +101,13 @@ Public Class OutputTests
     <Fact>
     Public Sub PrintLayoutDataPrintsEveryLineOfTheOutFile()
         Dim main = Project()
-        File.WriteAllLines(Folder & "/P3.OUT", Enumerable.Range(1, 30).Select(Function(i) "Layout line " & i))
+        ' Three pages, the last line as long as the stand-in engine's first.
+        File.WriteAllLines(Folder & "/P3.OUT", Enumerable.Range(1, 150).Select(Function(i) "Layout line " & i &
+                           If(i = 150, ": movable modules are packed in rows, anchored ones are kept where they are (end)", "")))
         Dim text = Printed(Sub() ClickOn(main.LabelPrintLayout), Sub(f) CType(f.AcceptButton, Button).PerformClick())
-        Assert.Equal(String.Join(" ", Enumerable.Range(1, 30)),
+        Assert.Equal(String.Join(" ", Enumerable.Range(1, 150)),
                      String.Join(" ", Regex.Matches(text, "Layout line ([0-9]+)").Cast(Of Match)().Select(Function(m) m.Groups(1).Value)))
+        Assert.Contains("kept where they are (end)", text)
     End Sub
 
     <Fact>
