@@ -216,6 +216,22 @@ Module RALBEVOCore
     Public LayoutImportFormat As Integer
 #End Region
 
+    ''' <summary>
+    ''' A new project's matrices, also taken by imported module dimensions.
+    ''' </summary>
+    Public Sub DefaultMatrices()
+        Dim I As Short, J As Short
+        For I = 1 To 501
+            For J = 1 To 501
+                MatrixFlow(I, J) = 0
+                ' Unit cost starts at 1 and flow and cost at 0, so no pair adds to OBJCAL until
+                ' costs are entered. Row and column 0 are not reset.
+                MatrixUnit(I, J) = 1
+                MatrixCost(I, J) = 0
+            Next J
+        Next I
+    End Sub
+
     Public Sub DefaultGlobalValues()
 
         Dim I As Short, J As Short
@@ -255,15 +271,7 @@ Module RALBEVOCore
 
         Next I
 
-        For I = 1 To 501
-            For J = 1 To 501
-                MatrixFlow(I, J) = 0
-                ' Unit cost starts at 1 and flow and cost at 0, so no pair adds to OBJCAL until
-                ' costs are entered. Row and column 0 are not reset.
-                MatrixUnit(I, J) = 1
-                MatrixCost(I, J) = 0
-            Next J
-        Next I
+        DefaultMatrices()
 
         RalbeVoIOBJ = 1 'default to rectilinear metric
         RalbeVoOrder = 0 'default to user sequential placement

@@ -33,7 +33,7 @@ Public Class VIPImportModules
         Nblocks = 0
         ' The imported modules start from a new project's matrices until a flow or unit-cost
         ' file is imported.
-        VIPMainForm.DefaultMatrices()
+        DefaultMatrices()
         For K = 1 To Rows.Count
             For J = 0 To 17
                 BlocksDat(K, J) = 0.0

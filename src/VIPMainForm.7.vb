@@ -76,6 +76,8 @@ Partial Public Class VIPMainForm
             ForbiddenAreaModules(I) = 0
         Next
 
+        'Default ALL Flows to Zero
+        'Default ALL Utility Cost Coefficients to One
         DefaultMatrices()
 
         'Initialize module layout parameters.
@@ -108,18 +110,6 @@ Partial Public Class VIPMainForm
         Draw.Clear()
         PictureBox1.Invalidate()
 
-    End Sub
-
-    'Default ALL Flows to Zero
-    'Default ALL Utility Cost Coefficients to One
-    Friend Sub DefaultMatrices()
-        For I = 1 To 501
-            For J = 1 To 501
-                MatrixFlow(I, J) = 0.0
-                MatrixUnit(I, J) = 1.0
-                MatrixCost(I, J) = 0.0
-            Next
-        Next
     End Sub
 
     Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
