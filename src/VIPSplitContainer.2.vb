@@ -463,6 +463,12 @@ Partial Public Class VIPSplitContainer
         ' The output file sits beside the project file, with the last four characters swapped. For
         ' example, C:\P\L003.VIP gives C:\P\L003.OUT.
         Vfilename = FileInVIP.Substring(0, FileInVIP.Length - 4) & ".OUT"
+        ' A project that has not been optimized yet has no output file.
+        If Not File.Exists(Vfilename) Then
+            MsgBox("Unable to Print. Optimized Layout not found.")
+            Call ResetAllLabels()
+            Exit Sub
+        End If
         ' The reader is opened before the print dialog and is consumed page by page by
         ' PrintTextFileHandler.
         reader = New StreamReader(Vfilename)
@@ -471,6 +477,7 @@ Partial Public Class VIPSplitContainer
         If DialogResult.OK = Pdccprintdialog1.ShowDialog() Then
             PdccPrintDocument1.Print()
         End If
+        reader.Close()
     End Sub
 
     'userdefined functions

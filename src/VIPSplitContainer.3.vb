@@ -192,6 +192,8 @@ PictureBox18.MouseMove
         PanelOptimization.Hide()
         PanelHelp.Hide()
         PanelFile.Hide()
+        PannelAttributes.Hide()
+        PanelBenchmark.Hide()
     End Sub
 
     Public Sub LabelHeadingModuleAttributes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingModuleAttributes.Click
@@ -329,8 +331,8 @@ PictureBox18.MouseMove
 
         CloseAllExceptMainForm()
         ResetAllLabels()
-        LabelPreference.BackColor = ColorBSelectedLabel
-        LabelPreference.ForeColor = ColorFselectedLabel
+        LabelGenerateAR.BackColor = ColorBSelectedLabel
+        LabelGenerateAR.ForeColor = ColorFselectedLabel
         Dim frm As New VIPDiscreteAspectRatio
         LabelClicked = sender
         OpenCLOSOForm(frm)

@@ -63,7 +63,7 @@ Partial Public Class VIPSplitContainer
         If DistanceNorm.SelectedIndex = 2 Then RalbeVoIOBJ = 3
 
         RalbeVoOrder = ComboBoxSeed.SelectedIndex
-        If RalbeVoOrder = -1 Then LoopSeedFlag = 1 ' loop with all seeds
+        If RalbeVoOrder = -1 Then LoopSeedFlag = 1 Else LoopSeedFlag = 0 ' loop with all seeds only when none is selected
 
         If ComboBoxCostType.SelectedIndex = 0 Then RalbeVoWeight = 0.0!
         If ComboBoxCostType.SelectedIndex = 1 Then RalbeVoWeight = Val(TextWeight.Text)
@@ -127,8 +127,8 @@ Partial Public Class VIPSplitContainer
                 End If
             Next num2
             ' A module counts as having no flow only when none of its costs to other modules
-            ' exceeds 0.001 and both forbidden-area entries are zero.
-            If flagno = 0 And ForbiddenAreaModules(num) = 0 And ForbiddenAreaModules(num2) = 0 Then
+            ' exceeds 0.001 and it is not a forbidden area.
+            If flagno = 0 And ForbiddenAreaModules(num) = 0 Then
                 CountNoFlowWarnings = CountNoFlowWarnings + 1
                 VIPMainForm.msg = "Module " & Str(num) & " has no flow."
                 VIPMainForm.msg = VIPMainForm.msg & vbLf & "Continue checking flow for other modules?"
@@ -338,6 +338,12 @@ Partial Public Class VIPSplitContainer
             VIPMainForm.RALBEVOfort(TempStringPF) ' Call RALBEVO
         Catch ex As Exception
             MsgBox(ex.ToString)
+            VIPMainForm.ToolStripProgressBar1.Value = 0
+            Me.Cursor = Cursors.Default
+            VIPMainForm.PictureBox1.Cursor = Cursors.SizeAll
+            TimerOptimizationClock.Stop()
+            TimerOptimizationClock.Dispose()
+            VIPMainForm.labelUnderRALBEVOBanner.Text = "Optimization failed due to an error in the RALBEVO engine."
             FileClose()
             Try
                 File.Delete(FileRALBEVO)
@@ -365,13 +371,11 @@ Partial Public Class VIPSplitContainer
             SetFileName(".ERR", FileInVIP, ErrorSpecfile)
             File.Delete(ErrorSpecfile)
         Catch errobj2 As Exception
-            MsgBox("Error in RALBEVO engine")
-            Exit Sub
+            MsgBox(errobj2.Message)
         End Try
 
 
-        ' Reset only after a run that gets this far, so the next click starts in single-seed mode
-        ' unless no seed is selected again.
+        ' Reset after a run that gets this far; each click sets it again from the seed selection.
         LoopSeedFlag = 0
 
         VIPMainForm.ToolStripProgressBar1.Value = 0
@@ -383,6 +387,7 @@ Partial Public Class VIPSplitContainer
 
         TimeEnd = System.DateTime.Now
         IntervalTime = TimerOptimizationClock.Interval
+        TimerOptimizationClock.Dispose()
 
         ' The time runs from TimeStart, taken when the label was clicked, so it includes the
         ' checks and any time spent answering message boxes, not just the engine call.

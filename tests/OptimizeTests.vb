@@ -41,6 +41,17 @@ Public Class OptimizeTests
         Next
     End Sub
 
+    <Fact> Public Sub Optimize_WarnsOfAModuleWithoutFlowAfterADeletedForbiddenArea()
+        MakeProject(8, 8, 4, 12, 12, 4, 5, 5)
+        ForbiddenAreaModules(4) = 1 ' module 4 made a forbidden area, then deleted
+        idCurrentModuleMainForm = 4
+        Answering(Sub() MF.buttonDelete.PerformClick(), Sub(f) Click(f, "Yes"))
+        For k = 1 To 3
+            MatrixFlow(3, k) = 0 : MatrixCost(3, k) = 0 : MatrixFlow(k, 3) = 0 : MatrixCost(k, 3) = 0
+        Next
+        Assert.Contains("Module  3 has no flow.", SaveAndOptimize().FirstOrDefault())
+    End Sub
+
     <Fact> Public Sub Optimize_LicensedKeepsAnAnchoredModuleInPlace()
         Dim flag = AuthorizationFlag, limit = ProductText(10)
         AuthorizationFlag = True : ProductText(10) = "10"

@@ -113,6 +113,8 @@ Public Class OutputTests
     <Fact>
     Public Sub PrintLayoutDataWithoutOptimizedLayoutSaysSo()
         Dim main = Project()
+        ' A saved project not yet optimized has no P3.OUT.
+        Assert.Contains("Unable to Print. Optimized Layout not found.", Answering(Sub() ClickOn(main.LabelPrintLayout)).Single())
         FileInVIP = ""
         Assert.Contains("Unable to Print. Optimized Layout not found.", Answering(Sub() ClickOn(main.LabelPrintLayout)).Single())
     End Sub
