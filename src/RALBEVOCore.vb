@@ -310,16 +310,16 @@ Module RALBEVOCore
     End Sub
 
     ''' <summary>
-    ''' Replaces everything from the first "." in the whole path with EXT, which must carry its own
-    ''' dot. For example, "proj.v1.vip" with ".PLT" gives "proj.PLT". Without a dot, EXT is
-    ''' appended.
+    ''' Replaces everything from the first "." in the file name with EXT, which must carry its own
+    ''' dot; a dot in a folder name is kept. For example, "proj.v1.vip" with ".PLT" gives
+    ''' "proj.PLT". Without a dot in the file name, EXT is appended.
     ''' </summary>
     Public Sub SetFileName(EXT As String, fname1 As String, ByRef fname2 As String)
 
         Dim lf As String, L1 As String, Lrev As String
 
         lf = Len(fname1)
-        L1 = InStr(1, fname1, ".", vbTextCompare)
+        L1 = InStr(InStrRev(Replace(fname1, "/", "\"), "\") + 1, fname1, ".", vbTextCompare)
         Lrev = CDbl(L1) - 1
 
         If L1 > 0 Then
@@ -532,7 +532,7 @@ Module RALBEVOCore
 
         XDouble = X
         IncDouble = Inc
-        XSNAPDOUBLE = XDouble / IncDouble
+        XSNAPDOUBLE = Math.Round(XDouble / IncDouble)
         XSNAP = XSNAPDOUBLE * IncDouble
         SNAPN = XSNAP
 
@@ -683,6 +683,7 @@ Module RALBEVOCore
         End Try
         If PlotFileHeader <> "PLOT" Then
             PlotFileOK = False
+            FileClose(3)
             Exit Sub
         End If
 
@@ -899,7 +900,7 @@ Module RALBEVOCore
         Dim OverlapY As Single
 
         BlocksDat(ClusterID, 18) = ClusterID
-        For BlockOne = 1 To Nblocks - 1
+        For BlockOne = 1 To Nblocks
 
             If BlocksDat(BlockOne, 17) >= 2 Then
                 NumberBlocksInCluster = 0
@@ -941,7 +942,7 @@ Module RALBEVOCore
     ''' <summary>
     ''' Writes the optimiser's text input file; the order of the records below is the file layout.
     ''' </summary>
-    Public Sub GenRALBEVOInp(FileName1 As String, ErrorType As String)
+    Public Sub GenRALBEVOInp(FileName1 As String, ByRef ErrorType As String)
 
         Dim ICON As Integer
         Dim I As Short, J As Short
@@ -951,6 +952,7 @@ Module RALBEVOCore
             IO.File.Delete(FileName1)
         Catch ex As Exception
             MsgBox(ex.ToString)
+            ErrorType = "File"
             Exit Sub
         End Try
 
@@ -959,6 +961,8 @@ Module RALBEVOCore
             FileOpen(1, FileName1, OpenMode.Output, OpenAccess.Write, OpenShare.LockReadWrite)
         Catch ex As Exception
             MsgBox(ex.ToString)
+            ErrorType = "File"
+            Exit Sub
         End Try
         If Title = "" Then Title = "No title has been specified for this problem."
         If Title = "786786786 786786786" Then Title = "BRIRARIA custom title"
@@ -983,7 +987,7 @@ Module RALBEVOCore
         PrintLine(1, RalbeVoEnclosure)
 
         For I = 1 To Nblocks
-            WriteLine(1, J, BlocksPadding(I, 1), BlocksPadding(I, 2), BlocksPadding(I, 3), BlocksPadding(I, 4))
+            WriteLine(1, I, BlocksPadding(I, 1), BlocksPadding(I, 2), BlocksPadding(I, 3), BlocksPadding(I, 4))
             For J = 0 To 16
                 Write(1, BlocksDat(I, J))
             Next J
@@ -1244,7 +1248,7 @@ Module RALBEVOCore
     ''' Removes the first entry equal to TermToDelete by shifting later entries down. It uses the
     ''' module-level K.
     ''' </summary>
-    Public Sub DeleteSort(Array1() As Single, NArray As Integer, TermToDelete As Integer)
+    Public Sub DeleteSort(Array1() As Single, ByRef NArray As Integer, TermToDelete As Integer)
 
         If NArray = 0 Then Exit Sub
         Dim ID As Integer
@@ -1254,6 +1258,7 @@ Module RALBEVOCore
                 Exit For
             End If
         Next
+        If ID = 0 Then Exit Sub
         For K = ID To NArray - 1
             Array1(K) = Array1(K + 1)
         Next
@@ -1309,6 +1314,7 @@ Module RALBEVOCore
 
         ControlFont = C.Font
         TextSize = g.MeasureString(C.Text, ControlFont)
+        g.Dispose()
         Return (CInt(TextSize.Height))
 
     End Function

@@ -137,11 +137,13 @@ Public Class WelsalioDrawLine
         pY2 = PixelsY(y2)
         ' Draw a line on the image
         graFix.DrawLine(drawPen, pX1, pY1, pX2, pY2)
+        drawPen.Dispose()
     End Sub
 
     ' Rectangle: Draw rectangle for two points (x1,y1) is the left   (x2,y2) is the opposite
     Public Sub Rectangle(ByVal x1 As Single, ByVal y1 As Single, _
                         ByVal x2 As Single, ByVal y2 As Single)
+        If drawPenR IsNot Nothing Then drawPenR.Dispose()
         drawPenR = New Pen(penColor, lineWidth)
         drawPenR.DashStyle = Style
         pX1 = PixelsX(x1)
@@ -167,6 +169,7 @@ Public Class WelsalioDrawLine
         Dim top As Single = bottom + dimX
         Dim right As Single = left + dimY
         Call Rectangle(bottom, left, top, right)
+        drawPen.Dispose()
     End Sub
 
     ' Two functions that draw a filled rectangle
@@ -189,6 +192,7 @@ Public Class WelsalioDrawLine
 
         ' Draw a rectangle on the image
         graFix.FillRectangle(fillColor, rectF)
+        drawPen.Dispose()
     End Sub
 
     Public Sub RectangleFN(ByVal x1 As Single, ByVal y1 As Single, _
@@ -201,6 +205,7 @@ Public Class WelsalioDrawLine
         Dim c As Single = a + dimX
         Dim d As Single = b + dimY
         Call RectangleF(a, b, c, d)
+        drawPen.Dispose()
     End Sub
 
     ' Draw a filled TRIANGLE UP
@@ -218,6 +223,7 @@ Public Class WelsalioDrawLine
 
             graFix.DrawLine(drawPen, pX - j, pY + 2 * j, pX + j, pY + 2 * j)
         Next
+        drawPen.Dispose()
     End Sub
     ' Draw a filled TRIANGLE DOWN
     Public Sub TriangleD(ByVal x As Single, ByVal y As Single, ByVal height As Single, ByVal color As Color)
@@ -231,6 +237,7 @@ Public Class WelsalioDrawLine
 
             graFix.DrawLine(drawPen, pX - j, pY - 2 * j, pX + j, pY - 2 * j)
         Next
+        drawPen.Dispose()
     End Sub
 
     ' Text: write the text centered around the given point
@@ -248,6 +255,7 @@ Public Class WelsalioDrawLine
         ' Write the text to the left of the given point
         pX1 = PixelsX(x)
         pY1 = PixelsY(y)
+        stF.Alignment = StringAlignment.Far
         stF.LineAlignment = StringAlignment.Near
         graFix.DrawString(Str, _
             StringFont, stringColor, pX1, pY1, stF)
@@ -256,6 +264,7 @@ Public Class WelsalioDrawLine
         ' Write the text to the right of the given point
         pX1 = PixelsX(x)
         pY1 = PixelsY(y)
+        stF.Alignment = StringAlignment.Near
         stF.LineAlignment = StringAlignment.Far
         graFix.DrawString(Str, _
             StringFont, stringColor, pX1, pY1, stF)
@@ -287,7 +296,7 @@ Public Class WelsalioDrawLine
         xmin1 = SNAP(xMin - dX / 10, gridSpacing)
         ymin1 = SNAP(yMin - dY / 10, gridSpacing)
         xmax1 = SNAP(xMax + dX / 10, gridSpacing)
-        ymax1 = SNAP(yMax + dX / 10, gridSpacing)
+        ymax1 = SNAP(yMax + dY / 10, gridSpacing)
         ncol = (xmax1 - xmin1) / gridSpacing
         nrow = (ymax1 - ymin1) / gridSpacing
         ' Past 200 lines in either direction, no grid is drawn at all.

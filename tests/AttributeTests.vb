@@ -30,8 +30,11 @@ Public Class AttributeTests
 
     <Fact> Public Sub GenerateAR_GeneratedAndTypedSetsAreStored()
         NewProject()
+        MinAspect = 1 : MaxAspect = 2
         ClickOn(Main.LabelGenerateAR)
         Dim frm = Embedded(Of VIPDiscreteAspectRatio)()
+        ' The proposed increment is a third of the range snapped to 0.1.
+        Assert.Equal(" .3", frm.textIncrement.Text)
         ' A refused value generates nothing and keeps the set ID.
         frm.textMinimumValue.Text = "0" : frm.textMaximumValue.Text = "2" : frm.textIncrement.Text = "0.5"
         Assert.Contains("Invalid Minimum Value", Answering(Sub() frm.buttonGenerate.PerformClick()))

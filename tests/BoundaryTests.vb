@@ -60,4 +60,20 @@ Public Class BoundaryTests
         Assert.Equal(3.0, Val(MF.DataGridView1(7, 0).Value))
     End Sub
 
+    <Fact> Public Sub Anchor_ThreeTouchingModulesAreOneContiguousGroup()
+        NewProject()
+        AddModule(4, 4) : AddModule(4, 4) : AddModule(4, 4)
+        ClickCell(MF.DataGridView1, 1, 2)
+        For k = 1 To 2
+            BlocksDat(k, 17) = 2 : BlocksDat(k, 1) = 4 * k - 4 : BlocksDat(k, 2) = 0
+            MF.LoadDataGridRow(k - 1)
+        Next
+        Dim f = Open(Of VIPAnchor)(Main.LabelAnchor)
+        ' Module 3 is placed by a click to the right of module 2, touching it.
+        ClickAt(f, f.pictureAnchor, "drawAnchor", 8.3, 0.2)
+        Answering(Sub() f.Close(), Sub(m) Click(m, "Yes"))
+        Assert.Equal(8.0!, BlocksDat(3, 1))
+        Assert.Equal({3.0!, 3.0!, 3.0!}, {BlocksDat(1, 17), BlocksDat(2, 17), BlocksDat(3, 17)})
+    End Sub
+
 End Class

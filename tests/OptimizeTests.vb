@@ -35,10 +35,27 @@ Public Class OptimizeTests
         Assert.True(cost > 0)
         Assert.Equal(Str(SNAPN(cost, 0.0001)), MF.textOptimizedCost.Text)
         Assert.Equal(Str(SNAPN(area, 0.0001)), MF.textEnclosingArea.Text)
+        ' Each module's padding record in the .INP (deleted after the run) starts with its number.
+        Dim inpFile = Path.ChangeExtension(FileInVIP, ".INP")
+        GenRALBEVOInp(inpFile, "None")
+        Dim inp = File.ReadAllLines(inpFile)
         For k = 1 To 3
             Assert.Equal(BlocksDat(k, 3), XYdim(k, 1))
             Assert.Equal(0, OvelappingModuleID(k))
+            Assert.StartsWith(k & ",", inp(5 + 2 * k))
         Next
+    End Sub
+
+    <Fact> Public Sub Optimize_ProjectFolderGoneStopsWithAMessage()
+        AuthorizationFlag = False
+        MakeProject(8, 8, 4, 12, 12, 4)
+        Dim folder = Path.Combine(Path.GetTempPath(), "optimizegone")
+        Directory.CreateDirectory(folder)
+        FileInVIP = Path.Combine(folder, "gone.VIP")
+        Answering(Sub() Main.SaveIconClicked())
+        Directory.Delete(folder, True)
+        Dim seen = Answering(Sub() Main.LabelOptimize_Click(Main.LabelOptimize, EventArgs.Empty))
+        Assert.StartsWith("Unable to continue.", seen.Last())
     End Sub
 
     <Fact> Public Sub Optimize_LicensedKeepsAnAnchoredModuleInPlace()
