@@ -193,15 +193,15 @@ Public Class VIPDiscreteAspectRatio
             Return False
         End If
 
-        ' Only one column is added, so setID may be at most one past the existing columns.
-        If setID > dataGridViewAspectRatio.Columns.Count Then
+        ' Columns are added until setID has its own, so a set may lie several columns past the last.
+        Do While setID > dataGridViewAspectRatio.Columns.Count
             dataGridViewAspectRatio.Columns.Add(Str(dataGridViewAspectRatio.Columns.Count),
                                                 "Set " & (CStr(dataGridViewAspectRatio.Columns.Count + 1)))
             dataGridViewAspectRatio.Columns.Item(dataGridViewAspectRatio.Columns.Count - 1).Width = 48
             dataGridViewAspectRatio.Columns.Item(dataGridViewAspectRatio.Columns.Count - 1).SortMode() = DataGridViewColumnSortMode.NotSortable
             SetRowHeader()
             RALBEVOCore.ARGenInitialSets = dataGridViewAspectRatio.Columns.Count
-        End If
+        Loop
         ' fill columns with values.
         ' Adjust values to snap it on to multiples of increments.
         I = 1
@@ -224,6 +224,10 @@ Public Class VIPDiscreteAspectRatio
             Index = Index + 1
             dataGridViewAspectRatio.Item(setID - 1, Index - 1).Value = Math.Round(highValue, 3)
         End If
+        ' Cells below the new values are cleared, so a longer old set leaves nothing behind.
+        For I = Index + 1 To RALBEVOCore.ARGenInitialRows
+            dataGridViewAspectRatio.Item(setID - 1, I - 1).Value = Nothing
+        Next I
 
         ' The current cell's editor still holds its text from before the fill; show the new value.
         dataGridViewAspectRatio.RefreshEdit()

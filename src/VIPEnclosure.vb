@@ -14,7 +14,8 @@ Public Class VIPEnclosure
             textEnclosureAR.Enabled = False
         Else
             radioEnclosureAR.Checked = True
-            textEnclosureAR.Text = RALBEVOCore.RalbeVoEnclosure
+            ' Shown as Val reads it back on close (a decimal point in every culture).
+            textEnclosureAR.Text = Trim(Str(RALBEVOCore.RalbeVoEnclosure))
         End If
 
         sizeForm.Height = 570
@@ -55,7 +56,7 @@ Public Class VIPEnclosure
                 RALBEVOCore.RalbeVoEnclosure = 1.0
             End If
             textEnclosureAR.Enabled = True
-            textEnclosureAR.Text = RALBEVOCore.RalbeVoEnclosure
+            textEnclosureAR.Text = Trim(Str(RALBEVOCore.RalbeVoEnclosure))
         End If
     End Sub
 End Class

@@ -379,9 +379,8 @@ Partial Public Class VIPMainForm
             End If
 
             If NBoundaryBlocks > 0 Then
-                ' The view is widened so every boundary corner from the second onward stays
-                ' visible.
-                For I = 2 To NUsersColumn
+                ' The view is widened so every boundary corner stays visible.
+                For I = 1 To NUsersColumn
                     If ColumnsXY(I, 1) < PictureBoxInstance.xMin Then PictureBoxInstance.xMin = ColumnsXY(I, 1)
                     If ColumnsXY(I, 2) < PictureBoxInstance.yMin Then PictureBoxInstance.yMin = ColumnsXY(I, 2)
                     If ColumnsXY(I, 1) > PictureBoxInstance.xMax Then PictureBoxInstance.xMax = ColumnsXY(I, 1)

@@ -447,8 +447,7 @@ Partial Class VIPMatrix
         Me.LabelIncrementTip.Name = "LabelIncrementTip"
         Me.LabelIncrementTip.Size = New System.Drawing.Size(1400, 30)
         Me.LabelIncrementTip.TabIndex = 3
-        Me.LabelIncrementTip.Text = "Right-click inecrements the celle value. & vblf & Right-click decrements the cell" & _
-    "e value."
+        Me.LabelIncrementTip.Text = "Left-click increments the cell value. Right-click decrements the cell value."
         Me.LabelIncrementTip.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'GroupBox1

@@ -364,7 +364,9 @@ Public Class VIPModulePreferences
             comboSameSize.Enabled = True
 
             ' Selecting the main form's current module raises comboSameSize_TextChanged, which
-            ' loads that module's values.
+            ' loads that module's values. When it is already selected, the index does not change and
+            ' nothing is raised, so the handler is called here.
+            If comboSameSize.SelectedIndex = idCurrentModuleMainForm - 1 Then comboSameSize_TextChanged(comboSameSize, EventArgs.Empty)
             comboSameSize.SelectedIndex = (idCurrentModuleMainForm - 1)
 
         End If
@@ -382,10 +384,14 @@ Public Class VIPModulePreferences
 
             comboSameSize.Enabled = False
 
-            ' Changing the index raises comboSameSize_TextChanged, which can disable and overwrite
-            ' the hard-module fields. The lines below re-enable them and reset length, width,
-            ' mobility and orientation, so they must stay after this line.
+            ' Changing the index raises comboSameSize_TextChanged, which can hide, disable and
+            ' overwrite the hard-module fields. The lines below show and re-enable them and reset
+            ' length, width, mobility and orientation, so they must stay after this line.
             comboSameSize.SelectedIndex = (Nblocks - 1) ' Just need a placeholder for a value
+
+            GroupBoxHardModuleDefaults.Visible = True
+
+            GroupBoxSoftModuleDefaults.Visible = False
 
             GroupBoxHardModuleDefaults.Enabled = True
 
@@ -615,6 +621,8 @@ Public Class VIPModulePreferences
     ''' radioFixed raises this handler again with radioMayRotate unchecked, which ends the cycle.
     ''' </summary>
     Private Sub radioMayFlip_CheckedChanged(sender As Object, e As EventArgs) Handles radioMayRotate.CheckedChanged
+        If FormLoading = True Then Return
+
         If radioAnchored.Checked = True Then
             If radioMayRotate.Checked = True Then
                 'Then user is attempting to enable flipping of an anchored module

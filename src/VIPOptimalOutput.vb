@@ -490,7 +490,7 @@ Public Class VIPOptimalOutput
         ' The window is widened further so the boundary points checked here are not clipped.
         If NBoundaryBlocks > 0 Then
             With DrawOptimalOutput
-                For I = 2 To NUsersColumn
+                For I = 1 To NUsersColumn
                     If ColumnsXY(I, 1) < .xMin Then .xMin = ColumnsXY(I, 1)
                     If ColumnsXY(I, 2) < .yMin Then .yMin = ColumnsXY(I, 2)
                     If ColumnsXY(I, 1) > .xMax Then .xMax = ColumnsXY(I, 1)
@@ -660,6 +660,8 @@ Public Class VIPOptimalOutput
         If Nblocks = 0 Then Exit Sub
         ' The flag marks a drag in progress until MouseUp clears it.
         PMouseDown = True
+        ' A reversed move's red warning (MouseUp) lasts until the next press.
+        LabelTipForUserOnMouseMove.ForeColor = Color.Black
         x0 = DrawOptimalOutput.XCoord(e.X)
         y0 = DrawOptimalOutput.YCoord(e.Y)
         XMouse0 = x0
@@ -840,7 +842,6 @@ Public Class VIPOptimalOutput
             If NOverlaped > 0 Then
                 LabelTipForUserOnMouseMove.ForeColor = Color.Red
                 LabelTipForUserOnMouseMove.Text = "Move to place Module " & Str(IBUSOptDisplay) & " in overlapped position has been reversed."
-                LabelTipForUserOnMouseMove.ForeColor = Color.Black
             End If
         End If
     End Sub

@@ -17,8 +17,15 @@ Public Class VIPUnits
 
     Private Sub buttonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonOK.Click
 
-        ' CSng throws on blank or non-numeric text, after the earlier slots have already been
+        ' CSng throws on blank or non-numeric text, so such a box is refused before any slot is
         ' overwritten.
+        For Each box In {textLength, textWidth, textArea, textMinAR, textMaxAR}
+            If Not IsNumeric(box.Text) Then
+                MsgBox("Error:Enter a number in every box")
+                box.Focus()
+                Exit Sub
+            End If
+        Next
         BUSDefaults(1) = CSng(textLength.Text)
         BUSDefaults(2) = CSng(textWidth.Text)
         BUSDefaults(3) = CSng(textArea.Text)

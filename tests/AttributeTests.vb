@@ -12,6 +12,13 @@ Public Class AttributeTests
 
     <Fact> Public Sub Preferences_SoftDefaultsAreCheckedStoredAndUsedByPlus()
         NewProject()
+        ' The units form refuses a blank box before it changes any default.
+        Dim units As New VIPUnits
+        units.Show()
+        units.textLength.Text = "12" : units.textWidth.Text = ""
+        Assert.NotEmpty(Answering(Sub() units.buttonOK.PerformClick()))
+        Assert.Equal(5.0!, BUSDefaults(1))
+        units.Dispose()
         AddModule(8, 8)
         ClickOn(Main.LabelPreference)
         Dim frm = Embedded(Of VIPModulePreferences)()
@@ -26,6 +33,17 @@ Public Class AttributeTests
         MF.ButtonCreate.PerformClick()
         Assert.Equal("Soft", MF.DataGridView1(0, 1).Value)
         Assert.Equal(60.0!, BlocksDat(2, 9))
+        ' Hard mode with a stored May Rotate: an untouched form closes without asking.
+        BUSDefaults(6) = 1 : BUSDefaults(8) = 2
+        ClickOn(Main.LabelPreference)
+        Assert.Empty(GoHome())
+        ' Same size as the current (last, soft) module, already the combo's item, loads it.
+        ClickOn(Main.LabelPreference)
+        frm = Embedded(Of VIPModulePreferences)()
+        ClickOn(frm.radioCreateSameSize)
+        Assert.True(frm.GroupBoxSoftModuleDefaults.Visible)
+        Assert.Equal("60", frm.textModuleArea.Text)
+        Answering(Sub() ClickOn(Main.LabelHeadingHome), Sub(f) Click(f, "No"))
     End Sub
 
     <Fact> Public Sub GenerateAR_GeneratedAndTypedSetsAreStored()
@@ -51,6 +69,16 @@ Public Class AttributeTests
         Assert.Equal(2, NDiscreteSets)
         Assert.Equal({3, 2}, {NDiscI(1), NDiscI(2)})
         Assert.Equal({1.0!, 1.5!, 2.0!, 0.8!, 1.25!}, {Discrete(1, 1), Discrete(1, 2), Discrete(1, 3), Discrete(2, 1), Discrete(2, 2)})
+        ' A shorter regenerated set 1 drops its old third value; set 16 gets its own column.
+        ClickOn(Main.LabelGenerateAR)
+        frm = Embedded(Of VIPDiscreteAspectRatio)()
+        frm.textMinimumValue.Text = "1" : frm.textMaximumValue.Text = "1.5" : frm.textIncrement.Text = "0.5"
+        frm.buttonGenerate.PerformClick()
+        frm.upDownSetID.Value = 16
+        frm.buttonGenerate.PerformClick()
+        Assert.Equal(1.0, frm.dataGridViewAspectRatio(15, 0).Value)
+        GoHome()
+        Assert.Equal(2, NDiscI(1))
     End Sub
 
     <Fact> Public Sub Matrices_TypedUnitCostAndImportedFlowGiveCost()
@@ -78,6 +106,15 @@ Public Class AttributeTests
         Assert.Equal({4.0!, 2.0!, 5.0!, 5.0!}, {MatrixFlow(1, 2), MatrixFlow(1, 3), MatrixFlow(2, 3), MatrixFlow(3, 2)})
         Assert.Equal({2.5!, 2.5!, 1.0!}, {MatrixUnit(1, 2), MatrixUnit(2, 1), MatrixUnit(1, 3)})
         Assert.Equal({10.0!, 10.0!, 2.0!}, {MatrixCost(1, 2), MatrixCost(2, 1), MatrixCost(1, 3)})
+        ' Element by element, a blank last line is passed over.
+        ClickOn(Main.LabelMatrices)
+        frm = Embedded(Of VIPMatrix)()
+        ClickOn(frm.OptionFlow)
+        ClickOn(frm.OptionImportElementByElement)
+        File.WriteAllText(csv, "1,3,7" & vbLf & vbLf)
+        Answering(Sub() frm.ButtonImport.PerformClick(), Sub(f) TypeFileName(f, csv))
+        GoHome()
+        Assert.Equal(7.0!, MatrixFlow(1, 3))
     End Sub
 
     <Fact> Public Sub PDPoints_ChosenPresetsAreStoredOnYesOnly()
@@ -115,6 +152,17 @@ Public Class AttributeTests
         ClickOn(Embedded(Of VIPEnclosure)().radioNone)
         GoHome()
         Assert.Equal(0.0!, RalbeVoEnclosure)
+        ' Opened and closed under a decimal-comma culture, the ratio keeps its fraction.
+        RalbeVoEnclosure = 1.5
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            ClickOn(Main.LabelEnclosureAspectRatios)
+            GoHome()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Assert.Equal(1.5!, RalbeVoEnclosure)
     End Sub
 
 End Class
