@@ -648,85 +648,85 @@ Public Class VIPMatrix
 
         ' Finally closes the file, so a line that fails to read or parse does not leave it open.
         Try
-            Do Until EOF(1)
+        Do Until EOF(1)
 
-                InputLine = LineInput(1)
+            InputLine = LineInput(1)
 
-                ' Every character except digits, comma and period becomes a space, so signs and
-                ' exponents are lost. For example "a,-3.5,1e2" becomes " , 3.5,1 2", and Val reads the
-                ' fields as 0, 3.5 and 12.
-                Data = System.Text.RegularExpressions.Regex.Replace(InputLine, "[^\d,.]", " ")
-                TempArray = New ArrayList()
-                TempArray.AddRange(Data.Split(","c))
+            ' Every character except digits, comma and period becomes a space, so signs and
+            ' exponents are lost. For example "a,-3.5,1e2" becomes " , 3.5,1 2", and Val reads the
+            ' fields as 0, 3.5 and 12.
+            Data = System.Text.RegularExpressions.Regex.Replace(InputLine, "[^\d,.]", " ")
+            TempArray = New ArrayList()
+            TempArray.AddRange(Data.Split(","c))
 
-                MaxColNumber = CharCount(Data, ",", False) + 1
+            MaxColNumber = CharCount(Data, ",", False) + 1
 
-                K = K + 1
-                ' Row K gets one value per field. Fields beyond Nblocks are dropped by the bounds
-                ' check in ConUpdate. The import stops after Nblocks rows.
-                If Option60.Checked Then
-                    For J = 1 To MaxColNumber
-                        VV = Val(TempArray(J - 1))
-                        If K = J Then VV = 0.0
-                        ConUpdate(K, J, VV)
-                    Next
-                    If K = Nblocks Then
-                        MsgBox("Full matrix with " & K & " rows has been imported.")
-                        Exit Do
-                    End If
+            K = K + 1
+            ' Row K gets one value per field. Fields beyond Nblocks are dropped by the bounds
+            ' check in ConUpdate. The import stops after Nblocks rows.
+            If Option60.Checked Then
+                For J = 1 To MaxColNumber
+                    VV = Val(TempArray(J - 1))
+                    If K = J Then VV = 0.0
+                    ConUpdate(K, J, VV)
+                Next
+                If K = Nblocks Then
+                    MsgBox("Full matrix with " & K & " rows has been imported.")
+                    Exit Do
+                End If
+            End If
+
+            ' Upper triangle: line K holds the Nblocks-K values right of the diagonal in row K,
+            ' and each is mirrored. With Nblocks=4, lines carry 3, 2 and 1 values. The first line
+            ' with a different count ends the import, and the rows read so far are kept.
+            If Option61.Checked Then
+                Dim MaxRowNumber As Integer
+                MaxRowNumber = Nblocks - K
+                If MaxColNumber <> MaxRowNumber Then
+                    Exit Do
+                End If
+                For J = 1 To MaxRowNumber
+                    VV = Val(TempArray(J - 1))
+                    ConUpdate(K, J + K, VV)
+                    ConUpdate(J + K, K, VV)
+                Next
+            End If
+
+            ' Lower triangle: line K holds the K values left of the diagonal in row K+1, and each
+            ' is mirrored. With Nblocks=4, lines carry 1, 2 and 3 values for rows 2, 3 and 4.
+            If Option62.Checked Then
+                If MaxColNumber <> K Or K > Nblocks - 1 Then
+                    Exit Do
+                End If
+                For J = 1 To MaxColNumber
+                    VV = Val(TempArray(J - 1))
+                    ConUpdate(K + 1, J, VV)
+                    ConUpdate(J, K + 1, VV)
+                Next
+            End If
+
+            ' Each line is "i,j,value". A line with fewer than three fields, such as a blank last
+            ' line, is passed over. A diagonal element is stored as 0.
+            If OptionImportElementByElement.Checked Then
+
+                Dim EI, EJ As Integer
+
+                If TempArray.Count < 3 Then Continue Do
+
+                EI = Val(TempArray(0))
+                EJ = Val(TempArray(1))
+                VV = Val(TempArray(2))
+
+                If EI = EJ Then VV = 0.0
+
+                ConUpdate(EI, EJ, VV)
+                If CheckBox1.Checked Then 'Not possible to link the input element to the mouse pointer position.
+                    ConUpdate(EJ, EI, VV)
                 End If
 
-                ' Upper triangle: line K holds the Nblocks-K values right of the diagonal in row K,
-                ' and each is mirrored. With Nblocks=4, lines carry 3, 2 and 1 values. The first line
-                ' with a different count ends the import, and the rows read so far are kept.
-                If Option61.Checked Then
-                    Dim MaxRowNumber As Integer
-                    MaxRowNumber = Nblocks - K
-                    If MaxColNumber <> MaxRowNumber Then
-                        Exit Do
-                    End If
-                    For J = 1 To MaxRowNumber
-                        VV = Val(TempArray(J - 1))
-                        ConUpdate(K, J + K, VV)
-                        ConUpdate(J + K, K, VV)
-                    Next
-                End If
+            End If
 
-                ' Lower triangle: line K holds the K values left of the diagonal in row K+1, and each
-                ' is mirrored. With Nblocks=4, lines carry 1, 2 and 3 values for rows 2, 3 and 4.
-                If Option62.Checked Then
-                    If MaxColNumber <> K Or K > Nblocks - 1 Then
-                        Exit Do
-                    End If
-                    For J = 1 To MaxColNumber
-                        VV = Val(TempArray(J - 1))
-                        ConUpdate(K + 1, J, VV)
-                        ConUpdate(J, K + 1, VV)
-                    Next
-                End If
-
-                ' Each line is "i,j,value". A line with fewer than three fields, such as a blank last
-                ' line, is passed over. A diagonal element is stored as 0.
-                If OptionImportElementByElement.Checked Then
-
-                    Dim EI, EJ As Integer
-
-                    If TempArray.Count < 3 Then Continue Do
-
-                    EI = Val(TempArray(0))
-                    EJ = Val(TempArray(1))
-                    VV = Val(TempArray(2))
-
-                    If EI = EJ Then VV = 0.0
-
-                    ConUpdate(EI, EJ, VV)
-                    If CheckBox1.Checked Then 'Not possible to link the input element to the mouse pointer position.
-                        ConUpdate(EJ, EI, VV)
-                    End If
-
-                End If
-
-            Loop
+        Loop
         Finally
             FileClose(1)
         End Try
