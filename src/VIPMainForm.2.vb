@@ -5,8 +5,8 @@ Partial Public Class VIPMainForm
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' SavePreviousProject sets ICancel to 1 only when the user answers Cancel, and only that
-    ''' answer keeps the window open.
+    ''' SavePreviousProject sets ICancel to 1 when the user answers Cancel, cancels the file
+    ''' dialog or the save fails, and only then the window stays open.
     ''' </summary>
     Private Sub VIPMainForm_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
@@ -396,8 +396,8 @@ Partial Public Class VIPMainForm
 
     End Sub
     ''' <summary>
-    ''' Asks to save only when Nblocks is above 1 and the project is unsaved. Any runtime error sets
-    ''' FileSaveError and returns, leaving ICancel as it was.
+    ''' Asks to save only when Nblocks is above 0 and the project is unsaved. Any runtime error sets
+    ''' FileSaveError and ICancel to 1, so the caller stops before the unsaved data is lost.
     ''' </summary>
     Public Sub SavePreviousProject()
         On Error GoTo Err_VIPMainForm_FormClosing
@@ -408,7 +408,7 @@ Partial Public Class VIPMainForm
         '*************************************************
         Dim msg As String
         ICancel = 0
-        If Nblocks > 1 And ProjectSaved = False Then
+        If Nblocks > 0 And ProjectSaved = False Then
             msg = "Save previous project?"  ' Define message.
             ' Yes, No and Cancel buttons with a question icon and Yes as the default. Any answer
             ' other than Yes or Cancel leaves ICancel at 0.
@@ -420,10 +420,10 @@ Partial Public Class VIPMainForm
                 ' Otherwise the project is written back to FileInVIP.
                 If FileInVIP = "" Or SaveAsClicked = True Then
                     SaveFileDialog1.Filter = ("VIP-RALBEVO input(*.VIP) |*.VIP")
-                    SaveFileDialog1.ShowDialog()
-                    ' An empty name means the dialog gave no file, so nothing is saved and ICancel
-                    ' stays 0.
-                    If SaveFileDialog1.FileName = "" Then
+                    ' A cancelled dialog (its FileName may still hold an earlier choice) or an empty
+                    ' name saves nothing and sets ICancel to 1, as Cancel does.
+                    If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Or SaveFileDialog1.FileName = "" Then
+                        ICancel = 1
                         Exit Sub
                     End If
                     FileInVIP = SaveFileDialog1.FileName
@@ -438,6 +438,8 @@ Partial Public Class VIPMainForm
         Exit Sub
 Err_VIPMainForm_FormClosing:
         FileSaveError = True
+        ICancel = 1
+        MsgBox("Project not saved: " & Err.Description)
     End Sub
 
 End Class

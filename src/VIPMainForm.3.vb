@@ -133,6 +133,7 @@ Partial Public Class VIPMainForm
         End If
 
         maxLengthOfModule = 0
+        NumberOfAnchoredModules = 0
         ' Each module record is 18 singles: columns 0 to 16 here and column 17 read separately
         ' below.
         For i = 1 To Nblocks         'CMS,CMX,CMY,FMS,FMX,FMY,AMS,AMX,AMY,XM,YM,AL,AM,TM,TL,SM,FOB,IROT
@@ -165,6 +166,8 @@ Partial Public Class VIPMainForm
                 BlocksDat(i, 17) = BlocksDat(i, 17) - 10
                 ForbiddenAreaModules(i) = 1
             End If
+            ' Counted here, as StartProject ran before the modules were read.
+            If BlocksDat(i, 17) > 0 Then NumberOfAnchoredModules += 1
 
             XYCenDIM1(i)
 
@@ -363,11 +366,15 @@ Partial Public Class VIPMainForm
         ToolStripProgressBar1.Value = 300
         ToolStripProgressBar1.Value = 0
 
-        ' Nothing compares equal to an empty string here, so an empty title leaves the text box
-        ' unchanged.
+        ' Nothing compares equal to an empty string here, so an empty title shows the prompt text,
+        ' as StartProject does.
         If Title <> Nothing Then
             ProjectTitleText.ForeColor = Color.Black 'Changed from Blue
             ProjectTitleText.Text = Title
+        Else
+            ProjectTitleText.ForeColor = Color.Gray
+            ProjectTitleText.Text = "Type in a title to identify the project."
+            NoTitle = True
         End If
 
         FileClose(1)

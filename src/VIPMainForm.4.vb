@@ -94,6 +94,7 @@ Partial Public Class VIPMainForm
 
         'Input WSBuffer Data frpm each line and populate the global BlocksDat() array.
         maxLengthOfModule = 0
+        NumberOfAnchoredModules = 0
         For I = 1 To Nblocks
             For J = 0 To 16
                 Input(1, BlocksDat(I, J))
@@ -105,6 +106,8 @@ Partial Public Class VIPMainForm
                 BlocksDat(I, 17) = BlocksDat(I, 17) - 10
                 ForbiddenAreaModules(I) = 1 'True
             End If
+            ' Counted here, as StartProject ran before the modules were read.
+            If BlocksDat(I, 17) > 0 Then NumberOfAnchoredModules += 1
 
             XYCenDIM1(I) 'This sub. takes the upper left BlocksDat coords for a block and finds its XYCen coords.
 
@@ -258,10 +261,14 @@ Partial Public Class VIPMainForm
         ToolStripProgressBar1.Value = 300
         ToolStripProgressBar1.Value = 0
         ' In VB, comparing a String to Nothing is also true for an empty string, so an empty title
-        ' leaves the text box unchanged.
+        ' shows the prompt text, as StartProject does.
         If Not Title = Nothing Then
             ProjectTitleText.ForeColor = Color.Black
             ProjectTitleText.Text = Title
+        Else
+            ProjectTitleText.ForeColor = Color.Gray
+            ProjectTitleText.Text = "Type in a title to identify the project."
+            NoTitle = True
         End If
         FileClose(1)
         ProjectSaved = True
@@ -294,12 +301,12 @@ Partial Public Class VIPMainForm
         Else
             If BlocksDat(idCurrentModuleMainForm, 10) < 0.001 Then
                 MsgBox("Soft module display not possible. Lower bound on the Aspect Ratio of " +
-                          "Module " & Str(RALBEVOCore.I) & " is not specified correctly. " +
+                          "Module " & Str(idCurrentModuleMainForm) & " is not specified correctly. " +
                            "It must be a reasonable positive value.")
                 Exit Sub
             ElseIf BlocksDat(idCurrentModuleMainForm, 11) < 0.001 Then
                 MsgBox("Soft module display not possible. Upper bound on the Aspect Ratio of " +
-                    "Module " & Str(RALBEVOCore.I) & " is not specified correctly. " +
+                    "Module " & Str(idCurrentModuleMainForm) & " is not specified correctly. " +
                      "It must be a reasonable positive value.")
                 Exit Sub
             Else
@@ -379,9 +386,8 @@ Partial Public Class VIPMainForm
             End If
 
             If NBoundaryBlocks > 0 Then
-                ' The view is widened so every boundary corner from the second onward stays
-                ' visible.
-                For I = 2 To NUsersColumn
+                ' The view is widened so every boundary corner stays visible.
+                For I = 1 To NUsersColumn
                     If ColumnsXY(I, 1) < PictureBoxInstance.xMin Then PictureBoxInstance.xMin = ColumnsXY(I, 1)
                     If ColumnsXY(I, 2) < PictureBoxInstance.yMin Then PictureBoxInstance.yMin = ColumnsXY(I, 2)
                     If ColumnsXY(I, 1) > PictureBoxInstance.xMax Then PictureBoxInstance.xMax = ColumnsXY(I, 1)
@@ -507,7 +513,8 @@ Partial Public Class VIPMainForm
 #Region "START PROJECT Btn subroutine"
     ''' <summary>
     ''' When called from OpenVIPFile, this runs before the new file is read, so Nblocks, Title and
-    ''' BlocksDat still hold the earlier values here.
+    ''' BlocksDat still hold the earlier values here; the open routines set the title and the
+    ''' anchored-module count again from the file.
     ''' </summary>
     Public Sub StartProject()
         ReturnFromDataChange = False

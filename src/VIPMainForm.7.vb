@@ -19,13 +19,15 @@ Partial Public Class VIPMainForm
         VIPSplitContainer.ResetAllLabels()
         '
         '   Save project data?  If so, do that first.
-        If (Nblocks > 1 And (Not ProjectSaved)) Then
+        If (Nblocks > 0 And (Not ProjectSaved)) Then
             msg = "Save previous project?" '   define message.
             style = 3 ' 0 = ok only; vbYesNoCancel = 3  Defines Yes, No, Cancel buttons.
             Response = MsgBox(msg, style)
             If Response = vbYes Then   ' User chose Yes.
                 menuSave()
                 'save project; this routine includes a file dialog box
+                ' A cancelled file dialog saves nothing, so the project is kept.
+                If Not ProjectSaved Then Exit Sub
             End If
 
             If Response = vbCancel Then    ' User chose Cancel.
@@ -137,10 +139,9 @@ Partial Public Class VIPMainForm
         '   use that file.
         If (FileInVIP = "" Or SaveAsClicked = True) Then
             SaveFileDialog1.Filter = "VIP-RALBEVO input(*.VIP) |*.VIP"
-            SaveFileDialog1.ShowDialog()
-            ' An empty name from the dialog goes to FileSaveErrorExit, so FileSaveError is True
-            ' and nothing is written.
-            If SaveFileDialog1.FileName = "" Then
+            ' A cancelled dialog (its FileName may still hold an earlier choice) or an empty name
+            ' goes to FileSaveErrorExit, so FileSaveError is True and nothing is written.
+            If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Or SaveFileDialog1.FileName = "" Then
                 GoTo FileSaveErrorExit
             Else
                 FN = SaveFileDialog1.FileName
@@ -229,8 +230,9 @@ FileSaveErrorExit:
 
             'show progress at all frames
             A = BlocksDat(idCurrentModuleMainForm, 9)
-            If BlocksDat(idCurrentModuleMainForm, 10) < 0.001 Then MsgBox("Lower bound on the Aspect Ratio of Module " & Str(I) & " is not specified correctly. It must be a reasonable positive value.")
-            If BlocksDat(idCurrentModuleMainForm, 11) < 0.001 Then MsgBox("Upper bound on the Aspect Ratio of Module " & Str(I) & " is not specified correctly. It must be a reasonable positive value.")
+            ' A wrong bound stops the animation first, so the message is shown once.
+            If BlocksDat(idCurrentModuleMainForm, 10) < 0.001 Then ClearSoftModuleDisplay() : MsgBox("Lower bound on the Aspect Ratio of Module " & Str(idCurrentModuleMainForm) & " is not specified correctly. It must be a reasonable positive value.") : Exit Sub
+            If BlocksDat(idCurrentModuleMainForm, 11) < 0.001 Then ClearSoftModuleDisplay() : MsgBox("Upper bound on the Aspect Ratio of Module " & Str(idCurrentModuleMainForm) & " is not specified correctly. It must be a reasonable positive value.") : Exit Sub
             LB = BlocksDat(idCurrentModuleMainForm, 10)
             UB = BlocksDat(idCurrentModuleMainForm, 11)
             ' Linear step through the range. For example, LB = 0.5, UB = 2 and KK = 50 give ar =

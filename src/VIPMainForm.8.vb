@@ -137,15 +137,15 @@ Partial Public Class VIPMainForm
                     DataGridView1.Rows(idCurrentModuleMainForm - 1).Selected = True
                     ' *******************
                 End If
-
-                ' The tooltip shows the id the next created module will get, one past the current
-                ' count.
-                toolTipMain.SetToolTip(ButtonCreate, _
-                    "Create new (Module:" + Str(Nblocks + 1) + ")")
-
-                labelToolTipPictureBox.Text = "Total Modules:" + Str(Nblocks)
-                ProjectSaved = False
             End If
+
+            ' The tooltip shows the id the next created module will get, one past the current
+            ' count.
+            toolTipMain.SetToolTip(ButtonCreate, _
+                "Create new (Module:" + Str(Nblocks + 1) + ")")
+
+            labelToolTipPictureBox.Text = "Total Modules:" + Str(Nblocks)
+            ProjectSaved = False
         End If
     End Sub
 
@@ -380,21 +380,6 @@ Partial Public Class VIPMainForm
 
             VIPSplitContainer.CloseAllExceptMainForm()
 
-            ' BUSDefaults entries 1 to 5 fill length, width, area and the minimum and maximum
-            ' aspect ratio. Str adds a leading space for positive numbers.
-            VIPModulePreferences.textHardModuleLength.Text = Str(BUSDefaults(1))
-            VIPModulePreferences.textHardModuleWidth.Text = Str(BUSDefaults(2))
-            VIPModulePreferences.textModuleArea.Text = Str(BUSDefaults(3))
-            VIPModulePreferences.textMinAR.Text = Str(BUSDefaults(4))
-            VIPModulePreferences.textMaxAR.Text = Str(BUSDefaults(5))
-
-            ' Add item to combo box, if needed
-            If VIPModulePreferences.comboSameSize.Items.Count < Nblocks Then
-                For I = VIPModulePreferences.comboSameSize.Items.Count + 1 To Nblocks
-                    VIPModulePreferences.comboSameSize.Items.Add(I)
-                Next
-            End If
-
             VIPSplitContainer.ResetAllLabels()
 
             Dim frm As New VIPModulePreferences
@@ -412,6 +397,22 @@ Partial Public Class VIPMainForm
 
             ' Show the child form
             frm.Show()
+
+            ' The defaults go to the form shown, after its Load has filled it.
+            ' BUSDefaults entries 1 to 5 fill length, width, area and the minimum and maximum
+            ' aspect ratio. Str adds a leading space for positive numbers.
+            frm.textHardModuleLength.Text = Str(BUSDefaults(1))
+            frm.textHardModuleWidth.Text = Str(BUSDefaults(2))
+            frm.textModuleArea.Text = Str(BUSDefaults(3))
+            frm.textMinAR.Text = Str(BUSDefaults(4))
+            frm.textMaxAR.Text = Str(BUSDefaults(5))
+
+            ' Add item to combo box, if needed
+            If frm.comboSameSize.Items.Count < Nblocks Then
+                For I = frm.comboSameSize.Items.Count + 1 To Nblocks
+                    frm.comboSameSize.Items.Add(I)
+                Next
+            End If
         End With
     End Sub
 
@@ -519,15 +520,16 @@ Partial Public Class VIPMainForm
             ' *** Restore DataGridView1 size and location
             ' *** if it was earlier expanded
 
-            TableSqueezed = True
+            TableSqueezed = False
             labelUnderRALBEVOBanner.Visible = True
             PictureBoxBanner.Visible = True
             PictureBoxVIPLogo.Visible = True
 
             MySize.Width = DataGridView1.Width
-            ' *** Subtract logo picture box height and underline height from DataGridView1
+            ' *** Subtract banner picture box height and underline height from DataGridView1, as
+            ' *** added when the banner was hidden
             MySize.Height = DataGridView1.Height - _
-                                   (PictureBoxVIPLogo.Height + 5 + _
+                                   (PictureBoxBanner.Height + 5 + _
                                    labelUnderRALBEVOBanner.Height + 5)
 
             DataGridView1.Size = MySize

@@ -367,6 +367,8 @@ Partial Public Class VIPMainForm
             e.PageSettings.Margins.Top = f1
             e.Graphics.DrawString("VIP-RALBEVO 10 Project: " & Title & " (Module Data)", f, brash, a + 110, b)
 
+            ' Each font and brush is disposed before the next replaces it.
+            f.Dispose() : brash.Dispose()
             f = New Font("Arial", 10, FontStyle.Bold)
             brash = New SolidBrush(Color.Black)
             e.Graphics.DrawString("ID", f, brash, a, b + 30)
@@ -382,6 +384,7 @@ Partial Public Class VIPMainForm
             e.Graphics.DrawString("AR-UB", f, brash, a + 610, b + 30)
             e.Graphics.DrawString("AR-Set", f, brash, a + 670, b + 30)
 
+            f.Dispose() : brash.Dispose()
             f = New Font("Arial", 10)
             brash = New SolidBrush(Color.Black)
             Dim II As Integer
@@ -419,6 +422,7 @@ Partial Public Class VIPMainForm
                 ' Stops after the last module, so the final page may hold fewer than 22 rows.
                 If Not (II < Nblocks) Then Exit For
             Next II
+            f.Dispose() : brash.Dispose()
 
             prCount += 1
             If Nblocks > perPage Then
@@ -472,7 +476,7 @@ Partial Public Class VIPMainForm
                 MsgBox("Printer is offline. Please check the printer status and try again.")
             End If
         Catch ex As Exception
-            MsgBox(ex)
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

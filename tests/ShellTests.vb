@@ -47,6 +47,21 @@ Public Class ShellTests
         Assert.Equal(2, Nblocks)
         Assert.Equal(10.0!, BlocksDat(1, 3))
         Assert.Equal(5.0!, MatrixFlow(2, 1))
+        ' A zero AR bound of the soft module being animated stops the animation with one message
+        ' naming the module.
+        AddModule(0, 0, 50)
+        BlocksDat(3, 10) = 0
+        Dim said = Answering(Sub()
+                                 For k = 1 To 20 : Application.DoEvents() : Threading.Thread.Sleep(100) : Next
+                             End Sub)
+        Assert.Single(said, Function(t) t.StartsWith("Lower bound on the Aspect Ratio of Module  3 "))
+        ' Deleting the only module leaves an unsaved, empty project.
+        NewProject()
+        AddModule(8, 8)
+        ProjectSaved = True
+        Answering(Sub() MF.buttonDelete.PerformClick(), Sub(f) Click(f, "Yes"))
+        Assert.False(ProjectSaved)
+        Assert.Equal("Create new (Module: 1)", MF.toolTipMain.GetToolTip(MF.ButtonCreate))
     End Sub
 
     <Fact> Public Sub NewSaveSaveAsAndOpen()
@@ -56,6 +71,7 @@ Public Class ShellTests
         NewProject()
         AddModule(8, 8)
         AddModule(4, 12)
+        ClickCell(MF.DataGridView1, 1, 1)
         FileInVIP = Path.Combine(dir, "A.VIP")
         Dim said = Answering(Sub() Main.SaveIconClicked())
         Assert.Contains(said, Function(t) t.Contains("saved to"))
@@ -67,6 +83,21 @@ Public Class ShellTests
         Answering(Sub() Main.OpenIconClicked(), Sub(f) TypeFileName(f, other))
         Assert.Equal(2, Nblocks)
         Assert.Equal(12.0!, BlocksDat(2, 4))
+        Assert.Equal(1, NumberOfAnchoredModules)
+        ' New asks to save one unsaved module; a cancelled save dialog keeps the project and, for
+        ' New as for Open, writes nothing to the file the dialog last named (B.VIP).
+        NewProject()
+        AddModule(8, 8)
+        said = Answering(Sub() Main.NewIconClicked(), Sub(f) Click(f, "Yes"))
+        Assert.Contains("Save previous project?", said)
+        Assert.Equal(1, Nblocks)
+        Answering(Sub() Main.OpenIconClicked(), Sub(f) Click(f, "Yes"))
+        Assert.Equal({"", "1"}, {FileInVIP, CStr(Nblocks)})
+        ' A save that fails before Open keeps the project and says so.
+        FileInVIP = Path.Combine(dir, "missing", "C.VIP")
+        said = Answering(Sub() Main.OpenIconClicked(), Sub(f) TypeFileName(f, other))
+        Assert.Contains(said, Function(t) t.StartsWith("Project not saved"))
+        Assert.Equal(1, Nblocks)
     End Sub
 
     <Fact> Public Sub OptimizationSettings_AreCheckedAndSavedWithTheProject()
