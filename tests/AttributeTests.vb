@@ -44,6 +44,7 @@ Public Class AttributeTests
         Assert.True(frm.GroupBoxSoftModuleDefaults.Visible)
         Assert.Equal("60", frm.textModuleArea.Text)
         Answering(Sub() ClickOn(Main.LabelHeadingHome), Sub(f) Click(f, "No"))
+        BUSDefaults(8) = 1 ' later tests' modules are fixed again
     End Sub
 
     <Fact> Public Sub GenerateAR_GeneratedAndTypedSetsAreStored()
