@@ -14,9 +14,10 @@ Public Class VIPAnchor
     Dim PMouseDown As Boolean
     ''' <summary>
     ''' Undo copy of BlocksDatTmp columns 1 to 4 for the selected module, kept in indices 1 to 4 and
-    ''' taken on each click in the picture.
+    ''' taken on each click in the picture. idUndoModule is the module it was taken from.
     ''' </summary>
     Dim temp(5) As Single
+    Dim idUndoModule As Integer
     Dim idSelectedAnchoredModule As Integer
     Dim idClickedModule As Integer
     Dim ActionMode As Integer
@@ -32,6 +33,11 @@ Public Class VIPAnchor
     ''' 0 stays 0, so an id of 0 gets no highlight.
     ''' </summary>
     Dim BlocksDat17() As Single
+    ''' <summary>
+    ''' Working copy of ForbiddenAreaModules, toggled in the FAM column and copied back in
+    ''' FinalizeChanges.
+    ''' </summary>
+    Dim ForbiddenAreaModulesTmp() As Short
     ''' <summary>
     ''' Stays True unless FinalizeChanges gets past the overlap prompt. The Disposed handler retags
     ''' and redraws only when it is False.
@@ -58,7 +64,8 @@ Public Class VIPAnchor
             Body = "Save changes to Anchored Modules?"
             Style = 3 ' Define buttons.
             ' Style 3 is Yes/No/Cancel. Cancel keeps the form open. Yes and No both close it, but
-            ' only Yes copies the changes back.
+            ' only Yes copies the changes back. Yes keeps it open when the overlap prompt is answered
+            ' No, so the overlaps can be removed.
             Response = MsgBox(Body, Style)
             If Response = vbYes Then    ' User chose Yes.
                 ' Perform action
@@ -66,6 +73,10 @@ Public Class VIPAnchor
                 VIPSplitContainer.LabelHeadingHome.BackColor = Color.BlueViolet
                 VIPSplitContainer.LabelHeadingHome.ForeColor = Color.Yellow
                 FinalizeChanges()
+                If Canceled = True Then
+                    e.Cancel = True
+                    Exit Sub
+                End If
             End If
             If Response = vbNo Then
                 VIPSplitContainer.ResetAllLabels()
@@ -85,6 +96,7 @@ Public Class VIPAnchor
     Private Sub VIPAnchor_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Sized to Nblocks so ids 1 to Nblocks index it directly. Index 0 stays 0.
         ReDim BlocksDat17(Nblocks)
+        ReDim ForbiddenAreaModulesTmp(Nblocks)
         Canceled = True
 
         FormLoading = True
@@ -94,14 +106,15 @@ Public Class VIPAnchor
         DataGridViewAnchor.AllowUserToOrderColumns = False
         textGridSize.Text = Str(SnapIncrement)
         TableAnchorLoad()
-        ' Edits go to BlocksDatTmp and BlocksDat17 only. BlocksDat changes only in
-        ' FinalizeChanges.
+        ' Edits go to BlocksDatTmp, BlocksDat17 and ForbiddenAreaModulesTmp only. BlocksDat and
+        ' ForbiddenAreaModules change only in FinalizeChanges.
         For I = 1 To Nblocks
             BlocksDatTmp(I, 1) = BlocksDat(I, 1)
             BlocksDatTmp(I, 2) = BlocksDat(I, 2)
             BlocksDatTmp(I, 3) = BlocksDat(I, 3)
             BlocksDatTmp(I, 4) = BlocksDat(I, 4)
             BlocksDat17(I) = BlocksDat(I, 17)
+            ForbiddenAreaModulesTmp(I) = ForbiddenAreaModules(I)
         Next
         FormLoading = True
         idSelectedAnchoredModule = idCurrentModuleMainForm
@@ -122,6 +135,10 @@ Public Class VIPAnchor
         TableAnchor.Columns.Add("FAM", GetType(String))
         TableAnchor.Columns.Add(" ", GetType(String))
         DataGridViewAnchor.DataSource = TableAnchor.DefaultView
+        ' Grid rows must keep the order of RowsAnchor, so a header click does not sort them.
+        For Each Column As DataGridViewColumn In DataGridViewAnchor.Columns
+            Column.SortMode = DataGridViewColumnSortMode.NotSortable
+        Next
         DataGridViewAnchor.Columns(0).Width = 30
         DataGridViewAnchor.Columns(1).Width = 50
         DataGridViewAnchor.Columns(2).Width = 50
@@ -179,10 +196,10 @@ Public Class VIPAnchor
         End If
 
         Cell = DataGridViewAnchor(5, IRow)
-        If ForbiddenAreaModules(IBlk) = 0 Then
+        If ForbiddenAreaModulesTmp(IBlk) = 0 Then
             Cell.Value = "No"
         End If
-        If ForbiddenAreaModules(IBlk) > 0 Then
+        If ForbiddenAreaModulesTmp(IBlk) > 0 Then
             Cell.Value = "Yes"
         End If
     End Sub
@@ -203,12 +220,12 @@ Public Class VIPAnchor
                        Chr(34) & "Forbidden Area Module" & Chr(34) & "." & Chr(10) & _
                        "The flow matrix will be modified. Flow to and from this module to all other modules will be set to zero before starting optimization.")
                 cell.Value = "Yes"
-                ' The FAM flag goes straight into ForbiddenAreaModules. It is not part of the copy
-                ' made at load or the copy back in FinalizeChanges.
-                ForbiddenAreaModules(idSelectedAnchoredModule) = 1
+                ' The FAM flag goes into the working copy. It reaches ForbiddenAreaModules only in
+                ' FinalizeChanges.
+                ForbiddenAreaModulesTmp(idSelectedAnchoredModule) = 1
             Else
                 cell.Value = "No"
-                ForbiddenAreaModules(idSelectedAnchoredModule) = 0
+                ForbiddenAreaModulesTmp(idSelectedAnchoredModule) = 0
             End If
         Else
             DataGridViewAnchor.EditMode = DataGridViewEditMode.EditOnKeystroke
@@ -268,8 +285,8 @@ Public Class VIPAnchor
 
     End Sub
     Private Sub Place()
-        ' Takes the grid row index to be the index in RowsAnchor. This holds only while the bound
-        ' view keeps the order in which rows were added.
+        ' Takes the grid row index to be the index in RowsAnchor. This holds because the columns
+        ' are not sortable, so the bound view keeps the order in which rows were added.
         I = IRowForIBLK(idSelectedAnchoredModule)
         ' Grid columns 3 and 4 (X-LLC, Y-LLC) go to BlocksDatTmp 1 and 2, and columns 1 and 2
         ' (Length, Width) go to 3 and 4.
@@ -340,16 +357,20 @@ Public Class VIPAnchor
             temp(2) = BlocksDatTmp(idSelectedAnchoredModule, 2)
             temp(3) = BlocksDatTmp(idSelectedAnchoredModule, 3)
             temp(4) = BlocksDatTmp(idSelectedAnchoredModule, 4)
+            idUndoModule = idSelectedAnchoredModule
             xMd = BlocksDatTmp(idSelectedAnchoredModule, 3)
             yMd = BlocksDatTmp(idSelectedAnchoredModule, 4)
             XMouse0 = BlocksDatTmp(idSelectedAnchoredModule, 1)
             YMouse0 = BlocksDatTmp(idSelectedAnchoredModule, 2)
             Place()
         Else
+            ' A selected module that is not anchored has no grid row to place.
+            If BlocksDat17(idSelectedAnchoredModule) = 0 Then Exit Sub
             temp(1) = BlocksDatTmp(idSelectedAnchoredModule, 1)
             temp(2) = BlocksDatTmp(idSelectedAnchoredModule, 2)
             temp(3) = BlocksDatTmp(idSelectedAnchoredModule, 3)
             temp(4) = BlocksDatTmp(idSelectedAnchoredModule, 4)
+            idUndoModule = idSelectedAnchoredModule
             Dim Cell As DataGridViewCell
             If checkSnapOn.Checked = True Then
                 Cell = DataGridViewAnchor(3, IRowForIBLK(idSelectedAnchoredModule))
@@ -563,7 +584,8 @@ EndOfLoop:
              " If you want overlaps, click 'Yes'."
             Response = MsgBox(MyString, MsgBoxStyle.YesNo, MyTitle)
             PMouseDown = False
-            ' Answering No returns before anything is copied and leaves Canceled True.
+            ' Answering No returns before anything is copied and leaves Canceled True, which keeps the
+            ' form open.
             If Response = vbNo Then
                 Exit Sub
             End If
@@ -576,6 +598,7 @@ EndOfLoop:
                 BlocksDat(I, 3) = BlocksDatTmp(I, 3)
                 BlocksDat(I, 4) = BlocksDatTmp(I, 4)
                 BlocksDat(I, 17) = BlocksDat17(I)
+                ForbiddenAreaModules(I) = ForbiddenAreaModulesTmp(I)
                 ' ComingFromOtherForm is True only during these four cell writes.
                 ComingFromOtherForm = True
                 VIPMainForm.DataGridView1(6, I - 1).Value = BlocksDatTmp(I, 1)
@@ -588,12 +611,15 @@ EndOfLoop:
     End Sub
 
     Private Sub buttonUndo_Click(sender As Object, e As EventArgs) Handles buttonUndo.Click
-        ' Restores the four values saved on the last click in the picture. Only one step can be
-        ' undone.
-        If BlocksDat17(idSelectedAnchoredModule) < 2 Then Exit Sub
+        ' Restores the four values saved on the last click in the picture into the module they
+        ' were taken from, and into its grid row. Only one step can be undone.
+        If BlocksDat17(idUndoModule) < 2 Then Exit Sub
         For I = 1 To 4
-            BlocksDatTmp(idSelectedAnchoredModule, I) = temp(I)
+            BlocksDatTmp(idUndoModule, I) = temp(I)
         Next
+        FormLoading = True
+        LoadDataGridAnchorRow(IRowForIBLK(idUndoModule), CInt(BlocksDat17(idUndoModule)), idUndoModule)
+        FormLoading = False
         DrawAnchoredLayout()
         buttonUndo.Enabled = False
         ChangesOccurredInThisForm = True

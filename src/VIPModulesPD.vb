@@ -271,8 +271,8 @@ Public Class VIPModulesPD
             Case 8 ' Left Side Middle
                 PUXValue = 0.0
                 PUYValue = ModuleYWid / 2.0!
-            ' Custom reloads the saved coordinates from the working copy, not the last dragged
-            ' position.
+            ' Custom reloads the saved coordinates from the working copy, where P_MouseUp1 saves
+            ' each dragged position.
             Case 9 ' Custom Location
                 PUXValue = BlocksDatTmp(IBUSPD, 5)
                 PUYValue = BlocksDatTmp(IBUSPD, 6)
@@ -503,6 +503,9 @@ Public Class VIPModulesPD
             DUYValue = Ysnapped
             DComboUpdateConditional()
         End If
+        ' The dragged point goes into the working copy, so a later Custom Location update (a combo
+        ' click, Activated) reloads it rather than the point saved before the drag.
+        If PickSelected Or DropSelected Then ModuleSave()
         DrawGrid()
         Draw()
     End Sub

@@ -98,6 +98,20 @@ Public Class AttributeTests
         Assert.True(PDHasBeenModified)
     End Sub
 
+    <Fact> Public Sub PDPoints_DraggedPickUpSurvivesAClickOnItsCombo()
+        NewProject()
+        AddModule(8, 8) : AddModule(4, 12)
+        ClickOn(Main.LabelPDPoints)
+        Dim frm = Embedded(Of VIPModulesPD)()
+        frm.PickCombo.SelectedIndex = 1 ' Lower Left Corner, drawn at 0, 0
+        Dim d = CType(GetType(VIPModulesPD).GetField("DrawPD", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), WelsalioDrawLine)
+        Raise(frm.P, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, CInt(d.PixelsX(0)), CInt(d.PixelsY(-0.2)), 0))
+        Raise(frm.P, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, CInt(d.PixelsX(1)), CInt(d.PixelsY(9)), 0))
+        ClickOn(frm.PickCombo)
+        GoHome()
+        Assert.Equal({1.0!, 9.0!, 9.0!}, {BlocksDat(2, 5), BlocksDat(2, 6), BlocksDat(2, 14)})
+    End Sub
+
     <Fact> Public Sub EnclosureAspectRatio_IsStoredOnClose()
         NewProject()
         AddModule(8, 8)

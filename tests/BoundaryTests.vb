@@ -60,4 +60,74 @@ Public Class BoundaryTests
         Assert.Equal(3.0, Val(MF.DataGridView1(7, 0).Value))
     End Sub
 
+    ' Anchors modules 1 (8 x 8) and 2 (4 x 12) in a new project and opens the anchor screen.
+    Private Function OpenTwoAnchored() As VIPAnchor
+        NewProject()
+        AddModule(8, 8) : AddModule(4, 12)
+        ClickCell(MF.DataGridView1, 1, 0) : ClickCell(MF.DataGridView1, 1, 1)
+        Return Open(Of VIPAnchor)(Main.LabelAnchor)
+    End Function
+
+    <Fact> Public Sub Anchor_OverlapAnsweredNoKeepsTheScreenOpenToMoveAModule()
+        Dim f = OpenTwoAnchored()
+        ClickAt(f, f.pictureAnchor, "drawAnchor", 0, 0)
+        ClickCell(f.DataGridViewAnchor, 1, 0)
+        ClickAt(f, f.pictureAnchor, "drawAnchor", -2, -2)
+        Dim said = Answering(Sub() f.Close(), Sub(m) Click(m, If(TextOf(m).Contains("overlap"), "No", "Yes")))
+        Assert.Contains("Modules 2 and 1 overlap.", String.Join("|", said))
+        Assert.False(f.IsDisposed)
+        ClickAt(f, f.pictureAnchor, "drawAnchor", 10, 0)
+        Answering(Sub() f.Close(), Sub(m) Click(m, "Yes"))
+        Assert.Equal({10.0!, 0.0!, 0.0!, 0.0!}, {BlocksDat(1, 1), BlocksDat(1, 2), BlocksDat(2, 1), BlocksDat(2, 2)})
+    End Sub
+
+    <Fact> Public Sub Anchor_UndoAfterSelectingAnotherRowRestoresTheDraggedModule()
+        Dim f = OpenTwoAnchored()
+        ClickAt(f, f.pictureAnchor, "drawAnchor", 0, 0)
+        ClickCell(f.DataGridViewAnchor, 1, 0)
+        ClickAt(f, f.pictureAnchor, "drawAnchor", 10, 0)
+        ' Drags module 2 up by 10, then selects module 1 in the grid and undoes.
+        ClickAt(f, f.pictureAnchor, "drawAnchor", 2, 6)
+        Dim d = CType(GetType(VIPAnchor).GetField("drawAnchor", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), WelsalioDrawLine)
+        Raise(f.pictureAnchor, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, CInt(d.PixelsX(2)), CInt(d.PixelsY(16)), 0))
+        Raise(f.pictureAnchor, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, CInt(d.PixelsX(2)), CInt(d.PixelsY(16)), 0))
+        Dim dragged = Val(f.DataGridViewAnchor(4, 1).Value)
+        ClickCell(f.DataGridViewAnchor, 1, 0)
+        ClickOn(f.buttonUndo)
+        Dim undone = Val(f.DataGridViewAnchor(4, 1).Value)
+        Answering(Sub() f.Close(), Sub(m) Click(m, "Yes"))
+        Assert.Equal({10.0, 0.0}, {dragged, undone})
+        Assert.Equal({10.0!, 0.0!, 8.0!, 8.0!}, {BlocksDat(1, 1), BlocksDat(1, 2), BlocksDat(1, 3), BlocksDat(1, 4)})
+        Assert.Equal({0.0!, 0.0!, 4.0!, 12.0!}, {BlocksDat(2, 1), BlocksDat(2, 2), BlocksDat(2, 3), BlocksDat(2, 4)})
+    End Sub
+
+    <Fact> Public Sub Anchor_FAMOfTheClickedRowIsStoredOnYesOnly()
+        ' A user's click on the Length header (4 sorts before 8 where sorting is on).
+        Dim sortByLength = Sub(g As DataGridView) GetType(DataGridView).GetMethod("OnColumnHeaderMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g,
+            {New DataGridViewCellMouseEventArgs(1, -1, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))})
+        Dim f = OpenTwoAnchored()
+        sortByLength(f.DataGridViewAnchor)
+        Answering(Sub() ClickCell(f.DataGridViewAnchor, 5, 0))
+        Answering(Sub() f.Close(), Sub(m) Click(m, "No"))
+        Assert.Equal({0S, 0S}, {ForbiddenAreaModules(1), ForbiddenAreaModules(2)})
+        f = Open(Of VIPAnchor)(Main.LabelAnchor)
+        sortByLength(f.DataGridViewAnchor)
+        Answering(Sub() ClickCell(f.DataGridViewAnchor, 5, 0))
+        Dim id = CInt(f.DataGridViewAnchor(0, 0).Value)
+        Answering(Sub() f.Close(), Sub(m) Click(m, "Yes"))
+        Assert.Equal(1S, ForbiddenAreaModules(id))
+        Assert.Equal(0S, ForbiddenAreaModules(3 - id))
+    End Sub
+
+    <Fact> Public Sub Anchor_EmptyClickMovesNoModuleWhileAnUnanchoredOneIsSelected()
+        NewProject()
+        AddModule(8, 8) : AddModule(4, 12)
+        ClickCell(MF.DataGridView1, 1, 0)
+        MF.buttonNext.PerformClick()
+        Dim f = Open(Of VIPAnchor)(Main.LabelAnchor)
+        ClickAt(f, f.pictureAnchor, "drawAnchor", 3, 3)
+        Answering(Sub() f.Close(), Sub(m) Click(m, "Yes"))
+        Assert.Equal({0.0!, 0.0!, 1.0!}, {BlocksDat(1, 1), BlocksDat(1, 2), BlocksDat(1, 17)})
+    End Sub
+
 End Class
