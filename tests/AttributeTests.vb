@@ -145,9 +145,8 @@ Public Class AttributeTests
         ClickOn(Main.LabelPDPoints)
         Dim frm = Embedded(Of VIPModulesPD)()
         frm.PickCombo.SelectedIndex = 1 ' Lower Left Corner, drawn at 0, 0
-        Dim d = CType(GetType(VIPModulesPD).GetField("DrawPD", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), WelsalioDrawLine)
-        Raise(frm.P, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, CInt(d.PixelsX(0)), CInt(d.PixelsY(-0.2)), 0))
-        Raise(frm.P, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, CInt(d.PixelsX(1)), CInt(d.PixelsY(9)), 0))
+        MouseAt(frm, frm.P, "DrawPD", "OnMouseDown", 0, -0.2)
+        MouseAt(frm, frm.P, "DrawPD", "OnMouseUp", 1, 9)
         ClickOn(frm.PickCombo)
         GoHome()
         Assert.Equal({1.0!, 9.0!, 9.0!}, {BlocksDat(2, 5), BlocksDat(2, 6), BlocksDat(2, 14)})

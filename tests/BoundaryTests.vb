@@ -15,8 +15,7 @@ Public Class BoundaryTests
 
     ' A mouse click on a form's picture at drawing coordinates x, y, mapped by the form's own drawing.
     Private Shared Sub ClickAt(f As Form, pic As PictureBox, drawing As String, x As Single, y As Single)
-        Dim d = CType(f.GetType().GetField(drawing, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), WelsalioDrawLine)
-        Raise(pic, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, CInt(d.PixelsX(x)), CInt(d.PixelsY(y)), 0))
+        MouseAt(f, pic, drawing, "OnMouseDown", x, y)
     End Sub
 
     <Fact> Public Sub Boundary_ClickedLShapeClosesIntoBlocksCoveringExactlyItsInside()
@@ -104,9 +103,8 @@ Public Class BoundaryTests
         ClickAt(f, f.pictureAnchor, "drawAnchor", 10, 0)
         ' Drags module 2 up by 10, then selects module 1 in the grid and undoes.
         ClickAt(f, f.pictureAnchor, "drawAnchor", 2, 6)
-        Dim d = CType(GetType(VIPAnchor).GetField("drawAnchor", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), WelsalioDrawLine)
-        Raise(f.pictureAnchor, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, CInt(d.PixelsX(2)), CInt(d.PixelsY(16)), 0))
-        Raise(f.pictureAnchor, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, CInt(d.PixelsX(2)), CInt(d.PixelsY(16)), 0))
+        MouseAt(f, f.pictureAnchor, "drawAnchor", "OnMouseMove", 2, 16)
+        MouseAt(f, f.pictureAnchor, "drawAnchor", "OnMouseUp", 2, 16)
         Dim dragged = Val(f.DataGridViewAnchor(4, 1).Value)
         ClickCell(f.DataGridViewAnchor, 1, 0)
         ClickOn(f.buttonUndo)

@@ -100,6 +100,13 @@ Friend Module TestSupport
         GetType(Control).GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {e})
     End Sub
 
+    ' A mouse event (method: "OnMouseDown", "OnMouseMove", "OnMouseUp") on a form's picture at
+    ' drawing coordinates x, y, mapped by the form's own drawing (its WelsalioDrawLine field).
+    Public Sub MouseAt(f As Form, pic As PictureBox, drawing As String, method As String, x As Single, y As Single)
+        Dim d = CType(f.GetType().GetField(drawing, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), WelsalioDrawLine)
+        Raise(pic, method, New MouseEventArgs(MouseButtons.Left, If(method = "OnMouseMove", 0, 1), CInt(d.PixelsX(x)), CInt(d.PixelsY(y)), 0))
+    End Sub
+
     ' A user's click on a control (labels have no PerformClick).
     Public Sub ClickOn(c As Control)
         Raise(c, "OnClick", EventArgs.Empty)
