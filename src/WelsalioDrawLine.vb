@@ -21,7 +21,7 @@ Public Class WelsalioDrawLine
     Public bmp2 As Bitmap
     Public DrawMovingImage As Image
     Public PictureBoxScale As Single ' Scale factor for conversions
-    Public pictureBoxName As PictureBox ' Name of the picture box control
+    Public pictureBoxControl As PictureBox ' The picture box control drawn on
     Public leftMargin As Integer = 25 ' Left margin in pixels
     Public rightMargin As Integer = 10 ' Right margin in pixels
     Public bottomMargin As Integer = 25 ' Bottom margin in pixels
@@ -30,7 +30,7 @@ Public Class WelsalioDrawLine
     Public Style As Drawing2D.DashStyle = Drawing2D.DashStyle.Solid
     Public lineWidth As Integer = 2
     Public fillColor As Brush = Brushes.Black
-    Public stringColor As Brush = Brushes.Black
+    Public stringBrush As Brush = Brushes.Black
     Public drawPenR As Pen
 
     ' String drawing variables
@@ -46,20 +46,20 @@ Public Class WelsalioDrawLine
     Public yMin As Single = 0.0
 
     ' Constructor
-    Public Sub New(ByVal picboxName As PictureBox)
-        ' Set the name of the picture box
-        pictureBoxName = picboxName
+    Public Sub New(ByVal picbox As PictureBox)
+        ' Set the picture box
+        pictureBoxControl = picbox
         ' The size is read only here, so the margins must fit inside the box and later resizing is
         ' not picked up.
-        pictureBoxWidth = pictureBoxName.Width
-        pictureBoxHeight = pictureBoxName.Height
+        pictureBoxWidth = pictureBoxControl.Width
+        pictureBoxHeight = pictureBoxControl.Height
         dxPixel = pictureBoxWidth - leftMargin - rightMargin
         dyPixel = pictureBoxHeight - bottomMargin - topMargin
         graFix = GetGraphicsObject()
         SetMinMaxForPictureBox()
     End Sub
     Public Function Clear() As Single
-        graFix.Clear(pictureBoxName.BackColor)
+        graFix.Clear(pictureBoxControl.BackColor)
     End Function
 
     Public Sub SetMinMaxForPictureBox()
@@ -87,25 +87,21 @@ Public Class WelsalioDrawLine
     End Sub
     ' PixelsX: Convert math x to pixels
     Public Function PixelsX(ByVal X As Single) As Single
-        Dim pX As Single
-        pX = leftMargin + (X - xMin) * PictureBoxScale
-        PixelsX = pX
+        PixelsX = leftMargin + (X - xMin) * PictureBoxScale
     End Function
 
     ' PixelsY: Convert math y to pixels
     Public Function PixelsY(ByVal Y As Single) As Single
-        Dim pY As Single
         ' Pixel rows grow downward, so y is measured from yMax. Example: yMax 10, scale 10,
         ' topMargin 20 gives y = 10 at row 20 and y = 0 at row 120.
-        pY = (yMax - Y) * PictureBoxScale + topMargin
-        PixelsY = pY
+        PixelsY = (yMax - Y) * PictureBoxScale + topMargin
     End Function
 
-    Public Function cc() As Graphics
+    Public Function GetGraphicsObjectFromBmp() As Graphics
         bmp2 = New Bitmap(pictureBoxWidth, pictureBoxHeight)
         bmp2 = bmp
-        pictureBoxName.Image = CType(bmp2, Image)
-        graFix = Graphics.FromImage(CType(bmp2, Image))
+        pictureBoxControl.Image = bmp2
+        graFix = Graphics.FromImage(bmp2)
         Return graFix
     End Function
 
@@ -119,8 +115,8 @@ Public Class WelsalioDrawLine
             ' NEGATIVE WIDTH IS NOT ALLOWED illegal parameter in graphics
         Else
             bmp = New Bitmap(pictureBoxWidth, pictureBoxHeight)
-            pictureBoxName.Image = CType(bmp, Image)
-            graFix = Graphics.FromImage(CType(bmp, Image))
+            pictureBoxControl.Image = bmp
+            graFix = Graphics.FromImage(bmp)
             Return graFix
 
         End If
@@ -164,11 +160,11 @@ Public Class WelsalioDrawLine
         ' in this case (X1,Y1)is the left point with the dimX and dimY dimensions given
         Dim drawPen As New Pen(penColor, lineWidth)
         drawPen.DashStyle = Style
-        Dim bottom As Single = x1
-        Dim left As Single = y1
-        Dim top As Single = bottom + dimX
-        Dim right As Single = left + dimY
-        Call Rectangle(bottom, left, top, right)
+        Dim left As Single = x1
+        Dim bottom As Single = y1
+        Dim right As Single = left + dimX
+        Dim top As Single = bottom + dimY
+        Call Rectangle(left, bottom, right, top)
         drawPen.Dispose()
     End Sub
 
@@ -200,11 +196,11 @@ Public Class WelsalioDrawLine
 
         ' in this case (X1,Y1)is the left point with the dimX and dimY dimensions given
         Dim drawPen As New Pen(penColor, lineWidth)
-        Dim a As Single = x1
-        Dim b As Single = y1
-        Dim c As Single = a + dimX
-        Dim d As Single = b + dimY
-        Call RectangleF(a, b, c, d)
+        Dim left As Single = x1
+        Dim bottom As Single = y1
+        Dim right As Single = left + dimX
+        Dim top As Single = bottom + dimY
+        Call RectangleF(left, bottom, right, top)
         drawPen.Dispose()
     End Sub
 
@@ -248,7 +244,7 @@ Public Class WelsalioDrawLine
         ' Shifting by half the measured size centres the text on the point.
         stringSize = graFix.MeasureString(Str, StringFont)
         graFix.DrawString(Str, _
-            StringFont, stringColor, pX1 - stringSize.Width / 2, _
+            StringFont, stringBrush, pX1 - stringSize.Width / 2, _
                 pY1 - stringSize.Height / 2)
     End Sub
     Public Sub TextL(ByVal Str As String, ByVal x As Single, ByVal y As Single)
@@ -258,7 +254,7 @@ Public Class WelsalioDrawLine
         stF.Alignment = StringAlignment.Far
         stF.LineAlignment = StringAlignment.Near
         graFix.DrawString(Str, _
-            StringFont, stringColor, pX1, pY1, stF)
+            StringFont, stringBrush, pX1, pY1, stF)
     End Sub
     Public Sub TextR(ByVal Str As String, ByVal x As Single, ByVal y As Single)
         ' Write the text to the right of the given point
@@ -267,7 +263,7 @@ Public Class WelsalioDrawLine
         stF.Alignment = StringAlignment.Near
         stF.LineAlignment = StringAlignment.Far
         graFix.DrawString(Str, _
-            StringFont, stringColor, pX1, pY1, stF)
+            StringFont, stringBrush, pX1, pY1, stF)
     End Sub
 
     ' Draw grid and set clipping region
@@ -287,7 +283,7 @@ Public Class WelsalioDrawLine
         ' Clear erases everything drawn before, and lineWidth stays 1 for later calls.
         Clear()
 
-        pictureBoxName.Invalidate()
+        pictureBoxControl.Invalidate()
         dX = xMax - xMin
         dY = yMax - yMin
 
@@ -327,9 +323,9 @@ Public Class WelsalioDrawLine
         ' Converting to Long rounds to the nearest whole step, with halves going to the even step.
         ' Example: 1.25 with increment 0.5 gives 2.5, then 2, then 1.0.
         temp = X / SnapIncrement
-        Dim itemp As New Decimal(temp)
-        Dim imyNumber As New Decimal(SnapIncrement)
-        temp1 = System.Decimal.Multiply(itemp, imyNumber)
+        Dim tempDecimal As New Decimal(temp)
+        Dim incrementDecimal As New Decimal(SnapIncrement)
+        temp1 = System.Decimal.Multiply(tempDecimal, incrementDecimal)
         SNAP = CType(temp1, Single)
     End Function
 
@@ -348,11 +344,11 @@ Public Class WelsalioDrawLine
 
     ' TextWidth: Width of text string in pixels
     Public Function TextWidth(ByVal str As String) As Single
-        Dim SizeF As SizeF
-        SizeF = graFix.MeasureString(str, StringFont)
+        Dim stringSize As SizeF
+        stringSize = graFix.MeasureString(str, StringFont)
 
 
-        TextWidth = SizeF.Width
+        TextWidth = stringSize.Width
 
     End Function
 
