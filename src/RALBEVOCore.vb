@@ -515,11 +515,10 @@ Module RALBEVOCore
     ''' </summary>
     Public Function SNAP(X As Single) As Single
 
-        Dim XSNAPDOUBLE As Long, XSNAP As Single
+        Dim XSNAPDOUBLE As Long
 
         XSNAPDOUBLE = X / SnapIncrement
-        XSNAP = XSNAPDOUBLE * SnapIncrement
-        SNAP = XSNAP
+        SNAP = XSNAPDOUBLE * SnapIncrement
 
     End Function
     Public Function SNAPN(ByVal X As Single, ByVal Inc As Single) As Single
@@ -528,13 +527,11 @@ Module RALBEVOCore
         Dim IncDouble As Double
 
         Dim XSNAPDOUBLE As Double
-        Dim XSNAP As Double
 
         XDouble = X
         IncDouble = Inc
         XSNAPDOUBLE = Math.Round(XDouble / IncDouble)
-        XSNAP = XSNAPDOUBLE * IncDouble
-        SNAPN = XSNAP
+        SNAPN = XSNAPDOUBLE * IncDouble
 
     End Function
 
@@ -1113,7 +1110,7 @@ Module RALBEVOCore
             ' its magnitude is still Nblocks.
             FileRALBEVO.Write(-Nblocks)
         Else
-            FileRALBEVO.Write((Nblocks))
+            FileRALBEVO.Write(Nblocks)
         End If
 
         FileRALBEVO.Write(RalbeVoIOBJ)
