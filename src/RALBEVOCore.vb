@@ -28,7 +28,7 @@ Module RALBEVOCore
     Public ScrollBarSpace As Integer = 30
 
     Public UserPrimaryScreenWidth As Integer
-    Public UserPrimarScreenHeight As Integer
+    Public UserPrimaryScreenHeight As Integer
     Public UserFormDockScreenWidth As Integer
 
     Public IPDFLAG As Integer        'pick-and-drop flag
@@ -515,10 +515,10 @@ Module RALBEVOCore
     ''' </summary>
     Public Function SNAP(X As Single) As Single
 
-        Dim XSNAPDOUBLE As Long
+        Dim XSNAPLONG As Long
 
-        XSNAPDOUBLE = X / SnapIncrement
-        SNAP = XSNAPDOUBLE * SnapIncrement
+        XSNAPLONG = X / SnapIncrement
+        SNAP = XSNAPLONG * SnapIncrement
 
     End Function
     Public Function SNAPN(ByVal X As Single, ByVal Inc As Single) As Single
@@ -574,14 +574,14 @@ Module RALBEVOCore
         OBJ = 0
         IOBJ = RalbeVoIOBJ
 
-        Dim xULPick As Single
-        Dim yULPick As Single
-        Dim xBRPick As Single
-        Dim yBRPick As Single
-        Dim xULDrop As Single
-        Dim yULDrop As Single
-        Dim xBRDrop As Single
-        Dim yBRDrop As Single
+        Dim xPickI As Single
+        Dim yPickI As Single
+        Dim xPickJ As Single
+        Dim yPickJ As Single
+        Dim xDropI As Single
+        Dim yDropI As Single
+        Dim xDropJ As Single
+        Dim yDropJ As Single
 
 
         Dim OBJIJ As Single
@@ -593,23 +593,23 @@ Module RALBEVOCore
 
         For I = 1 To Nblocks - 1
             For J = I + 1 To Nblocks
-                xULPick = XYcen(I, 1)
-                yULPick = XYcen(I, 2)
-                xBRPick = XYcen(J, 1)
-                yBRPick = XYcen(J, 2)
+                xPickI = XYcen(I, 1)
+                yPickI = XYcen(I, 2)
+                xPickJ = XYcen(J, 1)
+                yPickJ = XYcen(J, 2)
                 ' Without pick and drop points, distance is measured centre to centre and is the
                 ' same both ways.
                 If IPD(I) = 0 And IPD(J) = 0 Then
-                    OBJSUB00(xULPick, yULPick, xBRPick, yBRPick, IOBJ, OBJIJ)
+                    OBJSUB00(xPickI, yPickI, xPickJ, yPickJ, IOBJ, OBJIJ)
                     OBJJI = OBJIJ
                 Else
                     ' XYPD takes X1 and Y1 by value, so the same variables can also be passed as
                     ' outputs. Afterwards the Pick variables hold pick points and the Drop
                     ' variables hold drop points.
-                    XYPD(I, xULPick, yULPick, xULPick, yULPick, xULDrop, yULDrop, IPD(I))
-                    XYPD(J, xBRPick, yBRPick, xBRPick, yBRPick, xBRDrop, yBRDrop, IPD(J))
-                    OBJSUB00(xULDrop, yULDrop, xBRPick, yBRPick, IOBJ, OBJIJ)
-                    OBJSUB00(xBRDrop, yBRDrop, xULPick, yULPick, IOBJ, OBJJI)
+                    XYPD(I, xPickI, yPickI, xPickI, yPickI, xDropI, yDropI, IPD(I))
+                    XYPD(J, xPickJ, yPickJ, xPickJ, yPickJ, xDropJ, yDropJ, IPD(J))
+                    OBJSUB00(xDropI, yDropI, xPickJ, yPickJ, IOBJ, OBJIJ)
+                    OBJSUB00(xDropJ, yDropJ, xPickI, yPickI, IOBJ, OBJJI)
                 End If
                 FLOWCOST = OBJIJ * MatrixCost(I, J)
                 ' With symmetric costs and no pick/drop data only MatrixCost(I, J) is used, so the
@@ -891,31 +891,31 @@ Module RALBEVOCore
     ''' </summary>
     Private Sub ClusterBlocks(ClusterID As Single)
 
-        Dim NumberBlocksInCluster As Integer
+        Dim BlockToExpand As Integer
         Dim BlockOne As Short
-        Dim OverLapX As Single
+        Dim OverlapX As Single
         Dim OverlapY As Single
 
         BlocksDat(ClusterID, 18) = ClusterID
         For BlockOne = 1 To Nblocks
 
             If BlocksDat(BlockOne, 17) >= 2 Then
-                NumberBlocksInCluster = 0
+                BlockToExpand = 0
                 Dim BlockCtr As Short
                 For BlockCtr = 1 To Nblocks
                     If BlocksDat(BlockCtr, 17) >= 2 Then
                         If BlocksDat(BlockCtr, 18) = ClusterID Then
-                            NumberBlocksInCluster = BlockCtr
+                            BlockToExpand = BlockCtr
                             Exit For
                         End If
                     End If
                 Next BlockCtr
 
-                If NumberBlocksInCluster > 0 Then
+                If BlockToExpand > 0 Then
                     Dim BlockTwo As Short
                     For BlockTwo = 2 To Nblocks
-                        If NumberBlocksInCluster <> BlockTwo And BlocksDat(BlockTwo, 17) >= 2 Then
-                            FindOverlap(NumberBlocksInCluster, BlockTwo, OverLapX, OverlapY)
+                        If BlockToExpand <> BlockTwo And BlocksDat(BlockTwo, 17) >= 2 Then
+                            FindOverlap(BlockToExpand, BlockTwo, OverlapX, OverlapY)
                             If BlocksDat(BlockTwo, 18) = 0 Then
 
                                 ' Only contact counts. Edge contact has one axis overlap within
@@ -923,14 +923,14 @@ Module RALBEVOCore
                                 ' MinTOL. Two 4 by 4 modules centred at (2,2) and (6,2) give X
                                 ' overlap 0 and Y overlap 4, so they join. Modules overlapping in
                                 ' both axes do not join.
-                                If (Math.Abs(OverLapX) < MinTOL And OverlapY > MinTOL) Or (Math.Abs(OverLapX) < MinTOL And Math.Abs(OverlapY) < MinTOL) Or (Math.Abs(OverlapY) < MinTOL And OverLapX > MinTOL) Then
+                                If (Math.Abs(OverlapX) < MinTOL And OverlapY > MinTOL) Or (Math.Abs(OverlapX) < MinTOL And Math.Abs(OverlapY) < MinTOL) Or (Math.Abs(OverlapY) < MinTOL And OverlapX > MinTOL) Then
                                     BlocksDat(BlockTwo, 18) = ClusterID
                                 End If
 
                             End If
                         End If
                     Next BlockTwo
-                    BlocksDat(NumberBlocksInCluster, 18) = -ClusterID
+                    BlocksDat(BlockToExpand, 18) = -ClusterID
                 End If
             End If
         Next BlockOne
@@ -991,12 +991,12 @@ Module RALBEVOCore
             WriteLine(1, BlocksDat(I, 17))        '18TH COLUMN
         Next I
 
-        Dim Symmetric0Y1N As Integer
+        Dim Symmetric1Y0N As Integer
         ' The value written is 1 when costs are symmetric and 0 when not.
-        If ConSym = True Then Symmetric0Y1N = 1
-        If ConSym = False Then Symmetric0Y1N = 0
+        If ConSym = True Then Symmetric1Y0N = 1
+        If ConSym = False Then Symmetric1Y0N = 0
         ICON = 0
-        PrintLine(1, Symmetric0Y1N)
+        PrintLine(1, Symmetric1Y0N)
         For I = 1 To Nblocks
             ' Each matrix row goes on one line: Write for the first Nblocks - 1 values, then
             ' WriteLine for the last.
