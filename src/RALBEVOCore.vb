@@ -1074,10 +1074,10 @@ Module RALBEVOCore
     Public Sub SavePL0120517(FN As String)
 
         Dim FSPL As IO.FileStream
-        Dim FileRALBEVO As IO.BinaryWriter
+        Dim WriterPL As IO.BinaryWriter
 
         FSPL = New IO.FileStream(FN, IO.FileMode.Create)
-        FileRALBEVO = New IO.BinaryWriter(FSPL)
+        WriterPL = New IO.BinaryWriter(FSPL)
 
         Dim I As Integer, J As Integer
 
@@ -1102,109 +1102,109 @@ Module RALBEVOCore
         ' The version number goes first as a 4-byte Integer. BinaryWriter then stores Title with a
         ' length prefix.
         J = 120517 'file version
-        FileRALBEVO.Write(J)
-        FileRALBEVO.Write(Title)
+        WriterPL.Write(J)
+        WriterPL.Write(Title)
 
         If PaddingPresent = True Then
             ' A negative module count marks that the padding list follows the designated point;
             ' its magnitude is still Nblocks.
-            FileRALBEVO.Write(-Nblocks)
+            WriterPL.Write(-Nblocks)
         Else
-            FileRALBEVO.Write(Nblocks)
+            WriterPL.Write(Nblocks)
         End If
 
-        FileRALBEVO.Write(RalbeVoIOBJ)
-        FileRALBEVO.Write(RalbeVoOrder)
-        FileRALBEVO.Write(RalbeVoWeight)
-        FileRALBEVO.Write(RalbeVoEnclosure)
-        FileRALBEVO.Write(RalbeVoFunction)
+        WriterPL.Write(RalbeVoIOBJ)
+        WriterPL.Write(RalbeVoOrder)
+        WriterPL.Write(RalbeVoWeight)
+        WriterPL.Write(RalbeVoEnclosure)
+        WriterPL.Write(RalbeVoFunction)
 
         For I = 1 To Nblocks
             For J = 0 To 16
-                FileRALBEVO.Write(BlocksDat(I, J))
+                WriterPL.Write(BlocksDat(I, J))
             Next J
             ' The forbidden flag is added to column 17 in tens, so a forbidden module of type 2 is
             ' saved as 12.
-            FileRALBEVO.Write(BlocksDat(I, 17) + ForbiddenAreaModules(I) * 10)
+            WriterPL.Write(BlocksDat(I, 17) + ForbiddenAreaModules(I) * 10)
         Next I
 
-        FileRALBEVO.Write(ConSym)
+        WriterPL.Write(ConSym)
 
         ' The flow and unit-cost matrices are saved, but MatrixCost is not.
         For I = 1 To Nblocks
             For J = 1 To Nblocks - 1
-                FileRALBEVO.Write(MatrixFlow(I, J))
+                WriterPL.Write(MatrixFlow(I, J))
             Next J
-            FileRALBEVO.Write(MatrixFlow(I, Nblocks))
+            WriterPL.Write(MatrixFlow(I, Nblocks))
         Next I
 
         For I = 1 To Nblocks
             For J = 1 To Nblocks - 1
-                FileRALBEVO.Write(MatrixUnit(I, J))
+                WriterPL.Write(MatrixUnit(I, J))
             Next J
-            FileRALBEVO.Write(MatrixUnit(I, Nblocks))
+            WriterPL.Write(MatrixUnit(I, Nblocks))
         Next I
 
-        FileRALBEVO.Write(RalbeVoNBounds)
+        WriterPL.Write(RalbeVoNBounds)
 
         For I = 1 To RalbeVoNBounds
-            FileRALBEVO.Write(RalbeVoBoundPair(I, 1))
-            FileRALBEVO.Write(RalbeVoBoundPair(I, 2))
-            FileRALBEVO.Write(RalbeVoBoundValue(I))
+            WriterPL.Write(RalbeVoBoundPair(I, 1))
+            WriterPL.Write(RalbeVoBoundPair(I, 2))
+            WriterPL.Write(RalbeVoBoundValue(I))
         Next I
 
-        FileRALBEVO.Write(NDiscreteSets)
+        WriterPL.Write(NDiscreteSets)
 
         For I = 1 To NDiscreteSets
-            FileRALBEVO.Write(NDiscI(I))
+            WriterPL.Write(NDiscI(I))
             For J = 1 To NDiscI(I) - 1
-                FileRALBEVO.Write(Discrete(I, J))
+                WriterPL.Write(Discrete(I, J))
             Next J
-            FileRALBEVO.Write(Discrete(I, NDiscI(I)))
+            WriterPL.Write(Discrete(I, NDiscI(I)))
         Next I
 
-        FileRALBEVO.Write(NColumnsExisting)
-        FileRALBEVO.Write(RalbeVoPointX)
-        FileRALBEVO.Write(RalbeVoPointY)
+        WriterPL.Write(NColumnsExisting)
+        WriterPL.Write(RalbeVoPointX)
+        WriterPL.Write(RalbeVoPointY)
 
         If PaddingPresent = True Then 'i.e., this project has at least one padded module
             For I = 1 To Nblocks
                 If BlocksPadding(I, 1) > 0 Or BlocksPadding(I, 2) > 0 Or BlocksPadding(I, 3) > 0 Or BlocksPadding(I, 4) > 0 Then
-                    FileRALBEVO.Write(I)
-                    FileRALBEVO.Write(BlocksPadding(I, 1))
-                    FileRALBEVO.Write(BlocksPadding(I, 2))
-                    FileRALBEVO.Write(BlocksPadding(I, 3))
-                    FileRALBEVO.Write(BlocksPadding(I, 4))
+                    WriterPL.Write(I)
+                    WriterPL.Write(BlocksPadding(I, 1))
+                    WriterPL.Write(BlocksPadding(I, 2))
+                    WriterPL.Write(BlocksPadding(I, 3))
+                    WriterPL.Write(BlocksPadding(I, 4))
                 End If
             Next I
             ' An entry with index 0 ends the padding list. It carries row 0 of BlocksPadding,
             ' which DefaultGlobalValues clears.
             I = 0
-            FileRALBEVO.Write(I)
-            FileRALBEVO.Write(BlocksPadding(I, 1))
-            FileRALBEVO.Write(BlocksPadding(I, 2))
-            FileRALBEVO.Write(BlocksPadding(I, 3))
-            FileRALBEVO.Write(BlocksPadding(I, 4))
+            WriterPL.Write(I)
+            WriterPL.Write(BlocksPadding(I, 1))
+            WriterPL.Write(BlocksPadding(I, 2))
+            WriterPL.Write(BlocksPadding(I, 3))
+            WriterPL.Write(BlocksPadding(I, 4))
 
         End If
 
         ' Column data is saved only when existing columns are present, and boundary blocks only
         ' when the boundary is also closed.
         If NColumnsExisting > 0 Then
-            FileRALBEVO.Write(NUsersColumn)
-            FileRALBEVO.Write(BoundaryClosedStatus)
+            WriterPL.Write(NUsersColumn)
+            WriterPL.Write(BoundaryClosedStatus)
             For I = 1 To NColumnsExisting
-                FileRALBEVO.Write(ColumnsXY(I, 1))
-                FileRALBEVO.Write(ColumnsXY(I, 2))
+                WriterPL.Write(ColumnsXY(I, 1))
+                WriterPL.Write(ColumnsXY(I, 2))
             Next I
 
             If BoundaryClosedStatus = True Then
-                FileRALBEVO.Write(NBoundaryBlocks)
+                WriterPL.Write(NBoundaryBlocks)
                 For I = 1 To NBoundaryBlocks
-                    FileRALBEVO.Write(BoundaryBlocksDat(I, 1))
-                    FileRALBEVO.Write(BoundaryBlocksDat(I, 2))
-                    FileRALBEVO.Write(BoundaryBlocksDat(I, 3))
-                    FileRALBEVO.Write(BoundaryBlocksDat(I, 4))
+                    WriterPL.Write(BoundaryBlocksDat(I, 1))
+                    WriterPL.Write(BoundaryBlocksDat(I, 2))
+                    WriterPL.Write(BoundaryBlocksDat(I, 3))
+                    WriterPL.Write(BoundaryBlocksDat(I, 4))
                 Next I
             End If
 
