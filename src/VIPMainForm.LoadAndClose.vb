@@ -400,7 +400,7 @@ Partial Public Class VIPMainForm
     ''' FileSaveError and ICancel to 1, so the caller stops before the unsaved data is lost.
     ''' </summary>
     Public Sub SavePreviousProject()
-        On Error GoTo Err_VIPMainForm_FormClosing
+        On Error GoTo Err_SavePreviousProject
         '*************************************************
         'NAME : SavePreviousProject()
         'ATTRIBUTES: NONE()
@@ -436,7 +436,7 @@ Partial Public Class VIPMainForm
             End If
         End If
         Exit Sub
-Err_VIPMainForm_FormClosing:
+Err_SavePreviousProject:
         FileSaveError = True
         ICancel = 1
         MsgBox("Project not saved: " & Err.Description)

@@ -317,7 +317,7 @@ Partial Public Class VIPMainForm
 #End Region
 
 	'''''@ Displays the current matrix in an array format (a datagrid)
-	Private Sub buttonShowMat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+	Private Sub buttonDisplayFullMatrix_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
 		Handles buttonDisplayFullMatrix.Click
 		' The matrix view needs at least two modules.
 		If Nblocks < 2 Then
