@@ -175,8 +175,8 @@ Partial Public Class VIPMainForm
     Private Sub SetControlPosition()
 
         Dim p As Point
-        Dim pagecutWidth As Integer
-        Dim pagecutHeight As Integer
+        Dim columnGap As Integer
+        Dim buttonGap As Integer
         Dim mChildFormSizeX As Integer = 0
         Dim mNewFormWidth As Integer
         Dim mNewFormHeight As Integer
@@ -271,11 +271,11 @@ Partial Public Class VIPMainForm
 
         ' Gap between the three middle columns: 1 px for every 10 px of width above 800. With 1600
         ' it is 85, and at a width of 750 it drops to 0.
-        pagecutWidth = CInt(5 + (mNewFormWidth - 800) / 10)
+        columnGap = CInt(5 + (mNewFormWidth - 800) / 10)
 
         ' Width of each outer column: PictureBox1 and DataGridView2 share what is left after the
         ' two gaps and the middle panel. With 1600, gap 85 and a panel 200 wide, this is 614.
-        controlWidth = CInt(((mNewFormWidth - (2 * pagecutWidth) - PanelModeSnapsizeEtc.Width) / 2) - 1)
+        controlWidth = CInt(((mNewFormWidth - (2 * columnGap) - PanelModeSnapsizeEtc.Width) / 2) - 1)
 
         labelToolTipPictureBox.Width = controlWidth
         p.X = LabelProjectTitleCaption.Location.X
@@ -296,7 +296,7 @@ Partial Public Class VIPMainForm
         DataGridView2.Width = controlWidth
         DataGridView2.Height = PictureBox1.Height
 
-        pagecutHeight = GroupBoxModuleControl.Height
+        buttonGap = GroupBoxModuleControl.Height
         GroupBoxModuleControl.Height = PictureBox1.Height + 5
         ' The group sits flush with PictureBox1's right edge, inside the drawing area.
         p.X = PictureBox1.Location.X + PictureBox1.Width - GroupBoxModuleControl.Width
@@ -305,17 +305,17 @@ Partial Public Class VIPMainForm
 
         ' Spreads seven buttons, each assumed as tall as buttonNext, with eight equal gaps.
         ' Example: group 305 high and buttons 23 high give a gap of 18. The value read into
-        ' pagecutHeight just above is discarded.
-        pagecutHeight = CType(((GroupBoxModuleControl.Height - (7 * buttonNext.Height)) / 8), Integer)
-        buttonNext.Top = pagecutHeight + 5
-        buttonPrev.Top = buttonNext.Top + buttonNext.Height + pagecutHeight
-        ButtonModuleZoomOut.Top = buttonPrev.Top + buttonPrev.Height + pagecutHeight
-        Button3.Top = ButtonModuleZoomOut.Top + ButtonModuleZoomOut.Height + pagecutHeight
-        buttonZoomAll.Top = Button3.Top + Button3.Height + pagecutHeight
-        buttonDelete.Top = buttonZoomAll.Top + buttonZoomAll.Height + pagecutHeight
-        ButtonCreate.Top = buttonDelete.Top + buttonDelete.Height + pagecutHeight
+        ' buttonGap just above is discarded.
+        buttonGap = CType(((GroupBoxModuleControl.Height - (7 * buttonNext.Height)) / 8), Integer)
+        buttonNext.Top = buttonGap + 5
+        buttonPrev.Top = buttonNext.Top + buttonNext.Height + buttonGap
+        ButtonModuleZoomOut.Top = buttonPrev.Top + buttonPrev.Height + buttonGap
+        Button3.Top = ButtonModuleZoomOut.Top + ButtonModuleZoomOut.Height + buttonGap
+        buttonZoomAll.Top = Button3.Top + Button3.Height + buttonGap
+        buttonDelete.Top = buttonZoomAll.Top + buttonZoomAll.Height + buttonGap
+        ButtonCreate.Top = buttonDelete.Top + buttonDelete.Height + buttonGap
 
-        p.X = PictureBox1.Location.X + PictureBox1.Width + pagecutWidth
+        p.X = PictureBox1.Location.X + PictureBox1.Width + columnGap
         p.Y = PictureBox1.Location.Y
         PanelModeSnapsizeEtc.Location = p
 
@@ -325,7 +325,7 @@ Partial Public Class VIPMainForm
         LabelGrid.Location = p
         LabelGrid.Text = "x,y"
 
-        p.X = PanelModeSnapsizeEtc.Location.X + PanelModeSnapsizeEtc.Width + pagecutWidth
+        p.X = PanelModeSnapsizeEtc.Location.X + PanelModeSnapsizeEtc.Width + columnGap
         p.Y = PictureBox1.Location.Y
         DataGridView2.Location = p
 

@@ -45,18 +45,18 @@ Partial Public Class VIPMainForm
             DataGridView1.Rows(I - 1).Height = 21
         Next
 
-        Dim coH As Integer
-        coH = (Me.DataGridView2.Width - 25) / 5
+        Dim CoW2 As Integer
+        CoW2 = (Me.DataGridView2.Width - 25) / 5
         DataGridView2.Columns.Add(0, "From")
         DataGridView2.Columns.Add(1, "To")
         DataGridView2.Columns.Add(2, "Flow")
         DataGridView2.Columns.Add(3, "Unit Cost")
         DataGridView2.Columns.Add(4, "Cost of Flow")
-        Me.DataGridView2.Columns(0).Width = coH
-        Me.DataGridView2.Columns(1).Width = coH
-        Me.DataGridView2.Columns(2).Width = coH
-        Me.DataGridView2.Columns(3).Width = coH
-        Me.DataGridView2.Columns(4).Width = coH
+        Me.DataGridView2.Columns(0).Width = CoW2
+        Me.DataGridView2.Columns(1).Width = CoW2
+        Me.DataGridView2.Columns(2).Width = CoW2
+        Me.DataGridView2.Columns(3).Width = CoW2
+        Me.DataGridView2.Columns(4).Width = CoW2
         For I = 0 To 4
             Me.DataGridView2.Columns(I).SortMode = DataGridViewColumnSortMode.NotSortable
         Next
