@@ -484,7 +484,7 @@ Partial Public Class VIPMainForm
             ModifyCell(9, CurRow, Str(Math.Round(wid / len, 3)))
         Else
             len = Val(DataGridView1(3, e.RowIndex).Value)
-            wid = Val(Math.Sqrt(len))
+            wid = Math.Sqrt(len)
             ModifyCell(1, CurRow, "Movable")
             ModifyCell(2, CurRow, "N/A")
             ModifyCell(4, CurRow, "N/A")

@@ -128,7 +128,7 @@ Partial Public Class VIPMainForm
             VIPSplitContainer.ComboBoxCostType.SelectedIndex = 0
             VIPSplitContainer.TextWeight.Text = "0"
         Else
-            VIPSplitContainer.ComboBoxCostType.SelectedIndex = "1"
+            VIPSplitContainer.ComboBoxCostType.SelectedIndex = 1
             VIPSplitContainer.TextWeight.Text = RalbeVoWeight
         End If
 

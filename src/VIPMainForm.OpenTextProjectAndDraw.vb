@@ -486,16 +486,12 @@ Partial Public Class VIPMainForm
     Public Sub OptimalDisplayTextValues()
 
         Dim de, LBYCen, RBYCen, XLENGTHP2, AreaValue As Single
-        Dim DELTXLENG As Single
-        Dim DELTYWTH As Single
 
         AreaP(AreaValue, de, LBYCen, XLENGTHP2, RBYCen) 'Take only X-stuff from Areap
         XYCenLLURDat(0, de, LBYCen, XLENGTHP2, RBYCen)
 
-        DELTXLENG = XLENGTHP2 - de 'Zero width boundary added to enclosing rectangle for display purposes
-        DELTYWTH = RBYCen - LBYCen 'Zero width boundary added to enclosing rectangle for display purposes
-        RALBEVOLayoutBoundaryXLength = DELTXLENG
-        RALBEVOLayoutBoundaryYWidth = DELTYWTH
+        RALBEVOLayoutBoundaryXLength = XLENGTHP2 - de 'Zero width boundary added to enclosing rectangle for display purposes
+        RALBEVOLayoutBoundaryYWidth = RBYCen - LBYCen 'Zero width boundary added to enclosing rectangle for display purposes
 
         ' Str puts a leading space before non-negative numbers.
         textOptimizedCost.Text = Str(SNAPN(RALBEVOOBJ(RalbeVoFunction), 0.0001))
