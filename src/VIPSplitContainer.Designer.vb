@@ -33,8 +33,8 @@ Partial Class VIPSplitContainer
         Me.PictureBoxMatrices = New System.Windows.Forms.PictureBox()
         Me.PictureBoxPadding = New System.Windows.Forms.PictureBox()
         Me.PictureBoxPD = New System.Windows.Forms.PictureBox()
-        Me.PictureBox0 = New System.Windows.Forms.PictureBox()
-        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxPreference = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxAnchor = New System.Windows.Forms.PictureBox()
         Me.LabelMatrices = New System.Windows.Forms.Label()
         Me.LabelPadding = New System.Windows.Forms.Label()
         Me.LabelPDPoints = New System.Windows.Forms.Label()
@@ -42,20 +42,20 @@ Partial Class VIPSplitContainer
         Me.LabelAnchor = New System.Windows.Forms.Label()
         Me.LabelHeadingConstraints = New System.Windows.Forms.Label()
         Me.PanelConstraints = New System.Windows.Forms.Panel()
-        Me.PictureBox6 = New System.Windows.Forms.PictureBox()
-        Me.PictureBox5 = New System.Windows.Forms.PictureBox()
-        Me.PictureBox4 = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDistanceBounds = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxEnclosure = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxBoundary = New System.Windows.Forms.PictureBox()
         Me.LabelDistanceBounds = New System.Windows.Forms.Label()
         Me.LabelEnclosureAspectRatios = New System.Windows.Forms.Label()
         Me.LabelBoundaryConstraints = New System.Windows.Forms.Label()
         Me.LabelHeadingOptimization = New System.Windows.Forms.Label()
         Me.PanelOptimization = New System.Windows.Forms.Panel()
-        Me.PictureBox20 = New System.Windows.Forms.PictureBox()
-        Me.PictureBox19 = New System.Windows.Forms.PictureBox()
-        Me.PictureBox18 = New System.Windows.Forms.PictureBox()
-        Me.PictureBox17 = New System.Windows.Forms.PictureBox()
-        Me.PictureBox7 = New System.Windows.Forms.PictureBox()
-        Me.PictureBox8 = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxSeed = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxAreaWeight = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDistanceNorm = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxCostType = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxOptimize = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxAnalyze = New System.Windows.Forms.PictureBox()
         Me.TextWeight = New System.Windows.Forms.TextBox()
         Me.ComboBoxCostType = New System.Windows.Forms.ComboBox()
         Me.DistanceNorm = New System.Windows.Forms.ComboBox()
@@ -70,20 +70,20 @@ Partial Class VIPSplitContainer
         Me.PanelFile = New System.Windows.Forms.Panel()
         Me.PictureBoxImport = New System.Windows.Forms.PictureBox()
         Me.LabelImport = New System.Windows.Forms.Label()
-        Me.PictureBox21 = New System.Windows.Forms.PictureBox()
-        Me.PictureBox16 = New System.Windows.Forms.PictureBox()
-        Me.PictureBox15 = New System.Windows.Forms.PictureBox()
-        Me.PictureBox9 = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxExport = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxPrintOutputData = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxPrintLayout = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxPrintModuleProperties = New System.Windows.Forms.PictureBox()
         Me.LabelPrintLayout = New System.Windows.Forms.Label()
         Me.LabelPrintModuleProperties = New System.Windows.Forms.Label()
         Me.LabelPrintOutputData = New System.Windows.Forms.Label()
         Me.LabelExport = New System.Windows.Forms.Label()
         Me.LabelHeadingLicense = New System.Windows.Forms.Label()
         Me.PanelHelp = New System.Windows.Forms.Panel()
-        Me.PictureBox13 = New System.Windows.Forms.PictureBox()
-        Me.PictureBox12 = New System.Windows.Forms.PictureBox()
-        Me.PictureBox11 = New System.Windows.Forms.PictureBox()
-        Me.PictureBox10 = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxPCIdentification = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxAuthorize = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxLicenseInfo = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxCopyRight = New System.Windows.Forms.PictureBox()
         Me.LabelPCIdentification = New System.Windows.Forms.Label()
         Me.LabelAuthorize = New System.Windows.Forms.Label()
         Me.LabelLicenseInfo = New System.Windows.Forms.Label()
@@ -94,7 +94,7 @@ Partial Class VIPSplitContainer
         Me.ComboBoxBenchmark = New System.Windows.Forms.ComboBox()
         Me.PanelHome = New System.Windows.Forms.Panel()
         Me.LabelHeadingHome = New System.Windows.Forms.Label()
-        Me.PictureBox14 = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxHome = New System.Windows.Forms.PictureBox()
         Me.ToolStripTop = New System.Windows.Forms.ToolStrip()
         Me.ToolStripButtonNew = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
@@ -122,34 +122,34 @@ Partial Class VIPSplitContainer
         CType(Me.PictureBoxMatrices, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBoxPadding, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBoxPD, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox0, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxPreference, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxAnchor, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelConstraints.SuspendLayout()
-        CType(Me.PictureBox6, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox5, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDistanceBounds, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxEnclosure, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxBoundary, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelOptimization.SuspendLayout()
-        CType(Me.PictureBox20, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox19, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox18, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox17, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox7, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox8, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxSeed, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxAreaWeight, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDistanceNorm, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxCostType, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxOptimize, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxAnalyze, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelFile.SuspendLayout()
         CType(Me.PictureBoxImport, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox21, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox16, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox15, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox9, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxExport, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxPrintOutputData, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxPrintLayout, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxPrintModuleProperties, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelHelp.SuspendLayout()
-        CType(Me.PictureBox13, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox12, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox11, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox10, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxPCIdentification, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxAuthorize, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxLicenseInfo, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxCopyRight, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Panel1.SuspendLayout()
         Me.PanelBenchmark.SuspendLayout()
         Me.PanelHome.SuspendLayout()
-        CType(Me.PictureBox14, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxHome, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.ToolStripTop.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -220,8 +220,8 @@ Partial Class VIPSplitContainer
         Me.PannelAttributes.Controls.Add(Me.PictureBoxMatrices)
         Me.PannelAttributes.Controls.Add(Me.PictureBoxPadding)
         Me.PannelAttributes.Controls.Add(Me.PictureBoxPD)
-        Me.PannelAttributes.Controls.Add(Me.PictureBox0)
-        Me.PannelAttributes.Controls.Add(Me.PictureBox1)
+        Me.PannelAttributes.Controls.Add(Me.PictureBoxPreference)
+        Me.PannelAttributes.Controls.Add(Me.PictureBoxAnchor)
         Me.PannelAttributes.Controls.Add(Me.LabelMatrices)
         Me.PannelAttributes.Controls.Add(Me.LabelPadding)
         Me.PannelAttributes.Controls.Add(Me.LabelPDPoints)
@@ -301,31 +301,31 @@ Partial Class VIPSplitContainer
         Me.PictureBoxPD.TabStop = False
         Me.ToolTip1.SetToolTip(Me.PictureBoxPD, "Specify Pick-up and Drop-off points")
         '
-        'PictureBox0
+        'PictureBoxPreference
         '
-        Me.PictureBox0.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox0.Image = CType(resources.GetObject("PictureBox0.Image"), System.Drawing.Image)
-        Me.PictureBox0.Location = New System.Drawing.Point(6, 7)
-        Me.PictureBox0.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox0.Name = "PictureBox0"
-        Me.PictureBox0.Size = New System.Drawing.Size(23, 21)
-        Me.PictureBox0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox0.TabIndex = 0
-        Me.PictureBox0.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.PictureBox0, "Default values fro module properties")
+        Me.PictureBoxPreference.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBoxPreference.Image = CType(resources.GetObject("PictureBoxPreference.Image"), System.Drawing.Image)
+        Me.PictureBoxPreference.Location = New System.Drawing.Point(6, 7)
+        Me.PictureBoxPreference.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxPreference.Name = "PictureBoxPreference"
+        Me.PictureBoxPreference.Size = New System.Drawing.Size(23, 21)
+        Me.PictureBoxPreference.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxPreference.TabIndex = 0
+        Me.PictureBoxPreference.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PictureBoxPreference, "Default values fro module properties")
         '
-        'PictureBox1
+        'PictureBoxAnchor
         '
-        Me.PictureBox1.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
-        Me.PictureBox1.Location = New System.Drawing.Point(6, 124)
-        Me.PictureBox1.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.Size = New System.Drawing.Size(23, 23)
-        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox1.TabIndex = 0
-        Me.PictureBox1.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.PictureBox1, "Specify position of anchored modules")
+        Me.PictureBoxAnchor.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBoxAnchor.Image = CType(resources.GetObject("PictureBoxAnchor.Image"), System.Drawing.Image)
+        Me.PictureBoxAnchor.Location = New System.Drawing.Point(6, 124)
+        Me.PictureBoxAnchor.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxAnchor.Name = "PictureBoxAnchor"
+        Me.PictureBoxAnchor.Size = New System.Drawing.Size(23, 23)
+        Me.PictureBoxAnchor.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxAnchor.TabIndex = 0
+        Me.PictureBoxAnchor.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PictureBoxAnchor, "Specify position of anchored modules")
         '
         'LabelMatrices
         '
@@ -423,9 +423,9 @@ Partial Class VIPSplitContainer
         '
         'PanelConstraints
         '
-        Me.PanelConstraints.Controls.Add(Me.PictureBox6)
-        Me.PanelConstraints.Controls.Add(Me.PictureBox5)
-        Me.PanelConstraints.Controls.Add(Me.PictureBox4)
+        Me.PanelConstraints.Controls.Add(Me.PictureBoxDistanceBounds)
+        Me.PanelConstraints.Controls.Add(Me.PictureBoxEnclosure)
+        Me.PanelConstraints.Controls.Add(Me.PictureBoxBoundary)
         Me.PanelConstraints.Controls.Add(Me.LabelDistanceBounds)
         Me.PanelConstraints.Controls.Add(Me.LabelEnclosureAspectRatios)
         Me.PanelConstraints.Controls.Add(Me.LabelBoundaryConstraints)
@@ -435,44 +435,44 @@ Partial Class VIPSplitContainer
         Me.PanelConstraints.Size = New System.Drawing.Size(428, 200)
         Me.PanelConstraints.TabIndex = 9
         '
-        'PictureBox6
+        'PictureBoxDistanceBounds
         '
-        Me.PictureBox6.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox6.Image = CType(resources.GetObject("PictureBox6.Image"), System.Drawing.Image)
-        Me.PictureBox6.Location = New System.Drawing.Point(6, 140)
-        Me.PictureBox6.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox6.Name = "PictureBox6"
-        Me.PictureBox6.Size = New System.Drawing.Size(23, 23)
-        Me.PictureBox6.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox6.TabIndex = 11
-        Me.PictureBox6.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.PictureBox6, "Specify upper bound on inter-module distances in optimized layout")
+        Me.PictureBoxDistanceBounds.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBoxDistanceBounds.Image = CType(resources.GetObject("PictureBoxDistanceBounds.Image"), System.Drawing.Image)
+        Me.PictureBoxDistanceBounds.Location = New System.Drawing.Point(6, 140)
+        Me.PictureBoxDistanceBounds.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxDistanceBounds.Name = "PictureBoxDistanceBounds"
+        Me.PictureBoxDistanceBounds.Size = New System.Drawing.Size(23, 23)
+        Me.PictureBoxDistanceBounds.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxDistanceBounds.TabIndex = 11
+        Me.PictureBoxDistanceBounds.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PictureBoxDistanceBounds, "Specify upper bound on inter-module distances in optimized layout")
         '
-        'PictureBox5
+        'PictureBoxEnclosure
         '
-        Me.PictureBox5.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox5.Image = CType(resources.GetObject("PictureBox5.Image"), System.Drawing.Image)
-        Me.PictureBox5.Location = New System.Drawing.Point(6, 73)
-        Me.PictureBox5.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox5.Name = "PictureBox5"
-        Me.PictureBox5.Size = New System.Drawing.Size(22, 23)
-        Me.PictureBox5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox5.TabIndex = 10
-        Me.PictureBox5.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.PictureBox5, "Specify preferred aspect ratio for rectangular enclosing boundary")
+        Me.PictureBoxEnclosure.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBoxEnclosure.Image = CType(resources.GetObject("PictureBoxEnclosure.Image"), System.Drawing.Image)
+        Me.PictureBoxEnclosure.Location = New System.Drawing.Point(6, 73)
+        Me.PictureBoxEnclosure.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxEnclosure.Name = "PictureBoxEnclosure"
+        Me.PictureBoxEnclosure.Size = New System.Drawing.Size(22, 23)
+        Me.PictureBoxEnclosure.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxEnclosure.TabIndex = 10
+        Me.PictureBoxEnclosure.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PictureBoxEnclosure, "Specify preferred aspect ratio for rectangular enclosing boundary")
         '
-        'PictureBox4
+        'PictureBoxBoundary
         '
-        Me.PictureBox4.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox4.Image = CType(resources.GetObject("PictureBox4.Image"), System.Drawing.Image)
-        Me.PictureBox4.Location = New System.Drawing.Point(6, 6)
-        Me.PictureBox4.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox4.Name = "PictureBox4"
-        Me.PictureBox4.Size = New System.Drawing.Size(23, 23)
-        Me.PictureBox4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox4.TabIndex = 9
-        Me.PictureBox4.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.PictureBox4, "Specify a bounadry shape for optimized layout")
+        Me.PictureBoxBoundary.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBoxBoundary.Image = CType(resources.GetObject("PictureBoxBoundary.Image"), System.Drawing.Image)
+        Me.PictureBoxBoundary.Location = New System.Drawing.Point(6, 6)
+        Me.PictureBoxBoundary.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxBoundary.Name = "PictureBoxBoundary"
+        Me.PictureBoxBoundary.Size = New System.Drawing.Size(23, 23)
+        Me.PictureBoxBoundary.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxBoundary.TabIndex = 9
+        Me.PictureBoxBoundary.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PictureBoxBoundary, "Specify a bounadry shape for optimized layout")
         '
         'LabelDistanceBounds
         '
@@ -535,12 +535,12 @@ Partial Class VIPSplitContainer
         '
         'PanelOptimization
         '
-        Me.PanelOptimization.Controls.Add(Me.PictureBox20)
-        Me.PanelOptimization.Controls.Add(Me.PictureBox19)
-        Me.PanelOptimization.Controls.Add(Me.PictureBox18)
-        Me.PanelOptimization.Controls.Add(Me.PictureBox17)
-        Me.PanelOptimization.Controls.Add(Me.PictureBox7)
-        Me.PanelOptimization.Controls.Add(Me.PictureBox8)
+        Me.PanelOptimization.Controls.Add(Me.PictureBoxSeed)
+        Me.PanelOptimization.Controls.Add(Me.PictureBoxAreaWeight)
+        Me.PanelOptimization.Controls.Add(Me.PictureBoxDistanceNorm)
+        Me.PanelOptimization.Controls.Add(Me.PictureBoxCostType)
+        Me.PanelOptimization.Controls.Add(Me.PictureBoxOptimize)
+        Me.PanelOptimization.Controls.Add(Me.PictureBoxAnalyze)
         Me.PanelOptimization.Controls.Add(Me.TextWeight)
         Me.PanelOptimization.Controls.Add(Me.ComboBoxCostType)
         Me.PanelOptimization.Controls.Add(Me.DistanceNorm)
@@ -558,83 +558,83 @@ Partial Class VIPSplitContainer
         Me.PanelOptimization.Size = New System.Drawing.Size(428, 383)
         Me.PanelOptimization.TabIndex = 11
         '
-        'PictureBox20
+        'PictureBoxSeed
         '
-        Me.PictureBox20.Cursor = System.Windows.Forms.Cursors.No
-        Me.PictureBox20.Image = CType(resources.GetObject("PictureBox20.Image"), System.Drawing.Image)
-        Me.PictureBox20.Location = New System.Drawing.Point(7, 195)
-        Me.PictureBox20.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox20.Name = "PictureBox20"
-        Me.PictureBox20.Size = New System.Drawing.Size(24, 24)
-        Me.PictureBox20.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox20.TabIndex = 55
-        Me.PictureBox20.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.PictureBox20, "Specify a seed for the optimization algorithm")
+        Me.PictureBoxSeed.Cursor = System.Windows.Forms.Cursors.No
+        Me.PictureBoxSeed.Image = CType(resources.GetObject("PictureBoxSeed.Image"), System.Drawing.Image)
+        Me.PictureBoxSeed.Location = New System.Drawing.Point(7, 195)
+        Me.PictureBoxSeed.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxSeed.Name = "PictureBoxSeed"
+        Me.PictureBoxSeed.Size = New System.Drawing.Size(24, 24)
+        Me.PictureBoxSeed.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxSeed.TabIndex = 55
+        Me.PictureBoxSeed.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PictureBoxSeed, "Specify a seed for the optimization algorithm")
         '
-        'PictureBox19
+        'PictureBoxAreaWeight
         '
-        Me.PictureBox19.Cursor = System.Windows.Forms.Cursors.No
-        Me.PictureBox19.Image = CType(resources.GetObject("PictureBox19.Image"), System.Drawing.Image)
-        Me.PictureBox19.Location = New System.Drawing.Point(7, 69)
-        Me.PictureBox19.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox19.Name = "PictureBox19"
-        Me.PictureBox19.Size = New System.Drawing.Size(22, 23)
-        Me.PictureBox19.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox19.TabIndex = 54
-        Me.PictureBox19.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.PictureBox19, "Specify a weight on the area of the rectangle enclosing the optimized layout")
+        Me.PictureBoxAreaWeight.Cursor = System.Windows.Forms.Cursors.No
+        Me.PictureBoxAreaWeight.Image = CType(resources.GetObject("PictureBoxAreaWeight.Image"), System.Drawing.Image)
+        Me.PictureBoxAreaWeight.Location = New System.Drawing.Point(7, 69)
+        Me.PictureBoxAreaWeight.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxAreaWeight.Name = "PictureBoxAreaWeight"
+        Me.PictureBoxAreaWeight.Size = New System.Drawing.Size(22, 23)
+        Me.PictureBoxAreaWeight.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxAreaWeight.TabIndex = 54
+        Me.PictureBoxAreaWeight.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PictureBoxAreaWeight, "Specify a weight on the area of the rectangle enclosing the optimized layout")
         '
-        'PictureBox18
+        'PictureBoxDistanceNorm
         '
-        Me.PictureBox18.Cursor = System.Windows.Forms.Cursors.No
-        Me.PictureBox18.Image = CType(resources.GetObject("PictureBox18.Image"), System.Drawing.Image)
-        Me.PictureBox18.Location = New System.Drawing.Point(7, 132)
-        Me.PictureBox18.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox18.Name = "PictureBox18"
-        Me.PictureBox18.Size = New System.Drawing.Size(24, 23)
-        Me.PictureBox18.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox18.TabIndex = 53
-        Me.PictureBox18.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.PictureBox18, "Specify a distance norm for cost function calculation")
+        Me.PictureBoxDistanceNorm.Cursor = System.Windows.Forms.Cursors.No
+        Me.PictureBoxDistanceNorm.Image = CType(resources.GetObject("PictureBoxDistanceNorm.Image"), System.Drawing.Image)
+        Me.PictureBoxDistanceNorm.Location = New System.Drawing.Point(7, 132)
+        Me.PictureBoxDistanceNorm.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxDistanceNorm.Name = "PictureBoxDistanceNorm"
+        Me.PictureBoxDistanceNorm.Size = New System.Drawing.Size(24, 23)
+        Me.PictureBoxDistanceNorm.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxDistanceNorm.TabIndex = 53
+        Me.PictureBoxDistanceNorm.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PictureBoxDistanceNorm, "Specify a distance norm for cost function calculation")
         '
-        'PictureBox17
+        'PictureBoxCostType
         '
-        Me.PictureBox17.Cursor = System.Windows.Forms.Cursors.No
-        Me.PictureBox17.Image = CType(resources.GetObject("PictureBox17.Image"), System.Drawing.Image)
-        Me.PictureBox17.Location = New System.Drawing.Point(7, 6)
-        Me.PictureBox17.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox17.Name = "PictureBox17"
-        Me.PictureBox17.Size = New System.Drawing.Size(22, 23)
-        Me.PictureBox17.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox17.TabIndex = 52
-        Me.PictureBox17.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.PictureBox17, "Choose between a simple cost function or composite with weight on the area")
+        Me.PictureBoxCostType.Cursor = System.Windows.Forms.Cursors.No
+        Me.PictureBoxCostType.Image = CType(resources.GetObject("PictureBoxCostType.Image"), System.Drawing.Image)
+        Me.PictureBoxCostType.Location = New System.Drawing.Point(7, 6)
+        Me.PictureBoxCostType.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxCostType.Name = "PictureBoxCostType"
+        Me.PictureBoxCostType.Size = New System.Drawing.Size(22, 23)
+        Me.PictureBoxCostType.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxCostType.TabIndex = 52
+        Me.PictureBoxCostType.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PictureBoxCostType, "Choose between a simple cost function or composite with weight on the area")
         '
-        'PictureBox7
+        'PictureBoxOptimize
         '
-        Me.PictureBox7.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox7.Image = CType(resources.GetObject("PictureBox7.Image"), System.Drawing.Image)
-        Me.PictureBox7.Location = New System.Drawing.Point(7, 259)
-        Me.PictureBox7.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox7.Name = "PictureBox7"
-        Me.PictureBox7.Size = New System.Drawing.Size(23, 23)
-        Me.PictureBox7.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox7.TabIndex = 51
-        Me.PictureBox7.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.PictureBox7, "Start optimization")
+        Me.PictureBoxOptimize.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBoxOptimize.Image = CType(resources.GetObject("PictureBoxOptimize.Image"), System.Drawing.Image)
+        Me.PictureBoxOptimize.Location = New System.Drawing.Point(7, 259)
+        Me.PictureBoxOptimize.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxOptimize.Name = "PictureBoxOptimize"
+        Me.PictureBoxOptimize.Size = New System.Drawing.Size(23, 23)
+        Me.PictureBoxOptimize.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxOptimize.TabIndex = 51
+        Me.PictureBoxOptimize.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PictureBoxOptimize, "Start optimization")
         '
-        'PictureBox8
+        'PictureBoxAnalyze
         '
-        Me.PictureBox8.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox8.Image = CType(resources.GetObject("PictureBox8.Image"), System.Drawing.Image)
-        Me.PictureBox8.Location = New System.Drawing.Point(6, 322)
-        Me.PictureBox8.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox8.Name = "PictureBox8"
-        Me.PictureBox8.Size = New System.Drawing.Size(21, 21)
-        Me.PictureBox8.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox8.TabIndex = 50
-        Me.PictureBox8.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.PictureBox8, "Compare and analyse the optimized layout fpr optimality")
+        Me.PictureBoxAnalyze.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBoxAnalyze.Image = CType(resources.GetObject("PictureBoxAnalyze.Image"), System.Drawing.Image)
+        Me.PictureBoxAnalyze.Location = New System.Drawing.Point(6, 322)
+        Me.PictureBoxAnalyze.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxAnalyze.Name = "PictureBoxAnalyze"
+        Me.PictureBoxAnalyze.Size = New System.Drawing.Size(21, 21)
+        Me.PictureBoxAnalyze.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxAnalyze.TabIndex = 50
+        Me.PictureBoxAnalyze.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PictureBoxAnalyze, "Compare and analyse the optimized layout fpr optimality")
         '
         'TextWeight
         '
@@ -779,10 +779,10 @@ Partial Class VIPSplitContainer
         '
         Me.PanelFile.Controls.Add(Me.PictureBoxImport)
         Me.PanelFile.Controls.Add(Me.LabelImport)
-        Me.PanelFile.Controls.Add(Me.PictureBox21)
-        Me.PanelFile.Controls.Add(Me.PictureBox16)
-        Me.PanelFile.Controls.Add(Me.PictureBox15)
-        Me.PanelFile.Controls.Add(Me.PictureBox9)
+        Me.PanelFile.Controls.Add(Me.PictureBoxExport)
+        Me.PanelFile.Controls.Add(Me.PictureBoxPrintOutputData)
+        Me.PanelFile.Controls.Add(Me.PictureBoxPrintLayout)
+        Me.PanelFile.Controls.Add(Me.PictureBoxPrintModuleProperties)
         Me.PanelFile.Controls.Add(Me.LabelPrintLayout)
         Me.PanelFile.Controls.Add(Me.LabelPrintModuleProperties)
         Me.PanelFile.Controls.Add(Me.LabelPrintOutputData)
@@ -821,57 +821,57 @@ Partial Class VIPSplitContainer
         Me.LabelImport.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.ToolTip1.SetToolTip(Me.LabelImport, "Import module data and matrices")
         '
-        'PictureBox21
+        'PictureBoxExport
         '
-        Me.PictureBox21.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox21.Image = CType(resources.GetObject("PictureBox21.Image"), System.Drawing.Image)
-        Me.PictureBox21.Location = New System.Drawing.Point(6, 81)
-        Me.PictureBox21.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox21.Name = "PictureBox21"
-        Me.PictureBox21.Size = New System.Drawing.Size(22, 23)
-        Me.PictureBox21.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox21.TabIndex = 54
-        Me.PictureBox21.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.PictureBox21, "Export module dimensions, matrices and AutoCAD script")
+        Me.PictureBoxExport.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBoxExport.Image = CType(resources.GetObject("PictureBoxExport.Image"), System.Drawing.Image)
+        Me.PictureBoxExport.Location = New System.Drawing.Point(6, 81)
+        Me.PictureBoxExport.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxExport.Name = "PictureBoxExport"
+        Me.PictureBoxExport.Size = New System.Drawing.Size(22, 23)
+        Me.PictureBoxExport.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxExport.TabIndex = 54
+        Me.PictureBoxExport.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PictureBoxExport, "Export module dimensions, matrices and AutoCAD script")
         '
-        'PictureBox16
+        'PictureBoxPrintOutputData
         '
-        Me.PictureBox16.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox16.Image = CType(resources.GetObject("PictureBox16.Image"), System.Drawing.Image)
-        Me.PictureBox16.Location = New System.Drawing.Point(6, 212)
-        Me.PictureBox16.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox16.Name = "PictureBox16"
-        Me.PictureBox16.Size = New System.Drawing.Size(22, 23)
-        Me.PictureBox16.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox16.TabIndex = 53
-        Me.PictureBox16.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.PictureBox16, "Display optimized layout data on notepad")
+        Me.PictureBoxPrintOutputData.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBoxPrintOutputData.Image = CType(resources.GetObject("PictureBoxPrintOutputData.Image"), System.Drawing.Image)
+        Me.PictureBoxPrintOutputData.Location = New System.Drawing.Point(6, 212)
+        Me.PictureBoxPrintOutputData.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxPrintOutputData.Name = "PictureBoxPrintOutputData"
+        Me.PictureBoxPrintOutputData.Size = New System.Drawing.Size(22, 23)
+        Me.PictureBoxPrintOutputData.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxPrintOutputData.TabIndex = 53
+        Me.PictureBoxPrintOutputData.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PictureBoxPrintOutputData, "Display optimized layout data on notepad")
         '
-        'PictureBox15
+        'PictureBoxPrintLayout
         '
-        Me.PictureBox15.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox15.Image = CType(resources.GetObject("PictureBox15.Image"), System.Drawing.Image)
-        Me.PictureBox15.Location = New System.Drawing.Point(6, 277)
-        Me.PictureBox15.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox15.Name = "PictureBox15"
-        Me.PictureBox15.Size = New System.Drawing.Size(22, 23)
-        Me.PictureBox15.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox15.TabIndex = 52
-        Me.PictureBox15.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.PictureBox15, "Print the optimized layout data")
+        Me.PictureBoxPrintLayout.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBoxPrintLayout.Image = CType(resources.GetObject("PictureBoxPrintLayout.Image"), System.Drawing.Image)
+        Me.PictureBoxPrintLayout.Location = New System.Drawing.Point(6, 277)
+        Me.PictureBoxPrintLayout.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxPrintLayout.Name = "PictureBoxPrintLayout"
+        Me.PictureBoxPrintLayout.Size = New System.Drawing.Size(22, 23)
+        Me.PictureBoxPrintLayout.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxPrintLayout.TabIndex = 52
+        Me.PictureBoxPrintLayout.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PictureBoxPrintLayout, "Print the optimized layout data")
         '
-        'PictureBox9
+        'PictureBoxPrintModuleProperties
         '
-        Me.PictureBox9.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox9.Image = CType(resources.GetObject("PictureBox9.Image"), System.Drawing.Image)
-        Me.PictureBox9.Location = New System.Drawing.Point(6, 146)
-        Me.PictureBox9.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox9.Name = "PictureBox9"
-        Me.PictureBox9.Size = New System.Drawing.Size(22, 23)
-        Me.PictureBox9.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox9.TabIndex = 51
-        Me.PictureBox9.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.PictureBox9, "Print module data on the default printer")
+        Me.PictureBoxPrintModuleProperties.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBoxPrintModuleProperties.Image = CType(resources.GetObject("PictureBoxPrintModuleProperties.Image"), System.Drawing.Image)
+        Me.PictureBoxPrintModuleProperties.Location = New System.Drawing.Point(6, 146)
+        Me.PictureBoxPrintModuleProperties.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxPrintModuleProperties.Name = "PictureBoxPrintModuleProperties"
+        Me.PictureBoxPrintModuleProperties.Size = New System.Drawing.Size(22, 23)
+        Me.PictureBoxPrintModuleProperties.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxPrintModuleProperties.TabIndex = 51
+        Me.PictureBoxPrintModuleProperties.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PictureBoxPrintModuleProperties, "Print module data on the default printer")
         '
         'LabelPrintLayout
         '
@@ -949,10 +949,10 @@ Partial Class VIPSplitContainer
         '
         'PanelHelp
         '
-        Me.PanelHelp.Controls.Add(Me.PictureBox13)
-        Me.PanelHelp.Controls.Add(Me.PictureBox12)
-        Me.PanelHelp.Controls.Add(Me.PictureBox11)
-        Me.PanelHelp.Controls.Add(Me.PictureBox10)
+        Me.PanelHelp.Controls.Add(Me.PictureBoxPCIdentification)
+        Me.PanelHelp.Controls.Add(Me.PictureBoxAuthorize)
+        Me.PanelHelp.Controls.Add(Me.PictureBoxLicenseInfo)
+        Me.PanelHelp.Controls.Add(Me.PictureBoxCopyRight)
         Me.PanelHelp.Controls.Add(Me.LabelPCIdentification)
         Me.PanelHelp.Controls.Add(Me.LabelAuthorize)
         Me.PanelHelp.Controls.Add(Me.LabelLicenseInfo)
@@ -963,57 +963,57 @@ Partial Class VIPSplitContainer
         Me.PanelHelp.Size = New System.Drawing.Size(428, 256)
         Me.PanelHelp.TabIndex = 15
         '
-        'PictureBox13
+        'PictureBoxPCIdentification
         '
-        Me.PictureBox13.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox13.Image = CType(resources.GetObject("PictureBox13.Image"), System.Drawing.Image)
-        Me.PictureBox13.Location = New System.Drawing.Point(6, 196)
-        Me.PictureBox13.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox13.Name = "PictureBox13"
-        Me.PictureBox13.Size = New System.Drawing.Size(22, 23)
-        Me.PictureBox13.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox13.TabIndex = 56
-        Me.PictureBox13.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.PictureBox13, "Generate PC identification file for obtaining single PC license")
+        Me.PictureBoxPCIdentification.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBoxPCIdentification.Image = CType(resources.GetObject("PictureBoxPCIdentification.Image"), System.Drawing.Image)
+        Me.PictureBoxPCIdentification.Location = New System.Drawing.Point(6, 196)
+        Me.PictureBoxPCIdentification.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxPCIdentification.Name = "PictureBoxPCIdentification"
+        Me.PictureBoxPCIdentification.Size = New System.Drawing.Size(22, 23)
+        Me.PictureBoxPCIdentification.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxPCIdentification.TabIndex = 56
+        Me.PictureBoxPCIdentification.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PictureBoxPCIdentification, "Generate PC identification file for obtaining single PC license")
         '
-        'PictureBox12
+        'PictureBoxAuthorize
         '
-        Me.PictureBox12.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox12.Image = CType(resources.GetObject("PictureBox12.Image"), System.Drawing.Image)
-        Me.PictureBox12.Location = New System.Drawing.Point(6, 133)
-        Me.PictureBox12.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox12.Name = "PictureBox12"
-        Me.PictureBox12.Size = New System.Drawing.Size(22, 23)
-        Me.PictureBox12.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox12.TabIndex = 55
-        Me.PictureBox12.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.PictureBox12, "Actiavte VIP-RALBEVO license file")
+        Me.PictureBoxAuthorize.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBoxAuthorize.Image = CType(resources.GetObject("PictureBoxAuthorize.Image"), System.Drawing.Image)
+        Me.PictureBoxAuthorize.Location = New System.Drawing.Point(6, 133)
+        Me.PictureBoxAuthorize.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxAuthorize.Name = "PictureBoxAuthorize"
+        Me.PictureBoxAuthorize.Size = New System.Drawing.Size(22, 23)
+        Me.PictureBoxAuthorize.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxAuthorize.TabIndex = 55
+        Me.PictureBoxAuthorize.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PictureBoxAuthorize, "Actiavte VIP-RALBEVO license file")
         '
-        'PictureBox11
+        'PictureBoxLicenseInfo
         '
-        Me.PictureBox11.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox11.Image = CType(resources.GetObject("PictureBox11.Image"), System.Drawing.Image)
-        Me.PictureBox11.Location = New System.Drawing.Point(6, 69)
-        Me.PictureBox11.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox11.Name = "PictureBox11"
-        Me.PictureBox11.Size = New System.Drawing.Size(22, 23)
-        Me.PictureBox11.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox11.TabIndex = 54
-        Me.PictureBox11.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.PictureBox11, "Display license information")
+        Me.PictureBoxLicenseInfo.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBoxLicenseInfo.Image = CType(resources.GetObject("PictureBoxLicenseInfo.Image"), System.Drawing.Image)
+        Me.PictureBoxLicenseInfo.Location = New System.Drawing.Point(6, 69)
+        Me.PictureBoxLicenseInfo.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxLicenseInfo.Name = "PictureBoxLicenseInfo"
+        Me.PictureBoxLicenseInfo.Size = New System.Drawing.Size(22, 23)
+        Me.PictureBoxLicenseInfo.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxLicenseInfo.TabIndex = 54
+        Me.PictureBoxLicenseInfo.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PictureBoxLicenseInfo, "Display license information")
         '
-        'PictureBox10
+        'PictureBoxCopyRight
         '
-        Me.PictureBox10.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox10.Image = CType(resources.GetObject("PictureBox10.Image"), System.Drawing.Image)
-        Me.PictureBox10.Location = New System.Drawing.Point(6, 6)
-        Me.PictureBox10.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox10.Name = "PictureBox10"
-        Me.PictureBox10.Size = New System.Drawing.Size(22, 23)
-        Me.PictureBox10.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox10.TabIndex = 52
-        Me.PictureBox10.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.PictureBox10, "Display VIP-RALBEVO copyright information")
+        Me.PictureBoxCopyRight.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBoxCopyRight.Image = CType(resources.GetObject("PictureBoxCopyRight.Image"), System.Drawing.Image)
+        Me.PictureBoxCopyRight.Location = New System.Drawing.Point(6, 6)
+        Me.PictureBoxCopyRight.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxCopyRight.Name = "PictureBoxCopyRight"
+        Me.PictureBoxCopyRight.Size = New System.Drawing.Size(22, 23)
+        Me.PictureBoxCopyRight.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxCopyRight.TabIndex = 52
+        Me.PictureBoxCopyRight.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PictureBoxCopyRight, "Display VIP-RALBEVO copyright information")
         '
         'LabelPCIdentification
         '
@@ -1124,7 +1124,7 @@ Partial Class VIPSplitContainer
         'PanelHome
         '
         Me.PanelHome.Controls.Add(Me.LabelHeadingHome)
-        Me.PanelHome.Controls.Add(Me.PictureBox14)
+        Me.PanelHome.Controls.Add(Me.PictureBoxHome)
         Me.PanelHome.Location = New System.Drawing.Point(6, 2145)
         Me.PanelHome.Margin = New System.Windows.Forms.Padding(6)
         Me.PanelHome.Name = "PanelHome"
@@ -1145,17 +1145,17 @@ Partial Class VIPSplitContainer
         Me.LabelHeadingHome.Text = "HOME"
         Me.LabelHeadingHome.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'PictureBox14
+        'PictureBoxHome
         '
-        Me.PictureBox14.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox14.Image = CType(resources.GetObject("PictureBox14.Image"), System.Drawing.Image)
-        Me.PictureBox14.Location = New System.Drawing.Point(6, 6)
-        Me.PictureBox14.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox14.Name = "PictureBox14"
-        Me.PictureBox14.Size = New System.Drawing.Size(22, 23)
-        Me.PictureBox14.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox14.TabIndex = 57
-        Me.PictureBox14.TabStop = False
+        Me.PictureBoxHome.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBoxHome.Image = CType(resources.GetObject("PictureBoxHome.Image"), System.Drawing.Image)
+        Me.PictureBoxHome.Location = New System.Drawing.Point(6, 6)
+        Me.PictureBoxHome.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxHome.Name = "PictureBoxHome"
+        Me.PictureBoxHome.Size = New System.Drawing.Size(22, 23)
+        Me.PictureBoxHome.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxHome.TabIndex = 57
+        Me.PictureBoxHome.TabStop = False
         '
         'ToolStripTop
         '
@@ -1307,39 +1307,39 @@ Partial Class VIPSplitContainer
         CType(Me.PictureBoxMatrices, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBoxPadding, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBoxPD, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox0, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxPreference, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxAnchor, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PanelConstraints.ResumeLayout(False)
         Me.PanelConstraints.PerformLayout()
-        CType(Me.PictureBox6, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox5, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDistanceBounds, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxEnclosure, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxBoundary, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PanelOptimization.ResumeLayout(False)
         Me.PanelOptimization.PerformLayout()
-        CType(Me.PictureBox20, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox19, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox18, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox17, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox7, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox8, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxSeed, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxAreaWeight, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDistanceNorm, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxCostType, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxOptimize, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxAnalyze, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PanelFile.ResumeLayout(False)
         Me.PanelFile.PerformLayout()
         CType(Me.PictureBoxImport, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox21, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox16, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox15, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox9, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxExport, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxPrintOutputData, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxPrintLayout, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxPrintModuleProperties, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PanelHelp.ResumeLayout(False)
         Me.PanelHelp.PerformLayout()
-        CType(Me.PictureBox13, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox12, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox11, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox10, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxPCIdentification, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxAuthorize, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxLicenseInfo, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxCopyRight, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Panel1.ResumeLayout(False)
         Me.PanelBenchmark.ResumeLayout(False)
         Me.PanelHome.ResumeLayout(False)
         Me.PanelHome.PerformLayout()
-        CType(Me.PictureBox14, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxHome, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ToolStripTop.ResumeLayout(False)
         Me.ToolStripTop.PerformLayout()
         Me.ResumeLayout(False)

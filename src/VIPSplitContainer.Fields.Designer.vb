@@ -7,32 +7,32 @@ Partial Class VIPSplitContainer
     Friend WithEvents ComboBoxCostType As System.Windows.Forms.ComboBox
     Friend WithEvents DistanceNorm As System.Windows.Forms.ComboBox
     Friend WithEvents LabelAreaWeight As System.Windows.Forms.Label
-    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxAnchor As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBoxPadding As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBoxPD As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox6 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox8 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox10 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox9 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox7 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox14 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox13 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox12 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox11 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox20 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox19 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox18 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox17 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox21 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox16 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox15 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxBoundary As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxEnclosure As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDistanceBounds As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxAnalyze As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxCopyRight As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxPrintModuleProperties As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxOptimize As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxHome As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxPCIdentification As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxAuthorize As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxLicenseInfo As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxSeed As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxAreaWeight As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDistanceNorm As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxCostType As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxExport As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxPrintOutputData As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxPrintLayout As System.Windows.Forms.PictureBox
     Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
     Friend WithEvents PanelHome As System.Windows.Forms.Panel
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents LabelPreference As System.Windows.Forms.Label
-    Friend WithEvents PictureBox0 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxPreference As System.Windows.Forms.PictureBox
     Friend WithEvents LabelPrintLayout As System.Windows.Forms.Label
     Friend WithEvents ToolStripButtonAnalyze As System.Windows.Forms.ToolStripButton
     Friend WithEvents Panel1 As System.Windows.Forms.Panel

@@ -44,54 +44,54 @@ Partial Public Class VIPSplitContainer
         End If
     End Sub
 
-    Private Sub PictureBox5_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
-       PictureBox5.MouseMove
+    Private Sub PictureBoxEnclosure_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+       PictureBoxEnclosure.MouseMove
         With VIPMainForm
             .PictureBoxBanner.Image = My.Resources.BannerEnclosure
         End With
     End Sub
 
-    Private Sub PictureBox6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-        PictureBox6.Click
+    Private Sub PictureBoxDistanceBounds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBoxDistanceBounds.Click
         LabelDistanceBounds_Click(LabelDistanceBounds, e)
     End Sub
 
-    Private Sub PictureBox6_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
-        PictureBox6.MouseMove
+    Private Sub PictureBoxDistanceBounds_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+        PictureBoxDistanceBounds.MouseMove
         With VIPMainForm
             .PictureBoxBanner.Image = My.Resources.BannerDistance
         End With
     End Sub
 
-    Private Sub PictureBox8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-        PictureBox8.Click
+    Private Sub PictureBoxAnalyze_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBoxAnalyze.Click
         LabelAnalyze_Click(LabelAnalyze, e)
     End Sub
 
-    Private Sub PictureBox8_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
-       PictureBox8.MouseMove
+    Private Sub PictureBoxAnalyze_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+       PictureBoxAnalyze.MouseMove
         With VIPMainForm
             .PictureBoxBanner.Image = My.Resources.BannerAnalyse
         End With
     End Sub
 
-    Private Sub PictureBox9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-        PictureBox9.Click
+    Private Sub PictureBoxPrintModuleProperties_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBoxPrintModuleProperties.Click
         LabelPrintModuleProperties_Click(LabelPrintModuleProperties, e)
     End Sub
 
-    Private Sub PictureBox10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-         PictureBox10.Click
+    Private Sub PictureBoxCopyRight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+         PictureBoxCopyRight.Click
         LabelCopyRight_Click(LabelCopyRight, e)
     End Sub
 
-    Private Sub PictureBox7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-        PictureBox7.Click
+    Private Sub PictureBoxOptimize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBoxOptimize.Click
         LabelOptimize_Click(LabelOptimize, e)
     End Sub
 
-    Private Sub PictureBox7_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
-      PictureBox7.MouseMove
+    Private Sub PictureBoxOptimize_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+      PictureBoxOptimize.MouseMove
         With VIPMainForm
             .PictureBoxBanner.Image = My.Resources.BannerOptimize
         End With
@@ -105,64 +105,64 @@ TextWeight.TextChanged
     End Sub
 
 
-    Private Sub PictureBox11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-        PictureBox11.Click
+    Private Sub PictureBoxLicenseInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBoxLicenseInfo.Click
         LabelLicenseInfo_Click(LabelLicenseInfo, e)
     End Sub
 
-    Private Sub PictureBox12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-        PictureBox12.Click
+    Private Sub PictureBoxAuthorize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBoxAuthorize.Click
         LabelAuthorize_Click(LabelAuthorize, e)
     End Sub
 
-    Private Sub PictureBox13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-        PictureBox13.Click
+    Private Sub PictureBoxPCIdentification_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBoxPCIdentification.Click
         LabelPCIdentification_Click(LabelPCIdentification, e)
     End Sub
 
-    Private Sub PictureBox14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-    PictureBox14.Click
+    Private Sub PictureBoxHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    PictureBoxHome.Click
         LabelHeadingHome_Click(LabelHeadingHome, e)
     End Sub
 
 
-    Private Sub PictureBox21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox21.Click
+    Private Sub PictureBoxExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxExport.Click
         LabelExport_Click(LabelExport, e)
     End Sub
 
-    Private Sub PictureBox16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox16.Click
+    Private Sub PictureBoxPrintOutputData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxPrintOutputData.Click
         LabelPrintOutputData_Click(LabelPrintOutputData, e)
     End Sub
 
-    Private Sub PictureBox15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox15.Click
+    Private Sub PictureBoxPrintLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxPrintLayout.Click
         LabelPrintLayout_Click(LabelPrintLayout, e)
     End Sub
 
-    Private Sub PictureBox20_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
-    PictureBox20.MouseMove
+    Private Sub PictureBoxSeed_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+    PictureBoxSeed.MouseMove
         With VIPMainForm
             .PictureBoxBanner.Image = My.Resources.BannerSeed
         End With
     End Sub
 
-    Private Sub PictureBox19_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
-        PictureBox19.MouseMove
+    Private Sub PictureBoxAreaWeight_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+        PictureBoxAreaWeight.MouseMove
         With VIPMainForm
             .PictureBoxBanner.BackgroundImageLayout = ImageLayout.Center
             .PictureBoxBanner.Image = My.Resources.CostFunctions
         End With
     End Sub
 
-    Private Sub PictureBox17_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
-    PictureBox17.MouseMove
+    Private Sub PictureBoxCostType_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+    PictureBoxCostType.MouseMove
         With VIPMainForm
             .PictureBoxBanner.BackgroundImageLayout = ImageLayout.Center
             .PictureBoxBanner.Image = My.Resources.CostFunctions
         End With
     End Sub
 
-    Private Sub PictureBox18_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
-PictureBox18.MouseMove
+    Private Sub PictureBoxDistanceNorm_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+PictureBoxDistanceNorm.MouseMove
         With VIPMainForm
             .PictureBoxBanner.Image = My.Resources.RALBEVO_2006_Banner_Distance_Norms
         End With
@@ -339,7 +339,7 @@ PictureBox18.MouseMove
         ProjectSaved = False
     End Sub
 
-    Private Sub PictureBox22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    Private Sub PictureBoxGenerateARSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
         PictureBoxGenerateARSet.Click
         LabelGenerateAR_Click(LabelGenerateAR, e)
     End Sub

@@ -538,17 +538,17 @@ Partial Public Class VIPSplitContainer
         ProjectSaved = False
     End Sub
 
-    Private Sub PictureBox0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox0.Click
+    Private Sub PictureBoxPreference_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxPreference.Click
         ' Routes the click through the label handler so the label highlight and form opening stay
         ' identical.
         Call LabelPreference_Click(LabelPreference, e)
     End Sub
 
-    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
+    Private Sub PictureBoxAnchor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxAnchor.Click
         Call LabelAnchor_Click(LabelAnchor, e)
     End Sub
 
-    Private Sub PictureBox1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseMove, PictureBox0.MouseMove
+    Private Sub PictureBoxAnchor_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxAnchor.MouseMove, PictureBoxPreference.MouseMove
         VIPMainForm.PictureBoxBanner.Image = My.Resources.BannerAnchor
     End Sub
 
@@ -556,7 +556,7 @@ Partial Public Class VIPSplitContainer
         Call LabelPDPoints_Click(LabelPDPoints, e)
     End Sub
 
-    Private Sub PictureBox2_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxPD.MouseMove
+    Private Sub PictureBoxPD_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxPD.MouseMove
         VIPMainForm.PictureBoxBanner.Image = My.Resources.BannerPD
     End Sub
 
@@ -564,19 +564,19 @@ Partial Public Class VIPSplitContainer
         Call LabelPadding_Click(LabelPadding, e)
     End Sub
 
-    Private Sub PictureBox3_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxPadding.MouseMove, PictureBoxMatrices.MouseMove
+    Private Sub PictureBoxPadding_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxPadding.MouseMove, PictureBoxMatrices.MouseMove
         VIPMainForm.PictureBoxBanner.Image = My.Resources.BannerPadding
     End Sub
 
-    Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox4.Click
+    Private Sub PictureBoxBoundary_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxBoundary.Click
         Call LabelBoundaryConstraints_Click(LabelBoundaryConstraints, e)
     End Sub
 
-    Private Sub PictureBox4_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox4.MouseMove
+    Private Sub PictureBoxBoundary_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxBoundary.MouseMove
         VIPMainForm.PictureBoxBanner.Image = My.Resources.BannerBoundaryShape
     End Sub
 
-    Private Sub PictureBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox5.Click
+    Private Sub PictureBoxEnclosure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxEnclosure.Click
         Call LabelEnclosureAspectRatios_Click(LabelEnclosureAspectRatios, e)
         ' Opening the enclosure form from this picture box also marks the project unsaved.
         ProjectSaved = False
