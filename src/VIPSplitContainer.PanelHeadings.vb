@@ -199,7 +199,7 @@ PictureBoxDistanceNorm.MouseMove
     Public Sub LabelHeadingModuleAttributes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingModuleAttributes.Click
         '****************************************************************************
         '
-        'PURPOSE: To show (Attributes input) window when clicked on Label1
+        'PURPOSE: To show (Attributes input) window when clicked on LabelHeadingModuleAttributes
         '
         'ARGUMENTS:
         '    sender    Control clicked
@@ -213,10 +213,10 @@ PictureBoxDistanceNorm.MouseMove
     End Sub
 
 
-    Private Sub LabelConstraints_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingConstraints.Click
+    Private Sub LabelHeadingConstraints_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingConstraints.Click
         '****************************************************************************
         '
-        'PURPOSE: To show (Constraints control) window when clicked on Label5
+        'PURPOSE: To show (Constraints control) window when clicked on LabelHeadingConstraints
         '
         'ARGUMENTS:
         '    sender    Control clicked
@@ -229,10 +229,10 @@ PictureBoxDistanceNorm.MouseMove
         End If
     End Sub
 
-    Private Sub LabelOptimization_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingOptimization.Click
+    Private Sub LabelHeadingOptimization_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingOptimization.Click
         '****************************************************************************
         '
-        'PURPOSE: To show (Optimization control) window when clicked on LabelOptimization
+        'PURPOSE: To show (Optimization control) window when clicked on LabelHeadingOptimization
         '
         'ARGUMENTS:
         '    sender    Control clicked
@@ -245,10 +245,10 @@ PictureBoxDistanceNorm.MouseMove
         End If
     End Sub
 
-    Private Sub LabelOutput_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingOutput.Click
+    Private Sub LabelHeadingOutput_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingOutput.Click
         '****************************************************************************
         '
-        'PURPOSE: To show (Output control) window when clicked on LabelOutput
+        'PURPOSE: To show (Output control) window when clicked on LabelHeadingOutput
         '
         'ARGUMENTS:
         '    sender    Control clicked
@@ -262,7 +262,7 @@ PictureBoxDistanceNorm.MouseMove
         End If
     End Sub
 
-    Private Sub LabelLicense_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingLicense.Click
+    Private Sub LabelHeadingLicense_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingLicense.Click
         '****************************************************************************
         '
         'PURPOSE: To show (license) window when clicked on license label
@@ -281,7 +281,7 @@ PictureBoxDistanceNorm.MouseMove
     Private Sub LabelHeadingBenchmarks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingBenchmarks.Click
         '****************************************************************************
         '
-        'PURPOSE: To show (Benchmark) window when clicked on Label15Benchmark Click
+        'PURPOSE: To show (Benchmark) window when clicked on LabelHeadingBenchmarks
         '
         'ARGUMENTS:
         '    sender    Control clicked
@@ -308,7 +308,7 @@ PictureBoxDistanceNorm.MouseMove
         VIPMainForm.PictureBoxBanner.Image = VIPMainForm.PictureBoxStoreVIPBanner.Image
     End Sub
 
-    Private Sub LabelPrintOutputData_MouseMove(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    Private Sub LabelPrintLayout_MouseMove(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
         LabelPrintLayout.MouseMove
         VIPMainForm.PictureBoxBanner.Image = VIPMainForm.PictureBoxStoreVIPBanner.Image
     End Sub

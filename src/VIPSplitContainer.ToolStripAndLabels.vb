@@ -214,7 +214,7 @@ Partial Public Class VIPSplitContainer
         Next
     End Sub
 
-    Private Sub CopyToolStripButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonSaveAs.Click
+    Private Sub ToolStripButtonSaveAs_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonSaveAs.Click
         Call SaveAsIconClicked()
         Call ResetAllLabels()
         Call CloseAllExceptMainForm()
@@ -409,7 +409,7 @@ Partial Public Class VIPSplitContainer
     ''' Index 0 turns the weight off and fixes it at 0.0. Index 1 turns it on and resets it to 1.0
     ''' each time it is chosen. Other indexes leave the weight as it is.
     ''' </summary>
-    Private Sub CostFunction1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxCostType.SelectedIndexChanged
+    Private Sub ComboBoxCostType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxCostType.SelectedIndexChanged
         Select Case ComboBoxCostType.SelectedIndex
             Case 0
                 TextWeight.Enabled = False
@@ -423,12 +423,12 @@ Partial Public Class VIPSplitContainer
         VIPMainForm.PictureBoxBanner.Image = My.Resources.BannerSeed
     End Sub
 
-    Private Sub Label2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LabelCostType.MouseMove
+    Private Sub LabelCostType_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LabelCostType.MouseMove
         VIPMainForm.PictureBoxBanner.BackgroundImageLayout = ImageLayout.Center
         VIPMainForm.PictureBoxBanner.Image = My.Resources.CostFunctions
     End Sub
 
-    Private Sub CostFunction1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ComboBoxCostType.MouseMove
+    Private Sub ComboBoxCostType_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ComboBoxCostType.MouseMove
         VIPMainForm.PictureBoxBanner.BackgroundImageLayout = ImageLayout.Center
         VIPMainForm.PictureBoxBanner.Image = My.Resources.CostFunctions
     End Sub
@@ -519,7 +519,7 @@ Partial Public Class VIPSplitContainer
         End If
     End Sub
 
-    Private Sub Label3_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LabelAreaWeight.MouseMove
+    Private Sub LabelAreaWeight_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LabelAreaWeight.MouseMove
         VIPMainForm.PictureBoxBanner.BackgroundImageLayout = ImageLayout.Center
         VIPMainForm.PictureBoxBanner.Image = My.Resources.CostFunctions
     End Sub
