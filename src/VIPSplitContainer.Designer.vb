@@ -27,7 +27,7 @@ Partial Class VIPSplitContainer
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer()
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
         Me.LabelHeadingModuleAttributes = New System.Windows.Forms.Label()
-        Me.PannelAttributes = New System.Windows.Forms.Panel()
+        Me.PanelAttributes = New System.Windows.Forms.Panel()
         Me.PictureBoxGenerateARSet = New System.Windows.Forms.PictureBox()
         Me.LabelGenerateAR = New System.Windows.Forms.Label()
         Me.PictureBoxMatrices = New System.Windows.Forms.PictureBox()
@@ -117,7 +117,7 @@ Partial Class VIPSplitContainer
         Me.SplitContainer1.Panel1.SuspendLayout()
         Me.SplitContainer1.SuspendLayout()
         Me.FlowLayoutPanel1.SuspendLayout()
-        Me.PannelAttributes.SuspendLayout()
+        Me.PanelAttributes.SuspendLayout()
         CType(Me.PictureBoxGenerateARSet, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBoxMatrices, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBoxPadding, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -182,7 +182,7 @@ Partial Class VIPSplitContainer
         Me.FlowLayoutPanel1.AutoScroll = True
         Me.FlowLayoutPanel1.BackColor = System.Drawing.Color.LightSteelBlue
         Me.FlowLayoutPanel1.Controls.Add(Me.LabelHeadingModuleAttributes)
-        Me.FlowLayoutPanel1.Controls.Add(Me.PannelAttributes)
+        Me.FlowLayoutPanel1.Controls.Add(Me.PanelAttributes)
         Me.FlowLayoutPanel1.Controls.Add(Me.LabelHeadingConstraints)
         Me.FlowLayoutPanel1.Controls.Add(Me.PanelConstraints)
         Me.FlowLayoutPanel1.Controls.Add(Me.LabelHeadingOptimization)
@@ -213,25 +213,25 @@ Partial Class VIPSplitContainer
         Me.LabelHeadingModuleAttributes.Text = "Module"
         Me.LabelHeadingModuleAttributes.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'PannelAttributes
+        'PanelAttributes
         '
-        Me.PannelAttributes.Controls.Add(Me.PictureBoxGenerateARSet)
-        Me.PannelAttributes.Controls.Add(Me.LabelGenerateAR)
-        Me.PannelAttributes.Controls.Add(Me.PictureBoxMatrices)
-        Me.PannelAttributes.Controls.Add(Me.PictureBoxPadding)
-        Me.PannelAttributes.Controls.Add(Me.PictureBoxPD)
-        Me.PannelAttributes.Controls.Add(Me.PictureBoxPreference)
-        Me.PannelAttributes.Controls.Add(Me.PictureBoxAnchor)
-        Me.PannelAttributes.Controls.Add(Me.LabelMatrices)
-        Me.PannelAttributes.Controls.Add(Me.LabelPadding)
-        Me.PannelAttributes.Controls.Add(Me.LabelPDPoints)
-        Me.PannelAttributes.Controls.Add(Me.LabelPreference)
-        Me.PannelAttributes.Controls.Add(Me.LabelAnchor)
-        Me.PannelAttributes.Location = New System.Drawing.Point(6, 83)
-        Me.PannelAttributes.Margin = New System.Windows.Forms.Padding(6)
-        Me.PannelAttributes.Name = "PannelAttributes"
-        Me.PannelAttributes.Size = New System.Drawing.Size(428, 368)
-        Me.PannelAttributes.TabIndex = 6
+        Me.PanelAttributes.Controls.Add(Me.PictureBoxGenerateARSet)
+        Me.PanelAttributes.Controls.Add(Me.LabelGenerateAR)
+        Me.PanelAttributes.Controls.Add(Me.PictureBoxMatrices)
+        Me.PanelAttributes.Controls.Add(Me.PictureBoxPadding)
+        Me.PanelAttributes.Controls.Add(Me.PictureBoxPD)
+        Me.PanelAttributes.Controls.Add(Me.PictureBoxPreference)
+        Me.PanelAttributes.Controls.Add(Me.PictureBoxAnchor)
+        Me.PanelAttributes.Controls.Add(Me.LabelMatrices)
+        Me.PanelAttributes.Controls.Add(Me.LabelPadding)
+        Me.PanelAttributes.Controls.Add(Me.LabelPDPoints)
+        Me.PanelAttributes.Controls.Add(Me.LabelPreference)
+        Me.PanelAttributes.Controls.Add(Me.LabelAnchor)
+        Me.PanelAttributes.Location = New System.Drawing.Point(6, 83)
+        Me.PanelAttributes.Margin = New System.Windows.Forms.Padding(6)
+        Me.PanelAttributes.Name = "PanelAttributes"
+        Me.PanelAttributes.Size = New System.Drawing.Size(428, 368)
+        Me.PanelAttributes.TabIndex = 6
         '
         'PictureBoxGenerateARSet
         '
@@ -1301,8 +1301,8 @@ Partial Class VIPSplitContainer
         CType(Me.SplitContainer1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.SplitContainer1.ResumeLayout(False)
         Me.FlowLayoutPanel1.ResumeLayout(False)
-        Me.PannelAttributes.ResumeLayout(False)
-        Me.PannelAttributes.PerformLayout()
+        Me.PanelAttributes.ResumeLayout(False)
+        Me.PanelAttributes.PerformLayout()
         CType(Me.PictureBoxGenerateARSet, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBoxMatrices, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBoxPadding, System.ComponentModel.ISupportInitialize).EndInit()

@@ -5,7 +5,7 @@ Partial Public Class VIPSplitContainer
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents PanelFile As System.Windows.Forms.Panel
-    Friend WithEvents PannelAttributes As System.Windows.Forms.Panel
+    Friend WithEvents PanelAttributes As System.Windows.Forms.Panel
     Friend WithEvents LabelPrintModuleProperties As System.Windows.Forms.Label
     Friend WithEvents LabelPrintOutputData As System.Windows.Forms.Label
     Friend WithEvents LabelExport As System.Windows.Forms.Label
@@ -192,7 +192,7 @@ PictureBoxDistanceNorm.MouseMove
         PanelOptimization.Hide()
         PanelHelp.Hide()
         PanelFile.Hide()
-        PannelAttributes.Hide()
+        PanelAttributes.Hide()
         PanelBenchmark.Hide()
     End Sub
 
@@ -204,11 +204,11 @@ PictureBoxDistanceNorm.MouseMove
         'ARGUMENTS:
         '    sender    Control clicked
         '    e         Click event
-        If PannelAttributes.Visible Then
-            PannelAttributes.Visible = False
+        If PanelAttributes.Visible Then
+            PanelAttributes.Visible = False
         Else
             HideAllPannels()
-            PannelAttributes.Visible = True
+            PanelAttributes.Visible = True
         End If
     End Sub
 
