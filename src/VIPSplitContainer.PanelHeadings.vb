@@ -39,7 +39,7 @@ Partial Public Class VIPSplitContainer
         Else
             Dim frm As New VIPDistance
             LabelClicked = sender
-            OpenCLOSOForm(frm)
+            OpenDockedForm(frm)
             ProjectSaved = False
         End If
     End Sub
@@ -335,7 +335,7 @@ PictureBoxDistanceNorm.MouseMove
         LabelGenerateAR.ForeColor = ColorFselectedLabel
         Dim frm As New VIPDiscreteAspectRatio
         LabelClicked = sender
-        OpenCLOSOForm(frm)
+        OpenDockedForm(frm)
         ProjectSaved = False
     End Sub
 
@@ -357,7 +357,7 @@ PictureBoxDistanceNorm.MouseMove
         LabelImport.ForeColor = ColorFselectedLabel
         Dim frm As New VIPImportModules
         LabelClicked = sender
-        OpenCLOSOForm(frm)
+        OpenDockedForm(frm)
         ProjectSaved = False
 
     End Sub
@@ -376,7 +376,7 @@ PictureBoxDistanceNorm.MouseMove
             LabelPadding.ForeColor = ColorFselectedLabel
             Dim frm As New VIPModulePadding
             LabelClicked = sender
-            OpenCLOSOForm(frm)
+            OpenDockedForm(frm)
             ProjectSaved = False
         End If
     End Sub

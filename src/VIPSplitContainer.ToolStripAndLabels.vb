@@ -29,7 +29,7 @@ Partial Public Class VIPSplitContainer
         VIPOptimalOutputForm = New VIPOptimalOutput
         ' LabelAnalyze is stored directly here instead of sender.
         LabelClicked = LabelAnalyze
-        Call OpenCLOSOForm(VIPOptimalOutputForm)
+        Call OpenDockedForm(VIPOptimalOutputForm)
     End Sub
 
     Private Sub LabelCopyRight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelCopyRight.Click
@@ -40,7 +40,7 @@ Partial Public Class VIPSplitContainer
         LabelCopyRight.ForeColor = ColorFselectedLabel
         AboutForm = New VIPAbout
         LabelClicked = sender
-        Call OpenCLOSOForm(AboutForm)
+        Call OpenDockedForm(AboutForm)
     End Sub
 
     Private Sub LabelLicenseInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelLicenseInfo.Click
@@ -54,7 +54,7 @@ Partial Public Class VIPSplitContainer
         ' An authorized licence always opens the licence form.
         If AuthorizationFlag = True Then
             LabelClicked = sender
-            Call OpenCLOSOForm(LicenseForm)
+            Call OpenDockedForm(LicenseForm)
             Exit Sub
         End If
         ' Of the failure cases, only "Expired" still opens the licence form. Any
@@ -65,7 +65,7 @@ Partial Public Class VIPSplitContainer
             Case "Expired"
                 MsgBox("License has expired.")
                 LabelClicked = sender
-                Call OpenCLOSOForm(LicenseForm)
+                Call OpenDockedForm(LicenseForm)
             Case "Invalid"
                 MsgBox("Authorization file is corrupted.")
             Case "CPUID"
@@ -123,7 +123,7 @@ Partial Public Class VIPSplitContainer
         LabelAuthorize.ForeColor = Color.Blue
         AuthorizeForm = New VIPAuthorize
         LabelClicked = sender
-        Call OpenCLOSOForm(AuthorizeForm)
+        Call OpenDockedForm(AuthorizeForm)
     End Sub
 
     ''' <summary>
@@ -263,7 +263,7 @@ Partial Public Class VIPSplitContainer
         ' SavePreviousProject sets ICancel to 1 when the user cancels; the benchmark is then not
         ' loaded.
         If ICancel = 1 Then Exit Sub
-        check = True
+        BenchmarkChosen = True
         ' The copy target lives in VIPAppDir, so the folder must exist before the file is copied.
         If Directory.Exists(VIPAppDir) Then
         Else
@@ -447,10 +447,10 @@ Partial Public Class VIPSplitContainer
     End Sub
 
     Private Sub LabelPrintLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelPrintLayout.Click
-        Dim PdccPrintDocument1 As New System.Drawing.Printing.PrintDocument()
+        Dim LayoutPrintDocument As New System.Drawing.Printing.PrintDocument()
         ' The handler is attached before any checks, so the document is ready whenever Print is
         ' called.
-        AddHandler PdccPrintDocument1.PrintPage, AddressOf Me.PrintTextFileHandler
+        AddHandler LayoutPrintDocument.PrintPage, AddressOf Me.PrintTextFileHandler
         Dim Vfilename As String
 
         Call ResetAllLabels()
@@ -472,10 +472,10 @@ Partial Public Class VIPSplitContainer
         ' The reader is opened before the print dialog and is consumed page by page by
         ' PrintTextFileHandler.
         reader = New StreamReader(Vfilename)
-        Dim Pdccprintdialog1 As New PrintDialog()
-        Pdccprintdialog1.UseEXDialog = True
-        If DialogResult.OK = Pdccprintdialog1.ShowDialog() Then
-            PdccPrintDocument1.Print()
+        Dim LayoutPrintDialog As New PrintDialog()
+        LayoutPrintDialog.UseEXDialog = True
+        If DialogResult.OK = LayoutPrintDialog.ShowDialog() Then
+            LayoutPrintDocument.Print()
         End If
         reader.Close()
     End Sub
@@ -533,7 +533,7 @@ Partial Public Class VIPSplitContainer
         LabelPreference.ForeColor = ColorFselectedLabel
         ModulePreferencesForm = New VIPModulePreferences
         LabelClicked = sender
-        Call OpenCLOSOForm(ModulePreferencesForm)
+        Call OpenDockedForm(ModulePreferencesForm)
         ' Opening the preferences form marks the project unsaved even if nothing is changed.
         ProjectSaved = False
     End Sub

@@ -485,7 +485,7 @@ Partial Public Class VIPSplitContainer
 
     End Sub 'LabelOptimize_Click
     
-    Friend check As Boolean
+    Friend BenchmarkChosen As Boolean
     Private reader As StreamReader
 
     ''' <summary>
@@ -502,11 +502,11 @@ Partial Public Class VIPSplitContainer
         ComboBoxBenchmark.SelectedIndex = 0
         DistanceNorm.SelectedIndex = 0
         ComboBoxCostType.SelectedIndex = 0
-        OpenCLOSOForm(VIPMainForm)
+        OpenDockedForm(VIPMainForm)
         RALBEVOAuthorizationCheck()
     End Sub
 
-    Sub OpenCLOSOForm(ByVal frm As Form)
+    Sub OpenDockedForm(ByVal frm As Form)
         frm.TopLevel = False
         ' A form that sizes itself to its contents (VIPModulePreferences) would fight the dock.
         frm.AutoSize = False
@@ -572,7 +572,7 @@ Partial Public Class VIPSplitContainer
         LabelExport.BackColor = ColorBSelectedLabel
         LabelExport.ForeColor = ColorFselectedLabel
         LabelClicked = LabelExport
-        OpenCLOSOForm(New VIPExport)
+        OpenDockedForm(New VIPExport)
     End Sub
 
     Private Sub LabelPrintOutputData_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelPrintOutputData.Click
