@@ -210,7 +210,7 @@ Partial Public Class VIPSplitContainer
         ' Name, not by type.
         For i As Integer = System.Windows.Forms.Application.OpenForms.Count - 1 To 0 Step -1
             fm = System.Windows.Forms.Application.OpenForms.Item(i)
-            If fm.Name.ToString <> "VIPMainForm" And fm.Name.ToString <> "VIPSplitContainer" Then fm.Close()
+            If fm.Name <> "VIPMainForm" And fm.Name <> "VIPSplitContainer" Then fm.Close()
         Next
     End Sub
 
@@ -268,7 +268,7 @@ Partial Public Class VIPSplitContainer
         If Directory.Exists(VIPAppDir) Then
         Else
             Try
-                Dim Dirhandle As DirectoryInfo = Directory.CreateDirectory(VIPAppDir)
+                Directory.CreateDirectory(VIPAppDir)
             Catch
                 MsgBox("VIP-RALBEVO application data folder not found. An attempt to create it failed." & vbLf & "Benchmark problem cannot be run")
                 Exit Sub
