@@ -5,7 +5,7 @@ Partial Public Class VIPSplitContainer
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents PanelFile As System.Windows.Forms.Panel
-    Friend WithEvents PannelAttributes As System.Windows.Forms.Panel
+    Friend WithEvents PanelAttributes As System.Windows.Forms.Panel
     Friend WithEvents LabelPrintModuleProperties As System.Windows.Forms.Label
     Friend WithEvents LabelPrintOutputData As System.Windows.Forms.Label
     Friend WithEvents LabelExport As System.Windows.Forms.Label
@@ -39,59 +39,59 @@ Partial Public Class VIPSplitContainer
         Else
             Dim frm As New VIPDistance
             LabelClicked = sender
-            OpenCLOSOForm(frm)
+            OpenDockedForm(frm)
             ProjectSaved = False
         End If
     End Sub
 
-    Private Sub PictureBox5_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
-       PictureBox5.MouseMove
+    Private Sub PictureBoxEnclosure_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+       PictureBoxEnclosure.MouseMove
         With VIPMainForm
             .PictureBoxBanner.Image = My.Resources.BannerEnclosure
         End With
     End Sub
 
-    Private Sub PictureBox6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-        PictureBox6.Click
+    Private Sub PictureBoxDistanceBounds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBoxDistanceBounds.Click
         LabelDistanceBounds_Click(LabelDistanceBounds, e)
     End Sub
 
-    Private Sub PictureBox6_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
-        PictureBox6.MouseMove
+    Private Sub PictureBoxDistanceBounds_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+        PictureBoxDistanceBounds.MouseMove
         With VIPMainForm
             .PictureBoxBanner.Image = My.Resources.BannerDistance
         End With
     End Sub
 
-    Private Sub PictureBox8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-        PictureBox8.Click
+    Private Sub PictureBoxAnalyze_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBoxAnalyze.Click
         LabelAnalyze_Click(LabelAnalyze, e)
     End Sub
 
-    Private Sub PictureBox8_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
-       PictureBox8.MouseMove
+    Private Sub PictureBoxAnalyze_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+       PictureBoxAnalyze.MouseMove
         With VIPMainForm
             .PictureBoxBanner.Image = My.Resources.BannerAnalyse
         End With
     End Sub
 
-    Private Sub PictureBox9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-        PictureBox9.Click
+    Private Sub PictureBoxPrintModuleProperties_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBoxPrintModuleProperties.Click
         LabelPrintModuleProperties_Click(LabelPrintModuleProperties, e)
     End Sub
 
-    Private Sub PictureBox10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-         PictureBox10.Click
+    Private Sub PictureBoxCopyRight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+         PictureBoxCopyRight.Click
         LabelCopyRight_Click(LabelCopyRight, e)
     End Sub
 
-    Private Sub PictureBox7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-        PictureBox7.Click
+    Private Sub PictureBoxOptimize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBoxOptimize.Click
         LabelOptimize_Click(LabelOptimize, e)
     End Sub
 
-    Private Sub PictureBox7_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
-      PictureBox7.MouseMove
+    Private Sub PictureBoxOptimize_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+      PictureBoxOptimize.MouseMove
         With VIPMainForm
             .PictureBoxBanner.Image = My.Resources.BannerOptimize
         End With
@@ -105,64 +105,64 @@ TextWeight.TextChanged
     End Sub
 
 
-    Private Sub PictureBox11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-        PictureBox11.Click
+    Private Sub PictureBoxLicenseInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBoxLicenseInfo.Click
         LabelLicenseInfo_Click(LabelLicenseInfo, e)
     End Sub
 
-    Private Sub PictureBox12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-        PictureBox12.Click
+    Private Sub PictureBoxAuthorize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBoxAuthorize.Click
         LabelAuthorize_Click(LabelAuthorize, e)
     End Sub
 
-    Private Sub PictureBox13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-        PictureBox13.Click
+    Private Sub PictureBoxPCIdentification_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        PictureBoxPCIdentification.Click
         LabelPCIdentification_Click(LabelPCIdentification, e)
     End Sub
 
-    Private Sub PictureBox14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-    PictureBox14.Click
+    Private Sub PictureBoxHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    PictureBoxHome.Click
         LabelHeadingHome_Click(LabelHeadingHome, e)
     End Sub
 
 
-    Private Sub PictureBox21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox21.Click
+    Private Sub PictureBoxExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxExport.Click
         LabelExport_Click(LabelExport, e)
     End Sub
 
-    Private Sub PictureBox16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox16.Click
+    Private Sub PictureBoxPrintOutputData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxPrintOutputData.Click
         LabelPrintOutputData_Click(LabelPrintOutputData, e)
     End Sub
 
-    Private Sub PictureBox15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox15.Click
+    Private Sub PictureBoxPrintLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxPrintLayout.Click
         LabelPrintLayout_Click(LabelPrintLayout, e)
     End Sub
 
-    Private Sub PictureBox20_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
-    PictureBox20.MouseMove
+    Private Sub PictureBoxSeed_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+    PictureBoxSeed.MouseMove
         With VIPMainForm
             .PictureBoxBanner.Image = My.Resources.BannerSeed
         End With
     End Sub
 
-    Private Sub PictureBox19_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
-        PictureBox19.MouseMove
+    Private Sub PictureBoxAreaWeight_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+        PictureBoxAreaWeight.MouseMove
         With VIPMainForm
             .PictureBoxBanner.BackgroundImageLayout = ImageLayout.Center
             .PictureBoxBanner.Image = My.Resources.CostFunctions
         End With
     End Sub
 
-    Private Sub PictureBox17_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
-    PictureBox17.MouseMove
+    Private Sub PictureBoxCostType_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+    PictureBoxCostType.MouseMove
         With VIPMainForm
             .PictureBoxBanner.BackgroundImageLayout = ImageLayout.Center
             .PictureBoxBanner.Image = My.Resources.CostFunctions
         End With
     End Sub
 
-    Private Sub PictureBox18_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
-PictureBox18.MouseMove
+    Private Sub PictureBoxDistanceNorm_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+PictureBoxDistanceNorm.MouseMove
         With VIPMainForm
             .PictureBoxBanner.Image = My.Resources.RALBEVO_2006_Banner_Distance_Norms
         End With
@@ -192,31 +192,31 @@ PictureBox18.MouseMove
         PanelOptimization.Hide()
         PanelHelp.Hide()
         PanelFile.Hide()
-        PannelAttributes.Hide()
+        PanelAttributes.Hide()
         PanelBenchmark.Hide()
     End Sub
 
     Public Sub LabelHeadingModuleAttributes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingModuleAttributes.Click
         '****************************************************************************
         '
-        'PURPOSE: To show (Attributes input) window when clicked on Label1
+        'PURPOSE: To show (Attributes input) window when clicked on LabelHeadingModuleAttributes
         '
         'ARGUMENTS:
         '    sender    Control clicked
         '    e         Click event
-        If PannelAttributes.Visible Then
-            PannelAttributes.Visible = False
+        If PanelAttributes.Visible Then
+            PanelAttributes.Visible = False
         Else
             HideAllPannels()
-            PannelAttributes.Visible = True
+            PanelAttributes.Visible = True
         End If
     End Sub
 
 
-    Private Sub LabelConstraints_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingConstraints.Click
+    Private Sub LabelHeadingConstraints_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingConstraints.Click
         '****************************************************************************
         '
-        'PURPOSE: To show (Constraints control) window when clicked on Label5
+        'PURPOSE: To show (Constraints control) window when clicked on LabelHeadingConstraints
         '
         'ARGUMENTS:
         '    sender    Control clicked
@@ -229,10 +229,10 @@ PictureBox18.MouseMove
         End If
     End Sub
 
-    Private Sub LabelOptimization_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingOptimization.Click
+    Private Sub LabelHeadingOptimization_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingOptimization.Click
         '****************************************************************************
         '
-        'PURPOSE: To show (Optimization control) window when clicked on LabelOptimization
+        'PURPOSE: To show (Optimization control) window when clicked on LabelHeadingOptimization
         '
         'ARGUMENTS:
         '    sender    Control clicked
@@ -245,10 +245,10 @@ PictureBox18.MouseMove
         End If
     End Sub
 
-    Private Sub LabelOutput_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingOutput.Click
+    Private Sub LabelHeadingOutput_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingOutput.Click
         '****************************************************************************
         '
-        'PURPOSE: To show (Output control) window when clicked on LabelOutput
+        'PURPOSE: To show (Output control) window when clicked on LabelHeadingOutput
         '
         'ARGUMENTS:
         '    sender    Control clicked
@@ -262,7 +262,7 @@ PictureBox18.MouseMove
         End If
     End Sub
 
-    Private Sub LabelLicense_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingLicense.Click
+    Private Sub LabelHeadingLicense_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingLicense.Click
         '****************************************************************************
         '
         'PURPOSE: To show (license) window when clicked on license label
@@ -281,7 +281,7 @@ PictureBox18.MouseMove
     Private Sub LabelHeadingBenchmarks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHeadingBenchmarks.Click
         '****************************************************************************
         '
-        'PURPOSE: To show (Benchmark) window when clicked on Label15Benchmark Click
+        'PURPOSE: To show (Benchmark) window when clicked on LabelHeadingBenchmarks
         '
         'ARGUMENTS:
         '    sender    Control clicked
@@ -308,7 +308,7 @@ PictureBox18.MouseMove
         VIPMainForm.PictureBoxBanner.Image = VIPMainForm.PictureBoxStoreVIPBanner.Image
     End Sub
 
-    Private Sub LabelPrintOutputData_MouseMove(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    Private Sub LabelPrintLayout_MouseMove(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
         LabelPrintLayout.MouseMove
         VIPMainForm.PictureBoxBanner.Image = VIPMainForm.PictureBoxStoreVIPBanner.Image
     End Sub
@@ -335,11 +335,11 @@ PictureBox18.MouseMove
         LabelGenerateAR.ForeColor = ColorFselectedLabel
         Dim frm As New VIPDiscreteAspectRatio
         LabelClicked = sender
-        OpenCLOSOForm(frm)
+        OpenDockedForm(frm)
         ProjectSaved = False
     End Sub
 
-    Private Sub PictureBox22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    Private Sub PictureBoxGenerateARSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
         PictureBoxGenerateARSet.Click
         LabelGenerateAR_Click(LabelGenerateAR, e)
     End Sub
@@ -357,7 +357,7 @@ PictureBox18.MouseMove
         LabelImport.ForeColor = ColorFselectedLabel
         Dim frm As New VIPImportModules
         LabelClicked = sender
-        OpenCLOSOForm(frm)
+        OpenDockedForm(frm)
         ProjectSaved = False
 
     End Sub
@@ -376,7 +376,7 @@ PictureBox18.MouseMove
             LabelPadding.ForeColor = ColorFselectedLabel
             Dim frm As New VIPModulePadding
             LabelClicked = sender
-            OpenCLOSOForm(frm)
+            OpenDockedForm(frm)
             ProjectSaved = False
         End If
     End Sub

@@ -29,7 +29,7 @@ Partial Public Class VIPSplitContainer
         VIPOptimalOutputForm = New VIPOptimalOutput
         ' LabelAnalyze is stored directly here instead of sender.
         LabelClicked = LabelAnalyze
-        Call OpenCLOSOForm(VIPOptimalOutputForm)
+        Call OpenDockedForm(VIPOptimalOutputForm)
     End Sub
 
     Private Sub LabelCopyRight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelCopyRight.Click
@@ -40,7 +40,7 @@ Partial Public Class VIPSplitContainer
         LabelCopyRight.ForeColor = ColorFselectedLabel
         AboutForm = New VIPAbout
         LabelClicked = sender
-        Call OpenCLOSOForm(AboutForm)
+        Call OpenDockedForm(AboutForm)
     End Sub
 
     Private Sub LabelLicenseInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelLicenseInfo.Click
@@ -54,7 +54,7 @@ Partial Public Class VIPSplitContainer
         ' An authorized licence always opens the licence form.
         If AuthorizationFlag = True Then
             LabelClicked = sender
-            Call OpenCLOSOForm(LicenseForm)
+            Call OpenDockedForm(LicenseForm)
             Exit Sub
         End If
         ' Of the failure cases, only "Expired" still opens the licence form. Any
@@ -65,7 +65,7 @@ Partial Public Class VIPSplitContainer
             Case "Expired"
                 MsgBox("License has expired.")
                 LabelClicked = sender
-                Call OpenCLOSOForm(LicenseForm)
+                Call OpenDockedForm(LicenseForm)
             Case "Invalid"
                 MsgBox("Authorization file is corrupted.")
             Case "CPUID"
@@ -123,7 +123,7 @@ Partial Public Class VIPSplitContainer
         LabelAuthorize.ForeColor = Color.Blue
         AuthorizeForm = New VIPAuthorize
         LabelClicked = sender
-        Call OpenCLOSOForm(AuthorizeForm)
+        Call OpenDockedForm(AuthorizeForm)
     End Sub
 
     ''' <summary>
@@ -210,11 +210,11 @@ Partial Public Class VIPSplitContainer
         ' Name, not by type.
         For i As Integer = System.Windows.Forms.Application.OpenForms.Count - 1 To 0 Step -1
             fm = System.Windows.Forms.Application.OpenForms.Item(i)
-            If fm.Name.ToString <> "VIPMainForm" And fm.Name.ToString <> "VIPSplitContainer" Then fm.Close()
+            If fm.Name <> "VIPMainForm" And fm.Name <> "VIPSplitContainer" Then fm.Close()
         Next
     End Sub
 
-    Private Sub CopyToolStripButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonSaveAs.Click
+    Private Sub ToolStripButtonSaveAs_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonSaveAs.Click
         Call SaveAsIconClicked()
         Call ResetAllLabels()
         Call CloseAllExceptMainForm()
@@ -263,12 +263,12 @@ Partial Public Class VIPSplitContainer
         ' SavePreviousProject sets ICancel to 1 when the user cancels; the benchmark is then not
         ' loaded.
         If ICancel = 1 Then Exit Sub
-        check = True
+        BenchmarkChosen = True
         ' The copy target lives in VIPAppDir, so the folder must exist before the file is copied.
         If Directory.Exists(VIPAppDir) Then
         Else
             Try
-                Dim Dirhandle As DirectoryInfo = Directory.CreateDirectory(VIPAppDir)
+                Directory.CreateDirectory(VIPAppDir)
             Catch
                 MsgBox("VIP-RALBEVO application data folder not found. An attempt to create it failed." & vbLf & "Benchmark problem cannot be run")
                 Exit Sub
@@ -409,7 +409,7 @@ Partial Public Class VIPSplitContainer
     ''' Index 0 turns the weight off and fixes it at 0.0. Index 1 turns it on and resets it to 1.0
     ''' each time it is chosen. Other indexes leave the weight as it is.
     ''' </summary>
-    Private Sub CostFunction1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxCostType.SelectedIndexChanged
+    Private Sub ComboBoxCostType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxCostType.SelectedIndexChanged
         Select Case ComboBoxCostType.SelectedIndex
             Case 0
                 TextWeight.Enabled = False
@@ -423,12 +423,12 @@ Partial Public Class VIPSplitContainer
         VIPMainForm.PictureBoxBanner.Image = My.Resources.BannerSeed
     End Sub
 
-    Private Sub Label2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LabelCostType.MouseMove
+    Private Sub LabelCostType_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LabelCostType.MouseMove
         VIPMainForm.PictureBoxBanner.BackgroundImageLayout = ImageLayout.Center
         VIPMainForm.PictureBoxBanner.Image = My.Resources.CostFunctions
     End Sub
 
-    Private Sub CostFunction1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ComboBoxCostType.MouseMove
+    Private Sub ComboBoxCostType_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ComboBoxCostType.MouseMove
         VIPMainForm.PictureBoxBanner.BackgroundImageLayout = ImageLayout.Center
         VIPMainForm.PictureBoxBanner.Image = My.Resources.CostFunctions
     End Sub
@@ -447,10 +447,10 @@ Partial Public Class VIPSplitContainer
     End Sub
 
     Private Sub LabelPrintLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelPrintLayout.Click
-        Dim PdccPrintDocument1 As New System.Drawing.Printing.PrintDocument()
+        Dim LayoutPrintDocument As New System.Drawing.Printing.PrintDocument()
         ' The handler is attached before any checks, so the document is ready whenever Print is
         ' called.
-        AddHandler PdccPrintDocument1.PrintPage, AddressOf Me.PrintTextFileHandler
+        AddHandler LayoutPrintDocument.PrintPage, AddressOf Me.PrintTextFileHandler
         Dim Vfilename As String
 
         Call ResetAllLabels()
@@ -472,10 +472,10 @@ Partial Public Class VIPSplitContainer
         ' The reader is opened before the print dialog and is consumed page by page by
         ' PrintTextFileHandler.
         reader = New StreamReader(Vfilename)
-        Dim Pdccprintdialog1 As New PrintDialog()
-        Pdccprintdialog1.UseEXDialog = True
-        If DialogResult.OK = Pdccprintdialog1.ShowDialog() Then
-            PdccPrintDocument1.Print()
+        Dim LayoutPrintDialog As New PrintDialog()
+        LayoutPrintDialog.UseEXDialog = True
+        If DialogResult.OK = LayoutPrintDialog.ShowDialog() Then
+            LayoutPrintDocument.Print()
         End If
         reader.Close()
     End Sub
@@ -519,7 +519,7 @@ Partial Public Class VIPSplitContainer
         End If
     End Sub
 
-    Private Sub Label3_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LabelAreaWeight.MouseMove
+    Private Sub LabelAreaWeight_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LabelAreaWeight.MouseMove
         VIPMainForm.PictureBoxBanner.BackgroundImageLayout = ImageLayout.Center
         VIPMainForm.PictureBoxBanner.Image = My.Resources.CostFunctions
     End Sub
@@ -533,22 +533,22 @@ Partial Public Class VIPSplitContainer
         LabelPreference.ForeColor = ColorFselectedLabel
         ModulePreferencesForm = New VIPModulePreferences
         LabelClicked = sender
-        Call OpenCLOSOForm(ModulePreferencesForm)
+        Call OpenDockedForm(ModulePreferencesForm)
         ' Opening the preferences form marks the project unsaved even if nothing is changed.
         ProjectSaved = False
     End Sub
 
-    Private Sub PictureBox0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox0.Click
+    Private Sub PictureBoxPreference_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxPreference.Click
         ' Routes the click through the label handler so the label highlight and form opening stay
         ' identical.
         Call LabelPreference_Click(LabelPreference, e)
     End Sub
 
-    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
+    Private Sub PictureBoxAnchor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxAnchor.Click
         Call LabelAnchor_Click(LabelAnchor, e)
     End Sub
 
-    Private Sub PictureBox1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseMove, PictureBox0.MouseMove
+    Private Sub PictureBoxAnchor_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxAnchor.MouseMove, PictureBoxPreference.MouseMove
         VIPMainForm.PictureBoxBanner.Image = My.Resources.BannerAnchor
     End Sub
 
@@ -556,7 +556,7 @@ Partial Public Class VIPSplitContainer
         Call LabelPDPoints_Click(LabelPDPoints, e)
     End Sub
 
-    Private Sub PictureBox2_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxPD.MouseMove
+    Private Sub PictureBoxPD_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxPD.MouseMove
         VIPMainForm.PictureBoxBanner.Image = My.Resources.BannerPD
     End Sub
 
@@ -564,19 +564,19 @@ Partial Public Class VIPSplitContainer
         Call LabelPadding_Click(LabelPadding, e)
     End Sub
 
-    Private Sub PictureBox3_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxPadding.MouseMove, PictureBoxMatrices.MouseMove
+    Private Sub PictureBoxPadding_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxPadding.MouseMove, PictureBoxMatrices.MouseMove
         VIPMainForm.PictureBoxBanner.Image = My.Resources.BannerPadding
     End Sub
 
-    Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox4.Click
+    Private Sub PictureBoxBoundary_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxBoundary.Click
         Call LabelBoundaryConstraints_Click(LabelBoundaryConstraints, e)
     End Sub
 
-    Private Sub PictureBox4_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox4.MouseMove
+    Private Sub PictureBoxBoundary_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxBoundary.MouseMove
         VIPMainForm.PictureBoxBanner.Image = My.Resources.BannerBoundaryShape
     End Sub
 
-    Private Sub PictureBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox5.Click
+    Private Sub PictureBoxEnclosure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxEnclosure.Click
         Call LabelEnclosureAspectRatios_Click(LabelEnclosureAspectRatios, e)
         ' Opening the enclosure form from this picture box also marks the project unsaved.
         ProjectSaved = False
