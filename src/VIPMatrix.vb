@@ -64,7 +64,7 @@ Public Class VIPMatrix
     ''' state at opening. Grid rows and columns must exist before ConLoad and GrayDiagonalCells
     ''' index them. FormLoading suppresses CellValueChanged while the grid is filled.
     ''' </summary>
-    Private Sub Matrix_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub VIPMatrix_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FormLoading = True
         MatrixFlowTmp = MatrixFlow.Clone
         MatrixUnitTmp = MatrixUnit.Clone
@@ -294,7 +294,7 @@ Public Class VIPMatrix
         Picture00.Image = Picture06.Image
     End Sub
 
-    Private Sub Option63_Click(sender As Object, e As EventArgs) Handles OptionImportElementByElement.Click
+    Private Sub OptionImportElementByElement_Click(sender As Object, e As EventArgs) Handles OptionImportElementByElement.Click
         Picture00.Image = Picture07.Image
     End Sub
 
@@ -302,7 +302,7 @@ Public Class VIPMatrix
     ''' IToolT flips on every click. Check1 starts checked with IToolT 0, so the increment box is
     ''' enabled while auto-increment is on.
     ''' </summary>
-    Private Sub Check1_Click1(sender As Object, e As EventArgs) Handles Check1.Click
+    Private Sub Check1_Click(sender As Object, e As EventArgs) Handles Check1.Click
         IToolT = 1 - IToolT
         If IToolT = 1 Then ConnIncr.Enabled = False
         If IToolT = 0 Then ConnIncr.Enabled = True
@@ -313,7 +313,7 @@ Public Class VIPMatrix
         If ValidateNumeric(ConnIncr.Text) = False Then ConnIncr.Text = "0"
     End Sub
 
-    Private Sub DGroupBox1_MouseMove(sender As Object, e As MouseEventArgs) Handles GroupBox1.MouseMove
+    Private Sub GroupBox1_MouseMove(sender As Object, e As MouseEventArgs) Handles GroupBox1.MouseMove
         If FormLoading Then Exit Sub
 
         If OptionFlow.Checked = True Then
@@ -742,7 +742,7 @@ Public Class VIPMatrix
     ''' The same swapped Row/Col naming applies as in CellEndEdit. After any key, the current value
     ''' is copied to the mirror cell when symmetry is on.
     ''' </summary>
-    Private Sub DataGridView2_KeyUp(sender As Object, e As KeyEventArgs) Handles DataGridView1.KeyUp
+    Private Sub DataGridView1_KeyUp(sender As Object, e As KeyEventArgs) Handles DataGridView1.KeyUp
         If FormLoading Then Exit Sub
 
         Dim cell As DataGridViewCell = DataGridView1.CurrentCell
@@ -767,7 +767,7 @@ Public Class VIPMatrix
     ''' <summary>
     ''' Text that fails ValidateNumeric is replaced by "0" before the edit is committed.
     ''' </summary>
-    Private Sub DataGridView2_CellValidating(sender As Object, e As DataGridViewCellValidatingEventArgs) Handles DataGridView1.CellValidating
+    Private Sub DataGridView1_CellValidating(sender As Object, e As DataGridViewCellValidatingEventArgs) Handles DataGridView1.CellValidating
 
         Dim cell As DataGridViewCell = DataGridView1(e.ColumnIndex, e.RowIndex)
         Dim ctr As Control = DataGridView1.EditingControl
