@@ -24,27 +24,27 @@ Partial Class VIPMatrix
         Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(VIPMatrix))
         Me.DataGridView1 = New System.Windows.Forms.DataGridView()
-        Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.CheckSymmetry = New System.Windows.Forms.CheckBox()
         Me.ConnIncr = New System.Windows.Forms.TextBox()
-        Me.Check1 = New System.Windows.Forms.CheckBox()
+        Me.CheckAutoIncrement = New System.Windows.Forms.CheckBox()
         Me.OptionCost = New System.Windows.Forms.RadioButton()
         Me.OptionUnitCost = New System.Windows.Forms.RadioButton()
         Me.OptionFlow = New System.Windows.Forms.RadioButton()
         Me.GroupBoxBanner = New System.Windows.Forms.GroupBox()
-        Me.Picture00 = New System.Windows.Forms.PictureBox()
-        Me.Picture07 = New System.Windows.Forms.PictureBox()
-        Me.Picture06 = New System.Windows.Forms.PictureBox()
-        Me.Picture05 = New System.Windows.Forms.PictureBox()
-        Me.Picture02 = New System.Windows.Forms.PictureBox()
-        Me.Picture03 = New System.Windows.Forms.PictureBox()
-        Me.Picture01 = New System.Windows.Forms.PictureBox()
-        Me.Picture04 = New System.Windows.Forms.PictureBox()
+        Me.PictureBanner = New System.Windows.Forms.PictureBox()
+        Me.PictureElementByElement = New System.Windows.Forms.PictureBox()
+        Me.PictureLowerTriangle = New System.Windows.Forms.PictureBox()
+        Me.PictureUpperTriangle = New System.Windows.Forms.PictureBox()
+        Me.PictureUnitCostMatrix = New System.Windows.Forms.PictureBox()
+        Me.PictureFlowMatrix = New System.Windows.Forms.PictureBox()
+        Me.PictureCostMatrix = New System.Windows.Forms.PictureBox()
+        Me.PictureFullMatrix = New System.Windows.Forms.PictureBox()
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
         Me.GroupBox3Import = New System.Windows.Forms.GroupBox()
         Me.ButtonImport = New System.Windows.Forms.Button()
         Me.OptionImportElementByElement = New System.Windows.Forms.RadioButton()
-        Me.Option62 = New System.Windows.Forms.RadioButton()
-        Me.Option61 = New System.Windows.Forms.RadioButton()
+        Me.OptionImportLowerTriangle = New System.Windows.Forms.RadioButton()
+        Me.OptionImportUpperTriangle = New System.Windows.Forms.RadioButton()
         Me.Option60 = New System.Windows.Forms.RadioButton()
         Me.GroupBox1MatrixType = New System.Windows.Forms.GroupBox()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
@@ -53,25 +53,25 @@ Partial Class VIPMatrix
         Me.PictureBoxZoomOut = New System.Windows.Forms.PictureBox()
         Me.LabelZoomIn = New System.Windows.Forms.Label()
         Me.PictureBoxZoomIn = New System.Windows.Forms.PictureBox()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.LabelIncrement = New System.Windows.Forms.Label()
         Me.LabelIncrementTip = New System.Windows.Forms.Label()
-        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.GroupBoxGrid = New System.Windows.Forms.GroupBox()
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBoxBanner.SuspendLayout()
-        CType(Me.Picture00, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.Picture07, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.Picture06, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.Picture05, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.Picture02, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.Picture03, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.Picture01, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.Picture04, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBanner, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureElementByElement, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureLowerTriangle, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureUpperTriangle, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureUnitCostMatrix, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureFlowMatrix, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureCostMatrix, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureFullMatrix, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox3Import.SuspendLayout()
         Me.GroupBox1MatrixType.SuspendLayout()
         Me.GroupBox2InputOptions.SuspendLayout()
         CType(Me.PictureBoxZoomOut, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBoxZoomIn, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.GroupBox1.SuspendLayout()
+        Me.GroupBoxGrid.SuspendLayout()
         Me.SuspendLayout()
         '
         'DataGridView1
@@ -102,16 +102,16 @@ Partial Class VIPMatrix
         Me.DataGridView1.Size = New System.Drawing.Size(1422, 865)
         Me.DataGridView1.TabIndex = 8
         '
-        'CheckBox1
+        'CheckSymmetry
         '
-        Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Location = New System.Drawing.Point(15, 54)
-        Me.CheckBox1.Margin = New System.Windows.Forms.Padding(6)
-        Me.CheckBox1.Name = "CheckBox1"
-        Me.CheckBox1.Size = New System.Drawing.Size(211, 29)
-        Me.CheckBox1.TabIndex = 9
-        Me.CheckBox1.Text = "Impose symmetry"
-        Me.CheckBox1.UseVisualStyleBackColor = True
+        Me.CheckSymmetry.AutoSize = True
+        Me.CheckSymmetry.Location = New System.Drawing.Point(15, 54)
+        Me.CheckSymmetry.Margin = New System.Windows.Forms.Padding(6)
+        Me.CheckSymmetry.Name = "CheckSymmetry"
+        Me.CheckSymmetry.Size = New System.Drawing.Size(211, 29)
+        Me.CheckSymmetry.TabIndex = 9
+        Me.CheckSymmetry.Text = "Impose symmetry"
+        Me.CheckSymmetry.UseVisualStyleBackColor = True
         '
         'ConnIncr
         '
@@ -123,16 +123,16 @@ Partial Class VIPMatrix
         Me.ConnIncr.Text = "1"
         Me.ConnIncr.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'Check1
+        'CheckAutoIncrement
         '
-        Me.Check1.AutoSize = True
-        Me.Check1.Location = New System.Drawing.Point(15, 132)
-        Me.Check1.Margin = New System.Windows.Forms.Padding(6)
-        Me.Check1.Name = "Check1"
-        Me.Check1.Size = New System.Drawing.Size(231, 29)
-        Me.Check1.TabIndex = 2
-        Me.Check1.Text = "Cell Auto Increment"
-        Me.Check1.UseVisualStyleBackColor = True
+        Me.CheckAutoIncrement.AutoSize = True
+        Me.CheckAutoIncrement.Location = New System.Drawing.Point(15, 132)
+        Me.CheckAutoIncrement.Margin = New System.Windows.Forms.Padding(6)
+        Me.CheckAutoIncrement.Name = "CheckAutoIncrement"
+        Me.CheckAutoIncrement.Size = New System.Drawing.Size(231, 29)
+        Me.CheckAutoIncrement.TabIndex = 2
+        Me.CheckAutoIncrement.Text = "Cell Auto Increment"
+        Me.CheckAutoIncrement.UseVisualStyleBackColor = True
         '
         'OptionCost
         '
@@ -172,14 +172,14 @@ Partial Class VIPMatrix
         'GroupBoxBanner
         '
         Me.GroupBoxBanner.BackColor = System.Drawing.SystemColors.Control
-        Me.GroupBoxBanner.Controls.Add(Me.Picture00)
-        Me.GroupBoxBanner.Controls.Add(Me.Picture07)
-        Me.GroupBoxBanner.Controls.Add(Me.Picture06)
-        Me.GroupBoxBanner.Controls.Add(Me.Picture05)
-        Me.GroupBoxBanner.Controls.Add(Me.Picture02)
-        Me.GroupBoxBanner.Controls.Add(Me.Picture03)
-        Me.GroupBoxBanner.Controls.Add(Me.Picture01)
-        Me.GroupBoxBanner.Controls.Add(Me.Picture04)
+        Me.GroupBoxBanner.Controls.Add(Me.PictureBanner)
+        Me.GroupBoxBanner.Controls.Add(Me.PictureElementByElement)
+        Me.GroupBoxBanner.Controls.Add(Me.PictureLowerTriangle)
+        Me.GroupBoxBanner.Controls.Add(Me.PictureUpperTriangle)
+        Me.GroupBoxBanner.Controls.Add(Me.PictureUnitCostMatrix)
+        Me.GroupBoxBanner.Controls.Add(Me.PictureFlowMatrix)
+        Me.GroupBoxBanner.Controls.Add(Me.PictureCostMatrix)
+        Me.GroupBoxBanner.Controls.Add(Me.PictureFullMatrix)
         Me.GroupBoxBanner.Location = New System.Drawing.Point(24, 1048)
         Me.GroupBoxBanner.Margin = New System.Windows.Forms.Padding(6)
         Me.GroupBoxBanner.Name = "GroupBoxBanner"
@@ -189,87 +189,87 @@ Partial Class VIPMatrix
         Me.GroupBoxBanner.TabStop = False
         Me.GroupBoxBanner.Text = "Cost Matrix"
         '
-        'Picture00
+        'PictureBanner
         '
-        Me.Picture00.BackColor = System.Drawing.Color.White
-        Me.Picture00.Location = New System.Drawing.Point(16, 37)
-        Me.Picture00.Margin = New System.Windows.Forms.Padding(6)
-        Me.Picture00.Name = "Picture00"
-        Me.Picture00.Size = New System.Drawing.Size(1420, 206)
-        Me.Picture00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
-        Me.Picture00.TabIndex = 7
-        Me.Picture00.TabStop = False
+        Me.PictureBanner.BackColor = System.Drawing.Color.White
+        Me.PictureBanner.Location = New System.Drawing.Point(16, 37)
+        Me.PictureBanner.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBanner.Name = "PictureBanner"
+        Me.PictureBanner.Size = New System.Drawing.Size(1420, 206)
+        Me.PictureBanner.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.PictureBanner.TabIndex = 7
+        Me.PictureBanner.TabStop = False
         '
-        'Picture07
+        'PictureElementByElement
         '
-        Me.Picture07.Image = CType(resources.GetObject("Picture07.Image"), System.Drawing.Image)
-        Me.Picture07.Location = New System.Drawing.Point(470, 73)
-        Me.Picture07.Margin = New System.Windows.Forms.Padding(6)
-        Me.Picture07.Name = "Picture07"
-        Me.Picture07.Size = New System.Drawing.Size(104, 112)
-        Me.Picture07.TabIndex = 6
-        Me.Picture07.TabStop = False
+        Me.PictureElementByElement.Image = CType(resources.GetObject("PictureElementByElement.Image"), System.Drawing.Image)
+        Me.PictureElementByElement.Location = New System.Drawing.Point(470, 73)
+        Me.PictureElementByElement.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureElementByElement.Name = "PictureElementByElement"
+        Me.PictureElementByElement.Size = New System.Drawing.Size(104, 112)
+        Me.PictureElementByElement.TabIndex = 6
+        Me.PictureElementByElement.TabStop = False
         '
-        'Picture06
+        'PictureLowerTriangle
         '
-        Me.Picture06.Image = CType(resources.GetObject("Picture06.Image"), System.Drawing.Image)
-        Me.Picture06.Location = New System.Drawing.Point(586, 102)
-        Me.Picture06.Margin = New System.Windows.Forms.Padding(6)
-        Me.Picture06.Name = "Picture06"
-        Me.Picture06.Size = New System.Drawing.Size(104, 112)
-        Me.Picture06.TabIndex = 5
-        Me.Picture06.TabStop = False
+        Me.PictureLowerTriangle.Image = CType(resources.GetObject("PictureLowerTriangle.Image"), System.Drawing.Image)
+        Me.PictureLowerTriangle.Location = New System.Drawing.Point(586, 102)
+        Me.PictureLowerTriangle.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureLowerTriangle.Name = "PictureLowerTriangle"
+        Me.PictureLowerTriangle.Size = New System.Drawing.Size(104, 112)
+        Me.PictureLowerTriangle.TabIndex = 5
+        Me.PictureLowerTriangle.TabStop = False
         '
-        'Picture05
+        'PictureUpperTriangle
         '
-        Me.Picture05.Image = CType(resources.GetObject("Picture05.Image"), System.Drawing.Image)
-        Me.Picture05.Location = New System.Drawing.Point(340, 50)
-        Me.Picture05.Margin = New System.Windows.Forms.Padding(6)
-        Me.Picture05.Name = "Picture05"
-        Me.Picture05.Size = New System.Drawing.Size(104, 112)
-        Me.Picture05.TabIndex = 4
-        Me.Picture05.TabStop = False
+        Me.PictureUpperTriangle.Image = CType(resources.GetObject("PictureUpperTriangle.Image"), System.Drawing.Image)
+        Me.PictureUpperTriangle.Location = New System.Drawing.Point(340, 50)
+        Me.PictureUpperTriangle.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureUpperTriangle.Name = "PictureUpperTriangle"
+        Me.PictureUpperTriangle.Size = New System.Drawing.Size(104, 112)
+        Me.PictureUpperTriangle.TabIndex = 4
+        Me.PictureUpperTriangle.TabStop = False
         '
-        'Picture02
+        'PictureUnitCostMatrix
         '
-        Me.Picture02.Image = CType(resources.GetObject("Picture02.Image"), System.Drawing.Image)
-        Me.Picture02.Location = New System.Drawing.Point(974, 102)
-        Me.Picture02.Margin = New System.Windows.Forms.Padding(6)
-        Me.Picture02.Name = "Picture02"
-        Me.Picture02.Size = New System.Drawing.Size(142, 112)
-        Me.Picture02.TabIndex = 1
-        Me.Picture02.TabStop = False
+        Me.PictureUnitCostMatrix.Image = CType(resources.GetObject("PictureUnitCostMatrix.Image"), System.Drawing.Image)
+        Me.PictureUnitCostMatrix.Location = New System.Drawing.Point(974, 102)
+        Me.PictureUnitCostMatrix.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureUnitCostMatrix.Name = "PictureUnitCostMatrix"
+        Me.PictureUnitCostMatrix.Size = New System.Drawing.Size(142, 112)
+        Me.PictureUnitCostMatrix.TabIndex = 1
+        Me.PictureUnitCostMatrix.TabStop = False
         '
-        'Picture03
+        'PictureFlowMatrix
         '
-        Me.Picture03.Image = CType(resources.GetObject("Picture03.Image"), System.Drawing.Image)
-        Me.Picture03.Location = New System.Drawing.Point(762, 102)
-        Me.Picture03.Margin = New System.Windows.Forms.Padding(6)
-        Me.Picture03.Name = "Picture03"
-        Me.Picture03.Size = New System.Drawing.Size(150, 112)
-        Me.Picture03.TabIndex = 2
-        Me.Picture03.TabStop = False
+        Me.PictureFlowMatrix.Image = CType(resources.GetObject("PictureFlowMatrix.Image"), System.Drawing.Image)
+        Me.PictureFlowMatrix.Location = New System.Drawing.Point(762, 102)
+        Me.PictureFlowMatrix.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureFlowMatrix.Name = "PictureFlowMatrix"
+        Me.PictureFlowMatrix.Size = New System.Drawing.Size(150, 112)
+        Me.PictureFlowMatrix.TabIndex = 2
+        Me.PictureFlowMatrix.TabStop = False
         '
-        'Picture01
+        'PictureCostMatrix
         '
-        Me.Picture01.Image = CType(resources.GetObject("Picture01.Image"), System.Drawing.Image)
-        Me.Picture01.Location = New System.Drawing.Point(166, 37)
-        Me.Picture01.Margin = New System.Windows.Forms.Padding(6)
-        Me.Picture01.Name = "Picture01"
-        Me.Picture01.Size = New System.Drawing.Size(136, 112)
-        Me.Picture01.TabIndex = 0
-        Me.Picture01.TabStop = False
+        Me.PictureCostMatrix.Image = CType(resources.GetObject("PictureCostMatrix.Image"), System.Drawing.Image)
+        Me.PictureCostMatrix.Location = New System.Drawing.Point(166, 37)
+        Me.PictureCostMatrix.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureCostMatrix.Name = "PictureCostMatrix"
+        Me.PictureCostMatrix.Size = New System.Drawing.Size(136, 112)
+        Me.PictureCostMatrix.TabIndex = 0
+        Me.PictureCostMatrix.TabStop = False
         '
-        'Picture04
+        'PictureFullMatrix
         '
-        Me.Picture04.Image = CType(resources.GetObject("Picture04.Image"), System.Drawing.Image)
-        Me.Picture04.Location = New System.Drawing.Point(24, 37)
-        Me.Picture04.Margin = New System.Windows.Forms.Padding(6)
-        Me.Picture04.Name = "Picture04"
-        Me.Picture04.Size = New System.Drawing.Size(104, 112)
-        Me.Picture04.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
-        Me.Picture04.TabIndex = 3
-        Me.Picture04.TabStop = False
+        Me.PictureFullMatrix.Image = CType(resources.GetObject("PictureFullMatrix.Image"), System.Drawing.Image)
+        Me.PictureFullMatrix.Location = New System.Drawing.Point(24, 37)
+        Me.PictureFullMatrix.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureFullMatrix.Name = "PictureFullMatrix"
+        Me.PictureFullMatrix.Size = New System.Drawing.Size(104, 112)
+        Me.PictureFullMatrix.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.PictureFullMatrix.TabIndex = 3
+        Me.PictureFullMatrix.TabStop = False
         '
         'OpenFileDialog1
         '
@@ -279,8 +279,8 @@ Partial Class VIPMatrix
         '
         Me.GroupBox3Import.Controls.Add(Me.ButtonImport)
         Me.GroupBox3Import.Controls.Add(Me.OptionImportElementByElement)
-        Me.GroupBox3Import.Controls.Add(Me.Option62)
-        Me.GroupBox3Import.Controls.Add(Me.Option61)
+        Me.GroupBox3Import.Controls.Add(Me.OptionImportLowerTriangle)
+        Me.GroupBox3Import.Controls.Add(Me.OptionImportUpperTriangle)
         Me.GroupBox3Import.Controls.Add(Me.Option60)
         Me.GroupBox3Import.Location = New System.Drawing.Point(1479, 759)
         Me.GroupBox3Import.Margin = New System.Windows.Forms.Padding(6)
@@ -313,29 +313,29 @@ Partial Class VIPMatrix
         Me.OptionImportElementByElement.Text = "Element by element"
         Me.OptionImportElementByElement.UseVisualStyleBackColor = True
         '
-        'Option62
+        'OptionImportLowerTriangle
         '
-        Me.Option62.AutoSize = True
-        Me.Option62.Location = New System.Drawing.Point(16, 266)
-        Me.Option62.Margin = New System.Windows.Forms.Padding(6)
-        Me.Option62.Name = "Option62"
-        Me.Option62.Size = New System.Drawing.Size(185, 29)
-        Me.Option62.TabIndex = 5
-        Me.Option62.TabStop = True
-        Me.Option62.Text = "Lower Triangle"
-        Me.Option62.UseVisualStyleBackColor = True
+        Me.OptionImportLowerTriangle.AutoSize = True
+        Me.OptionImportLowerTriangle.Location = New System.Drawing.Point(16, 266)
+        Me.OptionImportLowerTriangle.Margin = New System.Windows.Forms.Padding(6)
+        Me.OptionImportLowerTriangle.Name = "OptionImportLowerTriangle"
+        Me.OptionImportLowerTriangle.Size = New System.Drawing.Size(185, 29)
+        Me.OptionImportLowerTriangle.TabIndex = 5
+        Me.OptionImportLowerTriangle.TabStop = True
+        Me.OptionImportLowerTriangle.Text = "Lower Triangle"
+        Me.OptionImportLowerTriangle.UseVisualStyleBackColor = True
         '
-        'Option61
+        'OptionImportUpperTriangle
         '
-        Me.Option61.AutoSize = True
-        Me.Option61.Location = New System.Drawing.Point(16, 173)
-        Me.Option61.Margin = New System.Windows.Forms.Padding(6)
-        Me.Option61.Name = "Option61"
-        Me.Option61.Size = New System.Drawing.Size(185, 29)
-        Me.Option61.TabIndex = 4
-        Me.Option61.TabStop = True
-        Me.Option61.Text = "Upper Triangle"
-        Me.Option61.UseVisualStyleBackColor = True
+        Me.OptionImportUpperTriangle.AutoSize = True
+        Me.OptionImportUpperTriangle.Location = New System.Drawing.Point(16, 173)
+        Me.OptionImportUpperTriangle.Margin = New System.Windows.Forms.Padding(6)
+        Me.OptionImportUpperTriangle.Name = "OptionImportUpperTriangle"
+        Me.OptionImportUpperTriangle.Size = New System.Drawing.Size(185, 29)
+        Me.OptionImportUpperTriangle.TabIndex = 4
+        Me.OptionImportUpperTriangle.TabStop = True
+        Me.OptionImportUpperTriangle.Text = "Upper Triangle"
+        Me.OptionImportUpperTriangle.UseVisualStyleBackColor = True
         '
         'Option60
         '
@@ -376,10 +376,10 @@ Partial Class VIPMatrix
         Me.GroupBox2InputOptions.Controls.Add(Me.PictureBoxZoomOut)
         Me.GroupBox2InputOptions.Controls.Add(Me.LabelZoomIn)
         Me.GroupBox2InputOptions.Controls.Add(Me.PictureBoxZoomIn)
-        Me.GroupBox2InputOptions.Controls.Add(Me.CheckBox1)
-        Me.GroupBox2InputOptions.Controls.Add(Me.Label1)
+        Me.GroupBox2InputOptions.Controls.Add(Me.CheckSymmetry)
+        Me.GroupBox2InputOptions.Controls.Add(Me.LabelIncrement)
         Me.GroupBox2InputOptions.Controls.Add(Me.ConnIncr)
-        Me.GroupBox2InputOptions.Controls.Add(Me.Check1)
+        Me.GroupBox2InputOptions.Controls.Add(Me.CheckAutoIncrement)
         Me.GroupBox2InputOptions.Location = New System.Drawing.Point(1479, 346)
         Me.GroupBox2InputOptions.Margin = New System.Windows.Forms.Padding(6)
         Me.GroupBox2InputOptions.Name = "GroupBox2InputOptions"
@@ -427,15 +427,15 @@ Partial Class VIPMatrix
         Me.PictureBoxZoomIn.TabIndex = 10
         Me.PictureBoxZoomIn.TabStop = False
         '
-        'Label1
+        'LabelIncrement
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(10, 182)
-        Me.Label1.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(173, 25)
-        Me.Label1.TabIndex = 3
-        Me.Label1.Text = "Increment/click ="
+        Me.LabelIncrement.AutoSize = True
+        Me.LabelIncrement.Location = New System.Drawing.Point(10, 182)
+        Me.LabelIncrement.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.LabelIncrement.Name = "LabelIncrement"
+        Me.LabelIncrement.Size = New System.Drawing.Size(173, 25)
+        Me.LabelIncrement.TabIndex = 3
+        Me.LabelIncrement.Text = "Increment/click ="
         '
         'LabelIncrementTip
         '
@@ -450,16 +450,16 @@ Partial Class VIPMatrix
         Me.LabelIncrementTip.Text = "Left-click increments the cell value. Right-click decrements the cell value."
         Me.LabelIncrementTip.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'GroupBox1
+        'GroupBoxGrid
         '
-        Me.GroupBox1.Controls.Add(Me.DataGridView1)
-        Me.GroupBox1.Controls.Add(Me.LabelIncrementTip)
-        Me.GroupBox1.Location = New System.Drawing.Point(16, 16)
-        Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(1440, 952)
-        Me.GroupBox1.TabIndex = 12
-        Me.GroupBox1.TabStop = False
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBoxGrid.Controls.Add(Me.DataGridView1)
+        Me.GroupBoxGrid.Controls.Add(Me.LabelIncrementTip)
+        Me.GroupBoxGrid.Location = New System.Drawing.Point(16, 16)
+        Me.GroupBoxGrid.Name = "GroupBoxGrid"
+        Me.GroupBoxGrid.Size = New System.Drawing.Size(1440, 952)
+        Me.GroupBoxGrid.TabIndex = 12
+        Me.GroupBoxGrid.TabStop = False
+        Me.GroupBoxGrid.Text = "GroupBox1"
         '
         'VIPMatrix
         '
@@ -468,7 +468,7 @@ Partial Class VIPMatrix
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(2724, 1783)
         Me.Controls.Add(Me.GroupBox3Import)
-        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.GroupBoxGrid)
         Me.Controls.Add(Me.GroupBox2InputOptions)
         Me.Controls.Add(Me.GroupBox1MatrixType)
         Me.Controls.Add(Me.GroupBoxBanner)
@@ -482,14 +482,14 @@ Partial Class VIPMatrix
         Me.Text = "VIP-RALBEVO Matrices Input and Import"
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBoxBanner.ResumeLayout(False)
-        CType(Me.Picture00, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.Picture07, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.Picture06, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.Picture05, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.Picture02, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.Picture03, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.Picture01, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.Picture04, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBanner, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureElementByElement, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureLowerTriangle, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureUpperTriangle, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureUnitCostMatrix, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureFlowMatrix, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureCostMatrix, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureFullMatrix, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox3Import.ResumeLayout(False)
         Me.GroupBox3Import.PerformLayout()
         Me.GroupBox1MatrixType.ResumeLayout(False)
@@ -498,7 +498,7 @@ Partial Class VIPMatrix
         Me.GroupBox2InputOptions.PerformLayout()
         CType(Me.PictureBoxZoomOut, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBoxZoomIn, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBoxGrid.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub
@@ -507,31 +507,31 @@ Partial Class VIPMatrix
     Friend WithEvents OptionCost As System.Windows.Forms.RadioButton
     Friend WithEvents OptionUnitCost As System.Windows.Forms.RadioButton
     Friend WithEvents ConnIncr As System.Windows.Forms.TextBox
-    Friend WithEvents Check1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckAutoIncrement As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBoxBanner As System.Windows.Forms.GroupBox
-    Friend WithEvents Picture07 As System.Windows.Forms.PictureBox
-    Friend WithEvents Picture06 As System.Windows.Forms.PictureBox
-    Friend WithEvents Picture05 As System.Windows.Forms.PictureBox
-    Friend WithEvents Picture04 As System.Windows.Forms.PictureBox
-    Friend WithEvents Picture03 As System.Windows.Forms.PictureBox
-    Friend WithEvents Picture02 As System.Windows.Forms.PictureBox
-    Friend WithEvents Picture01 As System.Windows.Forms.PictureBox
-    Friend WithEvents Picture00 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureElementByElement As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureLowerTriangle As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureUpperTriangle As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureFullMatrix As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureFlowMatrix As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureUnitCostMatrix As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureCostMatrix As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBanner As System.Windows.Forms.PictureBox
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
-    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckSymmetry As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox3Import As System.Windows.Forms.GroupBox
     Friend WithEvents ButtonImport As System.Windows.Forms.Button
     Friend WithEvents OptionImportElementByElement As System.Windows.Forms.RadioButton
-    Friend WithEvents Option62 As System.Windows.Forms.RadioButton
-    Friend WithEvents Option61 As System.Windows.Forms.RadioButton
+    Friend WithEvents OptionImportLowerTriangle As System.Windows.Forms.RadioButton
+    Friend WithEvents OptionImportUpperTriangle As System.Windows.Forms.RadioButton
     Friend WithEvents Option60 As System.Windows.Forms.RadioButton
     Friend WithEvents GroupBox1MatrixType As System.Windows.Forms.GroupBox
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents GroupBox2InputOptions As System.Windows.Forms.GroupBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents LabelIncrement As System.Windows.Forms.Label
     Friend WithEvents LabelIncrementTip As System.Windows.Forms.Label
-    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxGrid As System.Windows.Forms.GroupBox
     Friend WithEvents LabelZoomOut As System.Windows.Forms.Label
     Friend WithEvents PictureBoxZoomOut As System.Windows.Forms.PictureBox
     Friend WithEvents LabelZoomIn As System.Windows.Forms.Label

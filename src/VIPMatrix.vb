@@ -73,12 +73,12 @@ Public Class VIPMatrix
         SetControlLocationForVIPMatrix()
 
         If ConSym = True Then
-            CheckBox1.Checked = True
+            CheckSymmetry.Checked = True
         Else
-            CheckBox1.Checked = False
+            CheckSymmetry.Checked = False
         End If
 
-        Check1.Checked = True
+        CheckAutoIncrement.Checked = True
 
         MatrixDataGridSettings()
 
@@ -87,7 +87,7 @@ Public Class VIPMatrix
         ' label from ConTip and MatrixType.
         OptionCost.Checked = True
         ConType = 3
-        Picture00.Image = Picture01.Image
+        PictureBanner.Image = PictureCostMatrix.Image
         ConTip = "C("
         MatrixType = "Cost"
 
@@ -95,7 +95,7 @@ Public Class VIPMatrix
         ColumnMouseMove = 0
 
 
-        Picture00.Image = Picture01.Image
+        PictureBanner.Image = PictureCostMatrix.Image
         ReturnFromText1 = False
 
         ToolT(0) = "Left_click to increment the value. Right-click to decrement."
@@ -161,22 +161,22 @@ Public Class VIPMatrix
 
         XY.X = 0
         XY.Y = 0
-        GroupBox1.Location = XY
+        GroupBoxGrid.Location = XY
 
         'set matrix width
-        GroupBox1.Width = GroupBox1MatrixType.Left - 5
-        GroupBox1.Height = GroupBox3Import.Location.Y + GroupBox3Import.Height - GroupBox1.Location.Y
+        GroupBoxGrid.Width = GroupBox1MatrixType.Left - 5
+        GroupBoxGrid.Height = GroupBox3Import.Location.Y + GroupBox3Import.Height - GroupBoxGrid.Location.Y
 
         XY.X = 2
         XY.Y = 2
         DataGridView1.Location = XY
 
-        DataGridView1.Width = GroupBox1.Width - 4
-        DataGridView1.Height = GroupBox1.Height - LabelIncrementTip.Height - 10
+        DataGridView1.Width = GroupBoxGrid.Width - 4
+        DataGridView1.Height = GroupBoxGrid.Height - LabelIncrementTip.Height - 10
 
         LabelIncrementTip.Width = DataGridView1.Width
         LabelIncrementTip.Left = DataGridView1.Left
-        LabelIncrementTip.Top = GroupBox1.Top + GroupBox1.Height - LabelIncrementTip.Height - 1
+        LabelIncrementTip.Top = GroupBoxGrid.Top + GroupBoxGrid.Height - LabelIncrementTip.Height - 1
         LabelIncrementTip.Text = "Left-click a matrix cell to inecrement it and right-click to decrement it. To enter a value manually, turn ""Cell Auto Increment"" off"
 
         XY.X = 0
@@ -186,15 +186,15 @@ Public Class VIPMatrix
         GroupBoxBanner.Width = NewMatrixFormWidth
         GroupBoxBanner.Height = FormH - GroupBoxBanner.Top - ScrollBarSpace
 
-        Picture00.Width = NewMatrixFormWidth - 20
-        Picture00.Height = GroupBoxBanner.Height - 30
-        Picture00.SizeMode = PictureBoxSizeMode.Zoom
+        PictureBanner.Width = NewMatrixFormWidth - 20
+        PictureBanner.Height = GroupBoxBanner.Height - 30
+        PictureBanner.SizeMode = PictureBoxSizeMode.Zoom
 
         XY.X = 10
         XY.Y = 20
-        Picture00.Location = XY
+        PictureBanner.Location = XY
 
-        GroupBoxBanner.BackColor = Picture00.BackColor
+        GroupBoxBanner.BackColor = PictureBanner.BackColor
         GroupBoxBanner.Text = " "
 
     End Sub
@@ -250,7 +250,7 @@ Public Class VIPMatrix
         ConLoad()
         LabelIncrementTip.Text = "Flow Matrix on display: Left-click a matrix " &
             "cell to inecrement it and right-click to decrement it. To enter a value manually, turn ""Cell Auto Increment"" off"
-        Picture00.Image = Picture03.Image
+        PictureBanner.Image = PictureFlowMatrix.Image
         ConTip = "F("
         MatrixType = "Flow"
         FormLoading = False
@@ -262,7 +262,7 @@ Public Class VIPMatrix
         ConLoad()
         LabelIncrementTip.Text = "Unit Cost Matrix on display: Left-click a matrix cell to " &
             "inecrement it and right-click to decrement it. To enter a value manually, turn ""Cell Auto Increment"" off"
-        Picture00.Image = Picture02.Image
+        PictureBanner.Image = PictureUnitCostMatrix.Image
         ConTip = "U("
         MatrixType = "Unit Cost"
         FormLoading = False
@@ -274,7 +274,7 @@ Public Class VIPMatrix
         ConLoad()
         LabelIncrementTip.Text = "Cost Matrix on display: Left-click a matrix cell " &
             "to inecrement it and right-click to decrement it. To enter a value manually, turn ""Cell Auto Increment"" off."
-        Picture00.Image = Picture01.Image
+        PictureBanner.Image = PictureCostMatrix.Image
         ConTip = "C("
         MatrixType = "Cost"
         FormLoading = False
@@ -282,27 +282,27 @@ Public Class VIPMatrix
 
 
     Private Sub Option60_Click(sender As Object, e As EventArgs) Handles Option60.Click
-        Picture00.Image = Picture04.Image
+        PictureBanner.Image = PictureFullMatrix.Image
 
     End Sub
 
-    Private Sub Option61_Click(sender As Object, e As EventArgs) Handles Option61.Click
-        Picture00.Image = Picture05.Image
+    Private Sub OptionImportUpperTriangle_Click(sender As Object, e As EventArgs) Handles OptionImportUpperTriangle.Click
+        PictureBanner.Image = PictureUpperTriangle.Image
     End Sub
 
-    Private Sub Option62_Click(sender As Object, e As EventArgs) Handles Option62.Click
-        Picture00.Image = Picture06.Image
+    Private Sub OptionImportLowerTriangle_Click(sender As Object, e As EventArgs) Handles OptionImportLowerTriangle.Click
+        PictureBanner.Image = PictureLowerTriangle.Image
     End Sub
 
     Private Sub OptionImportElementByElement_Click(sender As Object, e As EventArgs) Handles OptionImportElementByElement.Click
-        Picture00.Image = Picture07.Image
+        PictureBanner.Image = PictureElementByElement.Image
     End Sub
 
     ''' <summary>
-    ''' IToolT flips on every click. Check1 starts checked with IToolT 0, so the increment box is
+    ''' IToolT flips on every click. CheckAutoIncrement starts checked with IToolT 0, so the increment box is
     ''' enabled while auto-increment is on.
     ''' </summary>
-    Private Sub Check1_Click(sender As Object, e As EventArgs) Handles Check1.Click
+    Private Sub CheckAutoIncrement_Click(sender As Object, e As EventArgs) Handles CheckAutoIncrement.Click
         IToolT = 1 - IToolT
         If IToolT = 1 Then ConnIncr.Enabled = False
         If IToolT = 0 Then ConnIncr.Enabled = True
@@ -313,26 +313,26 @@ Public Class VIPMatrix
         If ValidateNumeric(ConnIncr.Text) = False Then ConnIncr.Text = "0"
     End Sub
 
-    Private Sub GroupBox1_MouseMove(sender As Object, e As MouseEventArgs) Handles GroupBox1.MouseMove
+    Private Sub GroupBoxGrid_MouseMove(sender As Object, e As MouseEventArgs) Handles GroupBoxGrid.MouseMove
         If FormLoading Then Exit Sub
 
         If OptionFlow.Checked = True Then
-            Picture00.Image = Picture03.Image
+            PictureBanner.Image = PictureFlowMatrix.Image
         End If
         If OptionUnitCost.Checked = True Then
-            Picture00.Image = Picture02.Image
+            PictureBanner.Image = PictureUnitCostMatrix.Image
         End If
         If OptionCost.Checked = True Then
-            Picture00.Image = Picture01.Image
+            PictureBanner.Image = PictureCostMatrix.Image
         End If
     End Sub
 
     ''' <summary>
     ''' ConSym is shared state and keeps its value after the form closes.
     ''' </summary>
-    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
+    Private Sub CheckSymmetry_CheckedChanged(sender As Object, e As EventArgs) Handles CheckSymmetry.CheckedChanged
 
-        If CheckBox1.Checked = True Then
+        If CheckSymmetry.Checked = True Then
             ConSym = True
         Else
             ConSym = False
@@ -380,7 +380,7 @@ Public Class VIPMatrix
 
         Dim cellS As DataGridViewCell = DataGridView1.CurrentCell
 
-        If CheckBox1.Checked = True Then
+        If CheckSymmetry.Checked = True Then
             cellS = DataGridView1.Item(Col, row)
             cellS.Value = Str(v)
         End If
@@ -485,7 +485,7 @@ Public Class VIPMatrix
             Else
 
                 If Col <> Row Then 'You cannot touch the diagonal element
-                    If Check1.Checked Then
+                    If CheckAutoIncrement.Checked Then
                         ' The left button adds the increment and any other button subtracts it.
                         ' Setting cell.Value raises CellValueChanged, which writes the value into
                         ' the matrix.
@@ -503,7 +503,7 @@ Public Class VIPMatrix
 
                         Dim cellS As DataGridViewCell = DataGridView1.CurrentCell
 
-                        If CheckBox1.Checked = True Then
+                        If CheckSymmetry.Checked = True Then
                             cellS = DataGridView1.Item(Col, Row)
                             cellS.Value = Str(v)
                         End If
@@ -514,7 +514,7 @@ Public Class VIPMatrix
                         ' the grid to programmatic editing.
                         DataGridView1.BeginEdit(True)
 
-                    End If  ' end of if Check1.Checked Then
+                    End If  ' end of if CheckAutoIncrement.Checked Then
                 End If ' end of  If Col <> Row Then
 
                 DataGridView1.Refresh()
@@ -679,7 +679,7 @@ Public Class VIPMatrix
             ' Upper triangle: line K holds the Nblocks-K values right of the diagonal in row K,
             ' and each is mirrored. With Nblocks=4, lines carry 3, 2 and 1 values. The first line
             ' with a different count ends the import, and the rows read so far are kept.
-            If Option61.Checked Then
+            If OptionImportUpperTriangle.Checked Then
                 Dim MaxRowNumber As Integer
                 MaxRowNumber = Nblocks - K
                 If MaxColNumber <> MaxRowNumber Then
@@ -694,7 +694,7 @@ Public Class VIPMatrix
 
             ' Lower triangle: line K holds the K values left of the diagonal in row K+1, and each
             ' is mirrored. With Nblocks=4, lines carry 1, 2 and 3 values for rows 2, 3 and 4.
-            If Option62.Checked Then
+            If OptionImportLowerTriangle.Checked Then
                 If MaxColNumber <> K Or K > Nblocks - 1 Then
                     Exit Do
                 End If
@@ -720,7 +720,7 @@ Public Class VIPMatrix
                 If EI = EJ Then VV = 0.0
 
                 ConUpdate(EI, EJ, VV)
-                If CheckBox1.Checked Then 'Not possible to link the input element to the mouse pointer position.
+                If CheckSymmetry.Checked Then 'Not possible to link the input element to the mouse pointer position.
                     ConUpdate(EJ, EI, VV)
                 End If
 
@@ -758,7 +758,7 @@ Public Class VIPMatrix
         End If
 
         Dim cellS As DataGridViewCell = DataGridView1.CurrentCell
-        If CheckBox1.Checked = True Then
+        If CheckSymmetry.Checked = True Then
             cellS = DataGridView1.Item(Col, Row)
             cellS.Value = Str(v)
         End If
@@ -783,25 +783,25 @@ Public Class VIPMatrix
         If OptionFlow.Checked = True Then
             LabelIncrementTip.Text = "Flow Matrix on display: Left-click a matrix " &
             "cell to inecrement it and right-click to decrement it. To enter a value manually, turn ""Cell Auto Increment"" off."
-            Picture00.Image = Picture03.Image
+            PictureBanner.Image = PictureFlowMatrix.Image
         End If
         If OptionUnitCost.Checked = True Then
             LabelIncrementTip.Text = "Unit Cost Matrix on display: Left-click a matrix cell to " &
             "inecrement it and right-click to decrement it. To enter a value manually, turn ""Cell Auto Increment"" off."
-            Picture00.Image = Picture02.Image
+            PictureBanner.Image = PictureUnitCostMatrix.Image
         End If
         If OptionCost.Checked = True Then
             LabelIncrementTip.Text = "Cost Matrix on display: Left-click a matrix cell to inecrement " &
             "it and right-click to decrement it. To enter a value manually, turn ""Cell Auto Increment"" off."
-            Picture00.Image = Picture01.Image
+            PictureBanner.Image = PictureCostMatrix.Image
         End If
     End Sub
 
     Private Sub GroupBox3Import_MouseMove(sender As Object, e As MouseEventArgs) Handles GroupBox3Import.MouseMove
-        If Option60.Checked = True Then Picture00.Image = Picture04.Image
-        If Option61.Checked = True Then Picture00.Image = Picture05.Image
-        If Option62.Checked = True Then Picture00.Image = Picture06.Image
-        If OptionImportElementByElement.Checked = True Then Picture00.Image = Picture07.Image
+        If Option60.Checked = True Then PictureBanner.Image = PictureFullMatrix.Image
+        If OptionImportUpperTriangle.Checked = True Then PictureBanner.Image = PictureUpperTriangle.Image
+        If OptionImportLowerTriangle.Checked = True Then PictureBanner.Image = PictureLowerTriangle.Image
+        If OptionImportElementByElement.Checked = True Then PictureBanner.Image = PictureElementByElement.Image
     End Sub
 
     Private Sub GroupBoxBanner_MouseMove(sender As Object, e As MouseEventArgs) Handles GroupBoxBanner.MouseMove
