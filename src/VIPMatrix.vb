@@ -32,8 +32,8 @@ Public Class VIPMatrix
     ''' </summary>
     Private Sub VIPMatrix_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Dim MsgT As String
-        Dim MsgStyle As String
-        Dim Reply As String
+        Dim MsgStyle As MsgBoxStyle
+        Dim Reply As MsgBoxResult
 
         If ChangesOccurredInThisForm = True Then
             MsgT = "Save changes to the Matrices?"
@@ -392,8 +392,8 @@ Public Class VIPMatrix
     Private Sub DataGridView1_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseDown
         Dim I, J As Integer
 
-        I = Val(e.RowIndex)
-        J = Val(e.ColumnIndex)
+        I = e.RowIndex
+        J = e.ColumnIndex
 
         If I < 0 Or J < 0 Then Exit Sub
 
@@ -421,8 +421,8 @@ Public Class VIPMatrix
         If MouseDownOK = False Then Exit Sub
         Dim I, J As Integer
 
-        I = Val(e.RowIndex)
-        J = Val(e.ColumnIndex)
+        I = e.RowIndex
+        J = e.ColumnIndex
 
         If I < 0 Or J < 0 Then Exit Sub
         Dim cell As DataGridViewCell = DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex)
@@ -440,8 +440,8 @@ Public Class VIPMatrix
 
     Private Sub DataGridView1_CellMouseMove(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseMove
         Dim I, J As Integer
-        I = Val(e.RowIndex)
-        J = Val(e.ColumnIndex)
+        I = e.RowIndex
+        J = e.ColumnIndex
         Dim sRow, sCol As String
         Dim Conlab As String
 
@@ -461,8 +461,8 @@ Public Class VIPMatrix
 
         Dim I, J As Integer
 
-        I = Val(e.RowIndex)
-        J = Val(e.ColumnIndex)
+        I = e.RowIndex
+        J = e.ColumnIndex
 
         If I < 0 Or J < 0 Then Exit Sub
 
