@@ -56,7 +56,7 @@ Partial Class VIPOptimalOutput
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.LabelTipForUserOnMouseMove = New System.Windows.Forms.Label()
-        Me.LabelSelectedModuleIDSIze = New System.Windows.Forms.Label()
+        Me.LabelSelectedModuleIDSize = New System.Windows.Forms.Label()
         Me.ToolStripLabelXY = New System.Windows.Forms.Label()
         CType(Me.PictureBoxCostFunction, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.pictureP, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -431,17 +431,17 @@ Partial Class VIPOptimalOutput
         Me.LabelTipForUserOnMouseMove.Text = "LabelTipForUserOnMouseMove"
         Me.LabelTipForUserOnMouseMove.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'LabelSelectedModuleIDSIze
+        'LabelSelectedModuleIDSize
         '
-        Me.LabelSelectedModuleIDSIze.BackColor = System.Drawing.Color.FloralWhite
-        Me.LabelSelectedModuleIDSIze.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.LabelSelectedModuleIDSIze.ForeColor = System.Drawing.Color.Blue
-        Me.LabelSelectedModuleIDSIze.Location = New System.Drawing.Point(136, 1320)
-        Me.LabelSelectedModuleIDSIze.Name = "LabelSelectedModuleIDSIze"
-        Me.LabelSelectedModuleIDSIze.Size = New System.Drawing.Size(544, 32)
-        Me.LabelSelectedModuleIDSIze.TabIndex = 97
-        Me.LabelSelectedModuleIDSIze.Text = "LabelSelectedModuleIDSIze"
-        Me.LabelSelectedModuleIDSIze.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LabelSelectedModuleIDSize.BackColor = System.Drawing.Color.FloralWhite
+        Me.LabelSelectedModuleIDSize.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.LabelSelectedModuleIDSize.ForeColor = System.Drawing.Color.Blue
+        Me.LabelSelectedModuleIDSize.Location = New System.Drawing.Point(136, 1320)
+        Me.LabelSelectedModuleIDSize.Name = "LabelSelectedModuleIDSize"
+        Me.LabelSelectedModuleIDSize.Size = New System.Drawing.Size(544, 32)
+        Me.LabelSelectedModuleIDSize.TabIndex = 97
+        Me.LabelSelectedModuleIDSize.Text = "LabelSelectedModuleIDSIze"
+        Me.LabelSelectedModuleIDSize.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'ToolStripLabelXY
         '
@@ -461,7 +461,7 @@ Partial Class VIPOptimalOutput
         Me.BackColor = System.Drawing.Color.Linen
         Me.ClientSize = New System.Drawing.Size(2016, 1577)
         Me.Controls.Add(Me.ToolStripLabelXY)
-        Me.Controls.Add(Me.LabelSelectedModuleIDSIze)
+        Me.Controls.Add(Me.LabelSelectedModuleIDSize)
         Me.Controls.Add(Me.LabelTipForUserOnMouseMove)
         Me.Controls.Add(Me.PanelModuleToMove)
         Me.Controls.Add(Me.PanelRestoreImportExport)
@@ -529,6 +529,6 @@ Partial Class VIPOptimalOutput
     Friend WithEvents ToolStripTextBoxGridSize As System.Windows.Forms.TextBox
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents LabelTipForUserOnMouseMove As System.Windows.Forms.Label
-    Friend WithEvents LabelSelectedModuleIDSIze As System.Windows.Forms.Label
+    Friend WithEvents LabelSelectedModuleIDSize As System.Windows.Forms.Label
     Friend WithEvents ToolStripLabelXY As System.Windows.Forms.Label
 End Class

@@ -31,7 +31,7 @@ Public Class VIPOptimalOutput
     Private PDDraw As Boolean = True
     Private WiderPlot As Boolean = False
 
-    Private Sub OptimalOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub VIPOptimalOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim AreaO, Xllc, Yllc As Single
         Dim xll, yll As Integer
         Dim ModifiedOBJ As Single
@@ -90,7 +90,7 @@ Public Class VIPOptimalOutput
         ListOptimal.Items(1).SubItems(1).BackColor = Color.AliceBlue
         ListOptimal.Items(1).SubItems(2).BackColor = Color.AliceBlue
         '
-        DisplayOptimizatiomParameters()
+        DisplayOptimizationParameters()
         buttonRestore.Enabled = False
         '***************************************
         'USER OPTIMIZATION PARAMETERS
@@ -193,7 +193,7 @@ Public Class VIPOptimalOutput
         LabelTipForUserOnMouseMove.Width = pictureP.Width
         LabelTipForUserOnMouseMove.Height = buttonExit.Height
         ' A zero height hides the label, while DisplayModuleData still keeps its text current.
-        LabelSelectedModuleIDSIze.Height = 0 'hide this
+        LabelSelectedModuleIDSize.Height = 0 'hide this
         loc.X = pictureP.Location.X
         loc.Y = pictureP.Location.Y + pictureP.Height + 5
         LabelTipForUserOnMouseMove.Location = loc
@@ -206,7 +206,7 @@ Public Class VIPOptimalOutput
         ToolStripTextBoxGridSize.Height = 15 * 1
         Label3.Visible = False : Label4.Visible = False
     End Sub
-    Private Sub OptimalOutput_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub VIPOptimalOutput_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The grid size saved at load is put back.
         SnapIncrement = GridSizeSave
         Dispose()
@@ -283,7 +283,7 @@ Public Class VIPOptimalOutput
     End Sub
 
     '***************************************
-    Private Sub DisplayOptimizatiomParameters()
+    Private Sub DisplayOptimizationParameters()
         Dim NormType As String = "."
         ' A function number of 0 is stored back as 1. Values outside 1..4 keep the designer's
         ' image.
@@ -464,7 +464,7 @@ Public Class VIPOptimalOutput
 
     '***************************************
     '* Draw
-    Private Sub SetWELSALIODrawLneInstanceParameter()
+    Private Sub SetWELSALIODrawLineInstanceParameter()
         'Sets the drawing limits of DrawOptimalOutput around the layout and the boundary.
         Dim DelX, DelY, AreaM, XllcM, YllcM As Single
 
@@ -508,7 +508,7 @@ Public Class VIPOptimalOutput
         '
         Dim xllM, yllM, xurM, yurM, dy, XC1, YC1, XC2, YC2 As Single
         '
-        If ReScaleRequired Then SetWELSALIODrawLneInstanceParameter()
+        If ReScaleRequired Then SetWELSALIODrawLineInstanceParameter()
         DrawOptimalOutput.penColor = Color.Red
         DrawOptimalOutput.DrawGrid()
         ' Show Modules
@@ -650,7 +650,7 @@ Public Class VIPOptimalOutput
     Private Sub DisplayModuleData()
         Dim Xll, Yll, xurM, yurM As Single
         LLURXYCenDim(IBUSOptDisplay, Xll, Yll, xurM, yurM)
-        LabelSelectedModuleIDSIze.Text = "Module " & Str(IBUSOptDisplay) & "; " & "LLC(" & Str(Math.Round(Xll, 3)) & "," & Str(Math.Round(Yll, 3)) & "); " _
+        LabelSelectedModuleIDSize.Text = "Module " & Str(IBUSOptDisplay) & "; " & "LLC(" & Str(Math.Round(Xll, 3)) & "," & Str(Math.Round(Yll, 3)) & "); " _
                 & "Size:(" & Str(Math.Round(XYdim(IBUSOptDisplay, 1), 3)) & "," & Str(Math.Round(XYdim(IBUSOptDisplay, 2), 3)) & ")"
     End Sub
 
@@ -1120,7 +1120,7 @@ Public Class VIPOptimalOutput
         End If
     End Sub
 
-    Private Sub ListViewParameters_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove, ListViewParameters.MouseMove, LabelTipForUserOnMouseMove.MouseMove, LabelSelectedModuleIDSIze.MouseMove, PictureBoxCostFunction.MouseMove, PanelRestoreImportExport.MouseMove, PanelModuleToMove.MouseMove, PanelView.MouseMove, ListOptimal.MouseMove
+    Private Sub ListViewParameters_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove, ListViewParameters.MouseMove, LabelTipForUserOnMouseMove.MouseMove, LabelSelectedModuleIDSize.MouseMove, PictureBoxCostFunction.MouseMove, PanelRestoreImportExport.MouseMove, PanelModuleToMove.MouseMove, PanelView.MouseMove, ListOptimal.MouseMove
         ' Moving over any side control clears the position readout, which only applies over the
         ' picture.
         ToolStripLabelXY.Text = "Cursor Position: N/A"
