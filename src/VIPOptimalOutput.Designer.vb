@@ -26,8 +26,8 @@ Partial Class VIPOptimalOutput
         Me.buttonExit = New System.Windows.Forms.Button()
         Me.ListOptimal = New System.Windows.Forms.ListView()
         Me.LabelCostFunction = New System.Windows.Forms.Label()
-        Me.Label3 = New System.Windows.Forms.Label()
-        Me.Label4 = New System.Windows.Forms.Label()
+        Me.LabelModifiedLayoutCost = New System.Windows.Forms.Label()
+        Me.LabelOptimalLayoutCost = New System.Windows.Forms.Label()
         Me.ListViewParameters = New System.Windows.Forms.ListView()
         Me.PictureBoxCostFunction = New System.Windows.Forms.PictureBox()
         Me.pictureP = New System.Windows.Forms.PictureBox()
@@ -40,10 +40,10 @@ Partial Class VIPOptimalOutput
         Me.ButtonPD = New System.Windows.Forms.Button()
         Me.ButtonZoomAll = New System.Windows.Forms.Button()
         Me.ButtonZoomIn = New System.Windows.Forms.Button()
-        Me.Label5 = New System.Windows.Forms.Label()
+        Me.LabelMovePerClick = New System.Windows.Forms.Label()
         Me.TextBoxMove = New System.Windows.Forms.TextBox()
-        Me.Label2 = New System.Windows.Forms.Label()
-        Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.LabelModuleToMove = New System.Windows.Forms.Label()
+        Me.ComboBoxModule = New System.Windows.Forms.ComboBox()
         Me.ButtonMoveLeft = New System.Windows.Forms.Button()
         Me.ButtonMoveDown = New System.Windows.Forms.Button()
         Me.ButtonMoveUp = New System.Windows.Forms.Button()
@@ -51,13 +51,13 @@ Partial Class VIPOptimalOutput
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.PanelRestoreImportExport = New System.Windows.Forms.Panel()
         Me.PanelModuleToMove = New System.Windows.Forms.Panel()
-        Me.ToolStripTextBoxGridSize = New System.Windows.Forms.TextBox()
-        Me.ComboBox2 = New System.Windows.Forms.ComboBox()
-        Me.Label7 = New System.Windows.Forms.Label()
-        Me.Label6 = New System.Windows.Forms.Label()
+        Me.TextBoxGridSize = New System.Windows.Forms.TextBox()
+        Me.ComboBoxSnap = New System.Windows.Forms.ComboBox()
+        Me.LabelGridSize = New System.Windows.Forms.Label()
+        Me.LabelSnapTo = New System.Windows.Forms.Label()
         Me.LabelTipForUserOnMouseMove = New System.Windows.Forms.Label()
         Me.LabelSelectedModuleIDSize = New System.Windows.Forms.Label()
-        Me.ToolStripLabelXY = New System.Windows.Forms.Label()
+        Me.LabelCursorPosition = New System.Windows.Forms.Label()
         CType(Me.PictureBoxCostFunction, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.pictureP, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelView.SuspendLayout()
@@ -122,32 +122,32 @@ Partial Class VIPOptimalOutput
         Me.LabelCostFunction.TabIndex = 2
         Me.LabelCostFunction.Text = "Cost Function Minimized:"
         '
-        'Label3
+        'LabelModifiedLayoutCost
         '
-        Me.Label3.BackColor = System.Drawing.SystemColors.ControlDark
-        Me.Label3.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me.Label3.ForeColor = System.Drawing.Color.White
-        Me.Label3.Location = New System.Drawing.Point(1456, 1487)
-        Me.Label3.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
-        Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(544, 48)
-        Me.Label3.TabIndex = 30
-        Me.Label3.Text = "Modified Layout Cost: 999999.9999"
-        Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.Label3.Visible = False
+        Me.LabelModifiedLayoutCost.BackColor = System.Drawing.SystemColors.ControlDark
+        Me.LabelModifiedLayoutCost.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.LabelModifiedLayoutCost.ForeColor = System.Drawing.Color.White
+        Me.LabelModifiedLayoutCost.Location = New System.Drawing.Point(1456, 1487)
+        Me.LabelModifiedLayoutCost.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.LabelModifiedLayoutCost.Name = "LabelModifiedLayoutCost"
+        Me.LabelModifiedLayoutCost.Size = New System.Drawing.Size(544, 48)
+        Me.LabelModifiedLayoutCost.TabIndex = 30
+        Me.LabelModifiedLayoutCost.Text = "Modified Layout Cost: 999999.9999"
+        Me.LabelModifiedLayoutCost.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LabelModifiedLayoutCost.Visible = False
         '
-        'Label4
+        'LabelOptimalLayoutCost
         '
-        Me.Label4.BackColor = System.Drawing.SystemColors.ActiveCaption
-        Me.Label4.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me.Label4.Location = New System.Drawing.Point(1456, 1536)
-        Me.Label4.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
-        Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(544, 25)
-        Me.Label4.TabIndex = 30
-        Me.Label4.Text = "Optimized Layout Cost: 99999.999"
-        Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.Label4.Visible = False
+        Me.LabelOptimalLayoutCost.BackColor = System.Drawing.SystemColors.ActiveCaption
+        Me.LabelOptimalLayoutCost.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.LabelOptimalLayoutCost.Location = New System.Drawing.Point(1456, 1536)
+        Me.LabelOptimalLayoutCost.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.LabelOptimalLayoutCost.Name = "LabelOptimalLayoutCost"
+        Me.LabelOptimalLayoutCost.Size = New System.Drawing.Size(544, 25)
+        Me.LabelOptimalLayoutCost.TabIndex = 30
+        Me.LabelOptimalLayoutCost.Text = "Optimized Layout Cost: 99999.999"
+        Me.LabelOptimalLayoutCost.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LabelOptimalLayoutCost.Visible = False
         '
         'ListViewParameters
         '
@@ -271,14 +271,14 @@ Partial Class VIPOptimalOutput
         Me.ToolTip1.SetToolTip(Me.ButtonZoomIn, "Zoom in")
         Me.ButtonZoomIn.UseVisualStyleBackColor = True
         '
-        'Label5
+        'LabelMovePerClick
         '
-        Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(264, 6)
-        Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(157, 25)
-        Me.Label5.TabIndex = 80
-        Me.Label5.Text = "Move per click:"
+        Me.LabelMovePerClick.AutoSize = True
+        Me.LabelMovePerClick.Location = New System.Drawing.Point(264, 6)
+        Me.LabelMovePerClick.Name = "LabelMovePerClick"
+        Me.LabelMovePerClick.Size = New System.Drawing.Size(157, 25)
+        Me.LabelMovePerClick.TabIndex = 80
+        Me.LabelMovePerClick.Text = "Move per click:"
         '
         'TextBoxMove
         '
@@ -289,23 +289,23 @@ Partial Class VIPOptimalOutput
         Me.TextBoxMove.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.ToolTip1.SetToolTip(Me.TextBoxMove, "Move distance per click")
         '
-        'Label2
+        'LabelModuleToMove
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(16, 6)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(171, 25)
-        Me.Label2.TabIndex = 80
-        Me.Label2.Text = "Module to move:"
-        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.LabelModuleToMove.AutoSize = True
+        Me.LabelModuleToMove.Location = New System.Drawing.Point(16, 6)
+        Me.LabelModuleToMove.Name = "LabelModuleToMove"
+        Me.LabelModuleToMove.Size = New System.Drawing.Size(171, 25)
+        Me.LabelModuleToMove.TabIndex = 80
+        Me.LabelModuleToMove.Text = "Module to move:"
+        Me.LabelModuleToMove.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'ComboBox1
+        'ComboBoxModule
         '
-        Me.ComboBox1.FormattingEnabled = True
-        Me.ComboBox1.Location = New System.Drawing.Point(16, 31)
-        Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(192, 33)
-        Me.ComboBox1.TabIndex = 86
+        Me.ComboBoxModule.FormattingEnabled = True
+        Me.ComboBoxModule.Location = New System.Drawing.Point(16, 31)
+        Me.ComboBoxModule.Name = "ComboBoxModule"
+        Me.ComboBoxModule.Size = New System.Drawing.Size(192, 33)
+        Me.ComboBoxModule.TabIndex = 86
         '
         'ButtonMoveLeft
         '
@@ -369,14 +369,14 @@ Partial Class VIPOptimalOutput
         'PanelModuleToMove
         '
         Me.PanelModuleToMove.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.PanelModuleToMove.Controls.Add(Me.ToolStripTextBoxGridSize)
-        Me.PanelModuleToMove.Controls.Add(Me.ComboBox2)
-        Me.PanelModuleToMove.Controls.Add(Me.Label5)
+        Me.PanelModuleToMove.Controls.Add(Me.TextBoxGridSize)
+        Me.PanelModuleToMove.Controls.Add(Me.ComboBoxSnap)
+        Me.PanelModuleToMove.Controls.Add(Me.LabelMovePerClick)
         Me.PanelModuleToMove.Controls.Add(Me.TextBoxMove)
-        Me.PanelModuleToMove.Controls.Add(Me.Label7)
-        Me.PanelModuleToMove.Controls.Add(Me.ComboBox1)
-        Me.PanelModuleToMove.Controls.Add(Me.Label6)
-        Me.PanelModuleToMove.Controls.Add(Me.Label2)
+        Me.PanelModuleToMove.Controls.Add(Me.LabelGridSize)
+        Me.PanelModuleToMove.Controls.Add(Me.ComboBoxModule)
+        Me.PanelModuleToMove.Controls.Add(Me.LabelSnapTo)
+        Me.PanelModuleToMove.Controls.Add(Me.LabelModuleToMove)
         Me.PanelModuleToMove.Controls.Add(Me.ButtonMoveLeft)
         Me.PanelModuleToMove.Controls.Add(Me.ButtonMoveDown)
         Me.PanelModuleToMove.Controls.Add(Me.ButtonMoveRight)
@@ -386,38 +386,38 @@ Partial Class VIPOptimalOutput
         Me.PanelModuleToMove.Size = New System.Drawing.Size(484, 272)
         Me.PanelModuleToMove.TabIndex = 96
         '
-        'ToolStripTextBoxGridSize
+        'TextBoxGridSize
         '
-        Me.ToolStripTextBoxGridSize.Location = New System.Drawing.Point(16, 129)
-        Me.ToolStripTextBoxGridSize.Name = "ToolStripTextBoxGridSize"
-        Me.ToolStripTextBoxGridSize.Size = New System.Drawing.Size(192, 31)
-        Me.ToolStripTextBoxGridSize.TabIndex = 86
+        Me.TextBoxGridSize.Location = New System.Drawing.Point(16, 129)
+        Me.TextBoxGridSize.Name = "TextBoxGridSize"
+        Me.TextBoxGridSize.Size = New System.Drawing.Size(192, 31)
+        Me.TextBoxGridSize.TabIndex = 86
         '
-        'ComboBox2
+        'ComboBoxSnap
         '
-        Me.ComboBox2.FormattingEnabled = True
-        Me.ComboBox2.Location = New System.Drawing.Point(264, 128)
-        Me.ComboBox2.Name = "ComboBox2"
-        Me.ComboBox2.Size = New System.Drawing.Size(192, 33)
-        Me.ComboBox2.TabIndex = 92
+        Me.ComboBoxSnap.FormattingEnabled = True
+        Me.ComboBoxSnap.Location = New System.Drawing.Point(264, 128)
+        Me.ComboBoxSnap.Name = "ComboBoxSnap"
+        Me.ComboBoxSnap.Size = New System.Drawing.Size(192, 33)
+        Me.ComboBoxSnap.TabIndex = 92
         '
-        'Label7
+        'LabelGridSize
         '
-        Me.Label7.Location = New System.Drawing.Point(16, 104)
-        Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(144, 25)
-        Me.Label7.TabIndex = 80
-        Me.Label7.Text = "Grid Size:"
-        Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.LabelGridSize.Location = New System.Drawing.Point(16, 104)
+        Me.LabelGridSize.Name = "LabelGridSize"
+        Me.LabelGridSize.Size = New System.Drawing.Size(144, 25)
+        Me.LabelGridSize.TabIndex = 80
+        Me.LabelGridSize.Text = "Grid Size:"
+        Me.LabelGridSize.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'Label6
+        'LabelSnapTo
         '
-        Me.Label6.Location = New System.Drawing.Point(266, 104)
-        Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(96, 25)
-        Me.Label6.TabIndex = 80
-        Me.Label6.Text = "Snap to:"
-        Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.LabelSnapTo.Location = New System.Drawing.Point(266, 104)
+        Me.LabelSnapTo.Name = "LabelSnapTo"
+        Me.LabelSnapTo.Size = New System.Drawing.Size(96, 25)
+        Me.LabelSnapTo.TabIndex = 80
+        Me.LabelSnapTo.Text = "Snap to:"
+        Me.LabelSnapTo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'LabelTipForUserOnMouseMove
         '
@@ -443,15 +443,15 @@ Partial Class VIPOptimalOutput
         Me.LabelSelectedModuleIDSize.Text = "LabelSelectedModuleIDSIze"
         Me.LabelSelectedModuleIDSize.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'ToolStripLabelXY
+        'LabelCursorPosition
         '
-        Me.ToolStripLabelXY.BackColor = System.Drawing.Color.LightCyan
-        Me.ToolStripLabelXY.Location = New System.Drawing.Point(536, 88)
-        Me.ToolStripLabelXY.Name = "ToolStripLabelXY"
-        Me.ToolStripLabelXY.Size = New System.Drawing.Size(408, 31)
-        Me.ToolStripLabelXY.TabIndex = 97
-        Me.ToolStripLabelXY.Text = "X,Y"
-        Me.ToolStripLabelXY.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LabelCursorPosition.BackColor = System.Drawing.Color.LightCyan
+        Me.LabelCursorPosition.Location = New System.Drawing.Point(536, 88)
+        Me.LabelCursorPosition.Name = "LabelCursorPosition"
+        Me.LabelCursorPosition.Size = New System.Drawing.Size(408, 31)
+        Me.LabelCursorPosition.TabIndex = 97
+        Me.LabelCursorPosition.Text = "X,Y"
+        Me.LabelCursorPosition.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'VIPOptimalOutput
         '
@@ -460,7 +460,7 @@ Partial Class VIPOptimalOutput
         Me.AutoScroll = True
         Me.BackColor = System.Drawing.Color.Linen
         Me.ClientSize = New System.Drawing.Size(2016, 1577)
-        Me.Controls.Add(Me.ToolStripLabelXY)
+        Me.Controls.Add(Me.LabelCursorPosition)
         Me.Controls.Add(Me.LabelSelectedModuleIDSize)
         Me.Controls.Add(Me.LabelTipForUserOnMouseMove)
         Me.Controls.Add(Me.PanelModuleToMove)
@@ -470,8 +470,8 @@ Partial Class VIPOptimalOutput
         Me.Controls.Add(Me.LabelCostFunction)
         Me.Controls.Add(Me.PictureBoxCostFunction)
         Me.Controls.Add(Me.ListViewParameters)
-        Me.Controls.Add(Me.Label4)
-        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.LabelOptimalLayoutCost)
+        Me.Controls.Add(Me.LabelModifiedLayoutCost)
         Me.Controls.Add(Me.pictureP)
         Me.Controls.Add(Me.ListOptimal)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -501,8 +501,8 @@ Partial Class VIPOptimalOutput
     Friend WithEvents ListOptimal As System.Windows.Forms.ListView
     Friend WithEvents LabelCostFunction As System.Windows.Forms.Label
     Friend WithEvents PictureBoxCostFunction As System.Windows.Forms.PictureBox
-    Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents LabelModifiedLayoutCost As System.Windows.Forms.Label
+    Friend WithEvents LabelOptimalLayoutCost As System.Windows.Forms.Label
     Friend WithEvents ListViewParameters As System.Windows.Forms.ListView
     Friend WithEvents ButtonExportDisplayedLayout As System.Windows.Forms.Button
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
@@ -516,19 +516,19 @@ Partial Class VIPOptimalOutput
     Friend WithEvents ButtonPD As System.Windows.Forms.Button
     Friend WithEvents ButtonMoveLeft As System.Windows.Forms.Button
     Friend WithEvents ButtonMoveRight As System.Windows.Forms.Button
-    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents LabelMovePerClick As System.Windows.Forms.Label
     Friend WithEvents TextBoxMove As System.Windows.Forms.TextBox
-    Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelModuleToMove As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxModule As System.Windows.Forms.ComboBox
     Friend WithEvents ButtonHideSideDataPanels As System.Windows.Forms.Button
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents PanelRestoreImportExport As System.Windows.Forms.Panel
     Friend WithEvents PanelModuleToMove As System.Windows.Forms.Panel
-    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
-    Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents ToolStripTextBoxGridSize As System.Windows.Forms.TextBox
-    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxSnap As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelSnapTo As System.Windows.Forms.Label
+    Friend WithEvents TextBoxGridSize As System.Windows.Forms.TextBox
+    Friend WithEvents LabelGridSize As System.Windows.Forms.Label
     Friend WithEvents LabelTipForUserOnMouseMove As System.Windows.Forms.Label
     Friend WithEvents LabelSelectedModuleIDSize As System.Windows.Forms.Label
-    Friend WithEvents ToolStripLabelXY As System.Windows.Forms.Label
+    Friend WithEvents LabelCursorPosition As System.Windows.Forms.Label
 End Class

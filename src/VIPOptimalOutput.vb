@@ -70,9 +70,9 @@ Public Class VIPOptimalOutput
         ModifiedOBJ = RALBEVOOBJ(RalbeVoFunction)   'Set modified(user) obj = optimized OBJ
         ListOptimal.Items(4).SubItems.Add(Str(SNAPN(ModifiedOBJ, 0.0001)))
         ListOptimal.Items(4).ForeColor = Color.DeepPink
-        Label4.Text = "VIP-RALBEVO optimal layout cost: " & Str(SNAPN(ModifiedOBJ, 0.0001))
-        Label3.Text = "User's modified layout cost:  Not mdified"
-        ToolStripLabelXY.Text = "Cursor Position: N/A"
+        LabelOptimalLayoutCost.Text = "VIP-RALBEVO optimal layout cost: " & Str(SNAPN(ModifiedOBJ, 0.0001))
+        LabelModifiedLayoutCost.Text = "User's modified layout cost:  Not mdified"
+        LabelCursorPosition.Text = "Cursor Position: N/A"
         ModifiedLayoutArea = RALBEVOArea
         ModifiedLayoutObj = ModifiedOBJ
         ModifiedLayoutXLL = Xllc
@@ -95,23 +95,23 @@ Public Class VIPOptimalOutput
         '***************************************
         'USER OPTIMIZATION PARAMETERS
         'Set up module selection combo box
-        If ComboBox1.Items.Count = 0 Then
+        If ComboBoxModule.Items.Count = 0 Then
             Dim n As Integer
             n = Nblocks
             For I = 1 To n
-                ComboBox1.Items.Add(I)
+                ComboBoxModule.Items.Add(I)
             Next
         End If
         '
-        If ComboBox2.Items.Count = 0 Then
-            ComboBox2.Items.Add("Snap LLC")             'Item = 0
-            ComboBox2.Items.Add("Snap centroid")        'Item = 1
-            ComboBox2.Items.Add("Don't Snap")           'Item = 2
+        If ComboBoxSnap.Items.Count = 0 Then
+            ComboBoxSnap.Items.Add("Snap LLC")          'Item = 0
+            ComboBoxSnap.Items.Add("Snap centroid")     'Item = 1
+            ComboBoxSnap.Items.Add("Don't Snap")        'Item = 2
         End If
-        ComboBox2.SelectedIndex = 0                     'Set snap LLC by default
+        ComboBoxSnap.SelectedIndex = 0                  'Set snap LLC by default
         '
-        Label3.Visible = False
-        Label4.Visible = False
+        LabelModifiedLayoutCost.Visible = False
+        LabelOptimalLayoutCost.Visible = False
         '
         FirstDraw = True
         ReScaleRequired = True
@@ -121,13 +121,13 @@ Public Class VIPOptimalOutput
         TextBoxMove.Text = SnapIncrement 'Load box displaying amount moved.
         ' Setting the index fires SelectedIndexChanged, which sets IBUSOptDisplay to 1 and draws
         ' before the explicit Draw below.
-        ComboBox1.SelectedIndex = 0   'Set up combo box for module selection
+        ComboBoxModule.SelectedIndex = 0   'Set up combo box for module selection
         IBUSOptDisplay = 1
         Draw()
         DisplayModuleData()
         ' This is set while FormLoading is still True, so its TextChanged handler returns without
         ' touching SnapIncrement or redrawing.
-        ToolStripTextBoxGridSize.Text = SnapIncrement   'Display grid size
+        TextBoxGridSize.Text = SnapIncrement   'Display grid size
         FirstDraw = False
         FormLoading = False
         ' The overlap tolerance is computed after the first draw, once loading has finished.
@@ -147,15 +147,15 @@ Public Class VIPOptimalOutput
         b = UserScreenWidth - a - ScrollBarSpace : Dscr1W = UserScreenHeight - SystemInformation.ToolWindowCaptionHeight
         DscrX = 0 : DscrY = ToolStripMainHeight
         loc.X = DscrX : loc.Y = DscrY
-        ToolStripLabelXY.Location = loc
+        LabelCursorPosition.Location = loc
         ' The picture takes the width right of the splitter, less the side column, whose width is
         ' taken from the cost-function image.
         pictureP.Width = b - PictureBoxCostFunction.Width
-        pictureP.Height = Dscr1W - LabelTipForUserOnMouseMove.Height - ScrollBarSpace - ToolStripLabelXY.Height
-        ToolStripLabelXY.Width = pictureP.Width
+        pictureP.Height = Dscr1W - LabelTipForUserOnMouseMove.Height - ScrollBarSpace - LabelCursorPosition.Height
+        LabelCursorPosition.Width = pictureP.Width
         '
-        loc.X = ToolStripLabelXY.Location.X
-        loc.Y = ToolStripLabelXY.Location.Y + ToolStripLabelXY.Height
+        loc.X = LabelCursorPosition.Location.X
+        loc.Y = LabelCursorPosition.Location.Y + LabelCursorPosition.Height
         pictureP.Location = loc
         '
         PictureBoxCostFunction.SizeMode = PictureBoxSizeMode.Zoom
@@ -163,15 +163,15 @@ Public Class VIPOptimalOutput
         '
         'Layout VIPOpimalOutput...
         PanelCount = 5
-        ht = pictureP.Height + ToolStripLabelXY.Height - (LabelCostFunction.Height + PictureBoxCostFunction.Height + ListViewParameters.Height _
+        ht = pictureP.Height + LabelCursorPosition.Height - (LabelCostFunction.Height + PictureBoxCostFunction.Height + ListViewParameters.Height _
                 + PanelModuleToMove.Height + ListOptimal.Height + PanelRestoreImportExport.Height + PanelView.Height)
         ' Space left beside the picture, after subtracting every side control, is split into four
         ' equal gaps. For example, 1400 available minus 1200 used gives gaps of 50. The Integer
         ' assignment rounds the quotient.
         ht = ht / (PanelCount - 1) 'Assumes that PanelRestoreImportExport and PanelModuleToMove could be of same size, 4 gaps
-        loc.X = ToolStripLabelXY.Location.X + pictureP.Width + 1 : loc.Y = ToolStripLabelXY.Location.Y
+        loc.X = LabelCursorPosition.Location.X + pictureP.Width + 1 : loc.Y = LabelCursorPosition.Location.Y
         LabelCostFunction.Location = loc
-        loc.X = ToolStripLabelXY.Location.X + pictureP.Width + 1 : loc.Y = LabelCostFunction.Location.Y + LabelCostFunction.Height
+        loc.X = LabelCursorPosition.Location.X + pictureP.Width + 1 : loc.Y = LabelCostFunction.Location.Y + LabelCostFunction.Height
         PictureBoxCostFunction.Location = loc
         loc.Y = PictureBoxCostFunction.Location.Y + PictureBoxCostFunction.Height + ht
         ListViewParameters.Location = loc
@@ -203,19 +203,19 @@ Public Class VIPOptimalOutput
         buttonExit.Location = loc
         '***********************************************
         '
-        ToolStripTextBoxGridSize.Height = 15 * 1
-        Label3.Visible = False : Label4.Visible = False
+        TextBoxGridSize.Height = 15 * 1
+        LabelModifiedLayoutCost.Visible = False : LabelOptimalLayoutCost.Visible = False
     End Sub
     Private Sub VIPOptimalOutput_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The grid size saved at load is put back.
         SnapIncrement = GridSizeSave
         Dispose()
     End Sub
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
-        IBUSOptDisplay = ComboBox1.SelectedIndex + 1
+    Private Sub ComboBoxModule_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxModule.SelectedIndexChanged
+        IBUSOptDisplay = ComboBoxModule.SelectedIndex + 1
         DisplayModuleData()
         Draw()
-        If ComboBox1.SelectedIndex = 0 Then
+        If ComboBoxModule.SelectedIndex = 0 Then
         Else
         End If
     End Sub
@@ -410,7 +410,7 @@ Public Class VIPOptimalOutput
             ListOptimal.Items(2).SubItems(2).Text = Str(SNAPN(ModifiedLayoutXLength, 0.0001))
             ListOptimal.Items(3).SubItems(2).Text = Str(SNAPN(ModifiedLayoutYWidth, 0.0001))
             ListOptimal.Items(4).SubItems(2).Text = Str(SNAPN(ModifiedLayoutObj, 0.0001))
-            Label3.Text = "User's modified layout cost: " & TempObj
+            LabelModifiedLayoutCost.Text = "User's modified layout cost: " & TempObj
             buttonRestore.Enabled = True
             ' Equality is tested on the 4-decimal strings shown in the table. A layout whose cost
             ' rounds to the optimal cost is reported as not modified, and Restore is disabled.
@@ -420,7 +420,7 @@ Public Class VIPOptimalOutput
                 ListOptimal.Items(2).SubItems(2).Text = "Not Modified"
                 ListOptimal.Items(3).SubItems(2).Text = "Not Modified"
                 ListOptimal.Items(4).SubItems(2).Text = "Not Modified"
-                Label3.Text = "Layout not modified by the user."
+                LabelModifiedLayoutCost.Text = "Layout not modified by the user."
                 buttonRestore.Enabled = False
             Else
             End If
@@ -677,10 +677,10 @@ Public Class VIPOptimalOutput
                 xMd = XYdim(IBUSOptDisplay, 1) : yMd = XYdim(IBUSOptDisplay, 2)
                 ' The combo lists modules 1..Nblocks, so index = ID - 1. Setting it fires
                 ' SelectedIndexChanged, which redraws and refreshes the module label.
-                ComboBox1.SelectedIndex = IBUSOptDisplay - 1
+                ComboBoxModule.SelectedIndex = IBUSOptDisplay - 1
                 Exit Sub
             End If
-            ComboBox1.SelectedIndex = IBUSOptDisplay - 1
+            ComboBoxModule.SelectedIndex = IBUSOptDisplay - 1
             pictureP.Cursor = Cursors.SizeAll
             LLURXYCenDim(IBUSOptDisplay, Xllc, Yllc, xUR, yUR)
             xMd = XYdim(IBUSOptDisplay, 1) : yMd = XYdim(IBUSOptDisplay, 2)
@@ -702,7 +702,7 @@ Public Class VIPOptimalOutput
         XCur = DrawOptimalOutput.XCoord(e.X)
         YCur = DrawOptimalOutput.YCoord(e.Y)
         '
-        ToolStripLabelXY.Text = "Cursor Position: " & Str(Math.Round(XCur, 3)) & "," & Str(Math.Round(YCur, 3)) _
+        LabelCursorPosition.Text = "Cursor Position: " & Str(Math.Round(XCur, 3)) & "," & Str(Math.Round(YCur, 3)) _
             & "      Snaps to:" & Str(SNAP(XCur)) & "," & Str(SNAP(YCur))
         '***** selected BUS ID
         GetBUSPlacedID(XCur, YCur, ID, 1.0)
@@ -802,7 +802,7 @@ Public Class VIPOptimalOutput
             cc(1) = XYcen(IBUSOptDisplay, 1)
             cc(2) = XYcen(IBUSOptDisplay, 2)
             Dim NOverlaped As Integer
-            Select Case ComboBox2.SelectedIndex
+            Select Case ComboBoxSnap.SelectedIndex
                 ' The lower-left corner is snapped and the centre is recomputed from it. Centroid
                 ' mode snaps the centre itself, so the two modes give different positions for
                 ' modules with odd dimensions.
@@ -899,7 +899,7 @@ Public Class VIPOptimalOutput
     End Sub
 
     Private Sub pictureP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pictureP.Click
-        ToolStripTextBoxGridSize.Focus()
+        TextBoxGridSize.Focus()
         KeyPreview = True
     End Sub
     Private Sub MoveLeft()
@@ -1031,13 +1031,13 @@ Public Class VIPOptimalOutput
         ReScaleRequired = True
         Draw()
     End Sub
-    Private Sub ToolStripTextBoxGridSize_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripTextBoxGridSize.TextChanged
+    Private Sub TextBoxGridSize_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxGridSize.TextChanged
         If FormLoading Then Exit Sub
         ' Text that is not numeric or is negative is reset to "1", which fires this handler again
         ' with valid input. A value of 0 is treated as 1 without changing the text.
-        SnapIncrement = Val(ToolStripTextBoxGridSize.Text)
-        If Not ValidateNumeric(ToolStripTextBoxGridSize.Text) Or SnapIncrement < 0 Then
-            ToolStripTextBoxGridSize.Text = "1"
+        SnapIncrement = Val(TextBoxGridSize.Text)
+        If Not ValidateNumeric(TextBoxGridSize.Text) Or SnapIncrement < 0 Then
+            TextBoxGridSize.Text = "1"
         End If
         If SnapIncrement = 0 Then SnapIncrement = 1
         DrawOptimalOutput.gridSpacing = SnapIncrement
@@ -1123,6 +1123,6 @@ Public Class VIPOptimalOutput
     Private Sub ListViewParameters_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove, ListViewParameters.MouseMove, LabelTipForUserOnMouseMove.MouseMove, LabelSelectedModuleIDSize.MouseMove, PictureBoxCostFunction.MouseMove, PanelRestoreImportExport.MouseMove, PanelModuleToMove.MouseMove, PanelView.MouseMove, ListOptimal.MouseMove
         ' Moving over any side control clears the position readout, which only applies over the
         ' picture.
-        ToolStripLabelXY.Text = "Cursor Position: N/A"
+        LabelCursorPosition.Text = "Cursor Position: N/A"
     End Sub
 End Class
