@@ -96,9 +96,7 @@ Public Class VIPOptimalOutput
         'USER OPTIMIZATION PARAMETERS
         'Set up module selection combo box
         If ComboBoxModule.Items.Count = 0 Then
-            Dim n As Integer
-            n = Nblocks
-            For I = 1 To n
+            For I = 1 To Nblocks
                 ComboBoxModule.Items.Add(I)
             Next
         End If
@@ -228,9 +226,7 @@ Public Class VIPOptimalOutput
         End If
     End Sub
     Private Sub ButtonZoomIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonZoomIn.Click
-        Dim InOut As Integer
-        InOut = -1
-        ZoomDraw(XYcen(IBUSOptDisplay, 1), XYcen(IBUSOptDisplay, 2), InOut)
+        ZoomDraw(XYcen(IBUSOptDisplay, 1), XYcen(IBUSOptDisplay, 2), -1)
     End Sub
     Private Sub ButtonMoveUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMoveUp.Click
         MoveUp()
@@ -247,9 +243,7 @@ Public Class VIPOptimalOutput
         MoveRight()
     End Sub
     Private Sub ButtonZoomOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonZoomOut.Click
-        Dim InOut As Integer
-        InOut = 1
-        ZoomDraw(XYcen(IBUSOptDisplay, 1), XYcen(IBUSOptDisplay, 2), InOut)
+        ZoomDraw(XYcen(IBUSOptDisplay, 1), XYcen(IBUSOptDisplay, 2), 1)
     End Sub
 
     Private Sub ButtonZoomAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonZoomAll.Click
@@ -276,10 +270,10 @@ Public Class VIPOptimalOutput
 
     Private Sub VIPOptimalOutput_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview lets the form receive arrow keys before the focused control does.
-        If e.KeyValue = 37 Then MoveLeft() 'Left arrow key: KeyCode = Keys.Left
-        If e.KeyValue = 38 Then MoveUp() 'Up arrow key: KeyCode = Keys.Up
-        If e.KeyValue = 39 Then MoveRight() 'Right arrow key: KeyCode = Keys.Right
-        If e.KeyValue = 40 Then MoveDown() 'Down arrow key: KeyCode = Keys.Down
+        If e.KeyValue = Keys.Left Then MoveLeft() 'Left arrow key
+        If e.KeyValue = Keys.Up Then MoveUp() 'Up arrow key
+        If e.KeyValue = Keys.Right Then MoveRight() 'Right arrow key
+        If e.KeyValue = Keys.Down Then MoveDown() 'Down arrow key
     End Sub
 
     '***************************************
