@@ -795,7 +795,7 @@ Public Class VIPOptimalOutput
             dy = Y00 - YMouse0
             cc(1) = XYcen(IBUSOptDisplay, 1)
             cc(2) = XYcen(IBUSOptDisplay, 2)
-            Dim NOverlaped As Integer
+            Dim NOverlapped As Integer
             Select Case ComboBoxSnap.SelectedIndex
                 ' The lower-left corner is snapped and the centre is recomputed from it. Centroid
                 ' mode snaps the centre itself, so the two modes give different positions for
@@ -816,8 +816,8 @@ Public Class VIPOptimalOutput
                     XYcen(IBUSOptDisplay, 1) = dx + XYcen(IBUSOptDisplay, 1)
                     XYcen(IBUSOptDisplay, 2) = dy + XYcen(IBUSOptDisplay, 2)
             End Select
-            NOverlaped = OvelappingModuleID(IBUSOptDisplay)
-            If NOverlaped = 0 Then
+            NOverlapped = OvelappingModuleID(IBUSOptDisplay)
+            If NOverlapped = 0 Then
                 ReDisplayOptimalLayoutData()
                 ReScaleRequired = False
                 Draw()
@@ -833,7 +833,7 @@ Public Class VIPOptimalOutput
             DisplayModuleData()
             pictureP.Cursor = Cursors.Cross 'Default Cursors
 
-            If NOverlaped > 0 Then
+            If NOverlapped > 0 Then
                 LabelTipForUserOnMouseMove.ForeColor = Color.Red
                 LabelTipForUserOnMouseMove.Text = "Move to place Module " & Str(IBUSOptDisplay) & " in overlapped position has been reversed."
             End If
