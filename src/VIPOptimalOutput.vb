@@ -159,7 +159,7 @@ Public Class VIPOptimalOutput
         PictureBoxCostFunction.SizeMode = PictureBoxSizeMode.Zoom
         PictureBoxCostFunction.Height = 1.2 * PanelRestoreImportExport.Height
         '
-        'Layout VIPOpimalOutput...
+        'Layout VIPOptimalOutput...
         PanelCount = 5
         ht = pictureP.Height + LabelCursorPosition.Height - (LabelCostFunction.Height + PictureBoxCostFunction.Height + ListViewParameters.Height _
                 + PanelModuleToMove.Height + ListOptimal.Height + PanelRestoreImportExport.Height + PanelView.Height)
