@@ -6,7 +6,7 @@ Public Class VIPExport
     ''' Holds the path of the file written last; every export overwrites it through the ByRef
     ''' argument of RALBEVOCore.SetFileName.
     ''' </summary>
-    Dim FileSCR As String
+    Dim FileExported As String
     Dim CalculatedAutoCADTextHeight As Single
     ''' <summary>
     ''' Hovering a main button switches the right panel to that export's options, so each MouseEnter
@@ -121,9 +121,9 @@ Public Class VIPExport
     End Sub
 
     Private Sub ButtonExportModule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonExportModule.Click
-        RALBEVOCore.SetFileName("_Dims.CSV", FileInVIP, FileSCR)
+        RALBEVOCore.SetFileName("_Dims.CSV", FileInVIP, FileExported)
         FileClose(1)
-        FileOpen(1, FileSCR, OpenMode.Output)
+        FileOpen(1, FileExported, OpenMode.Output)
         ' Modules are numbered from 1; with Nblocks = 0 the file is created empty.
         For K = 1 To Nblocks
             ' Column 16 = 0 marks a hard module (ID and two sizes); any other value writes ID,
@@ -135,7 +135,7 @@ Public Class VIPExport
             End If
         Next K
         FileClose(1)
-        MsgBox("All " & Str(Nblocks) & " modules have been exported in CSV format." + vbLf + "File name: " + FileSCR + vbLf + "For hard modules, dimensions of modules have been exported." + vbLf + "For soft modules, areas with minimum and maximum aspect ratios have been exported." + vbLf)
+        MsgBox("All " & Str(Nblocks) & " modules have been exported in CSV format." + vbLf + "File name: " + FileExported + vbLf + "For hard modules, dimensions of modules have been exported." + vbLf + "For soft modules, areas with minimum and maximum aspect ratios have been exported." + vbLf)
     End Sub
 
     Sub SetFileName(ByVal EXT As String, ByVal fname1 As String, ByRef fname2 As String)
@@ -150,8 +150,8 @@ Public Class VIPExport
     Private Sub ButtonFlowMatrix_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonFlowMatrix.Click
         ' Closes anything left open on channel 1, since OpenMode.Output on a busy channel fails.
         FileClose(1)
-        RALBEVOCore.SetFileName("-FlowMatrix.CSV", FileInVIP, FileSCR)
-        FileOpen(1, FileSCR, OpenMode.Output)
+        RALBEVOCore.SetFileName("-FlowMatrix.CSV", FileInVIP, FileExported)
+        FileOpen(1, FileExported, OpenMode.Output)
         For I = 1 To Nblocks
             For J = 1 To Nblocks
                 ' The last column uses WriteLine so each matrix row ends its line.
@@ -163,12 +163,12 @@ Public Class VIPExport
             Next J
         Next I
         FileClose(1)
-        MsgBox("All " & Str(Nblocks) & " rows of ""Flow"" matrix have been exported in CSV format." + vbLf + "File name: " + FileSCR)
+        MsgBox("All " & Str(Nblocks) & " rows of ""Flow"" matrix have been exported in CSV format." + vbLf + "File name: " + FileExported)
     End Sub
     Private Sub ButtonUnitCostMatrix_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonUnitCostMatrix.Click
-        RALBEVOCore.SetFileName("-UnitCostMatrix.CSV", FileInVIP, FileSCR)
+        RALBEVOCore.SetFileName("-UnitCostMatrix.CSV", FileInVIP, FileExported)
         FileClose(1)
-        FileOpen(1, FileSCR, OpenMode.Output)
+        FileOpen(1, FileExported, OpenMode.Output)
         For I = 1 To Nblocks
             For J = 1 To Nblocks
                 If J = Nblocks Then
@@ -179,11 +179,11 @@ Public Class VIPExport
             Next J
         Next I
         FileClose(1)
-        MsgBox("All " & Str(Nblocks) & " rows of ""Unit Cost"" matrix have been exported in CSV format." + vbLf + "File name: " + FileSCR)
+        MsgBox("All " & Str(Nblocks) & " rows of ""Unit Cost"" matrix have been exported in CSV format." + vbLf + "File name: " + FileExported)
     End Sub
     Private Sub ButtonCostMatrix_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCostMatrix.Click
-        RALBEVOCore.SetFileName("-CostMatrix.CSV", FileInVIP, FileSCR)
-        FileOpen(1, FileSCR, OpenMode.Output)
+        RALBEVOCore.SetFileName("-CostMatrix.CSV", FileInVIP, FileExported)
+        FileOpen(1, FileExported, OpenMode.Output)
         For I = 1 To Nblocks
             For J = 1 To Nblocks
                 If J = Nblocks Then
@@ -194,7 +194,7 @@ Public Class VIPExport
             Next J
         Next I
         FileClose(1)
-        MsgBox("All " & Str(Nblocks) & " rows of ""Cost"" matrix have been exported in CSV format." + vbLf + "File name: " + FileSCR)
+        MsgBox("All " & Str(Nblocks) & " rows of ""Cost"" matrix have been exported in CSV format." + vbLf + "File name: " + FileExported)
     End Sub
 
     Private Sub ButtonGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGenerate.Click
@@ -207,9 +207,9 @@ Public Class VIPExport
         End If
         ' Val yields 0 for text it cannot read, so labels would get zero height.
         TextHeight = Val(TextBoxTextHeight.Text)
-        RALBEVOCore.SetFileName(".SCR", FileInVIP, FileSCR)
+        RALBEVOCore.SetFileName(".SCR", FileInVIP, FileExported)
         FileClose(1)
-        FileOpen(1, FileSCR, OpenMode.Output)
+        FileOpen(1, FileExported, OpenMode.Output)
         PrintLine(1, "Redraw")
         For I = 1 To Nblocks
             PrintLine(1, "LINE")
@@ -245,7 +245,7 @@ Public Class VIPExport
         PrintLine(1, "Zoom")
         PrintLine(1, "Extent") : PrintLine(1)
         FileClose(1)
-        MsgBox("AutoCAD Script file has been generated." + vbLf + "File name: " + FileSCR)
+        MsgBox("AutoCAD Script file has been generated." + vbLf + "File name: " + FileExported)
     End Sub
     Private Sub OutputNoBlanks(ByVal X As Single, ByVal Y As Single)
         ' Str puts a leading space before non-negative numbers; Trim removes it because a space
