@@ -31,7 +31,7 @@ Public Class VIPOptimalOutput
     Private PDDraw As Boolean = True
     Private WiderPlot As Boolean = False
 
-    Private Sub OptimalOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub VIPOptimalOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim AreaO, Xllc, Yllc As Single
         Dim xll, yll As Integer
         Dim ModifiedOBJ As Single
@@ -70,9 +70,9 @@ Public Class VIPOptimalOutput
         ModifiedOBJ = RALBEVOOBJ(RalbeVoFunction)   'Set modified(user) obj = optimized OBJ
         ListOptimal.Items(4).SubItems.Add(Str(SNAPN(ModifiedOBJ, 0.0001)))
         ListOptimal.Items(4).ForeColor = Color.DeepPink
-        Label4.Text = "VIP-RALBEVO optimal layout cost: " & Str(SNAPN(ModifiedOBJ, 0.0001))
-        Label3.Text = "User's modified layout cost:  Not mdified"
-        ToolStripLabelXY.Text = "Cursor Position: N/A"
+        LabelOptimalLayoutCost.Text = "VIP-RALBEVO optimal layout cost: " & Str(SNAPN(ModifiedOBJ, 0.0001))
+        LabelModifiedLayoutCost.Text = "User's modified layout cost:  Not mdified"
+        LabelCursorPosition.Text = "Cursor Position: N/A"
         ModifiedLayoutArea = RALBEVOArea
         ModifiedLayoutObj = ModifiedOBJ
         ModifiedLayoutXLL = Xllc
@@ -90,28 +90,26 @@ Public Class VIPOptimalOutput
         ListOptimal.Items(1).SubItems(1).BackColor = Color.AliceBlue
         ListOptimal.Items(1).SubItems(2).BackColor = Color.AliceBlue
         '
-        DisplayOptimizatiomParameters()
+        DisplayOptimizationParameters()
         buttonRestore.Enabled = False
         '***************************************
         'USER OPTIMIZATION PARAMETERS
         'Set up module selection combo box
-        If ComboBox1.Items.Count = 0 Then
-            Dim n As Integer
-            n = Nblocks
-            For I = 1 To n
-                ComboBox1.Items.Add(I)
+        If ComboBoxModule.Items.Count = 0 Then
+            For I = 1 To Nblocks
+                ComboBoxModule.Items.Add(I)
             Next
         End If
         '
-        If ComboBox2.Items.Count = 0 Then
-            ComboBox2.Items.Add("Snap LLC")             'Item = 0
-            ComboBox2.Items.Add("Snap centroid")        'Item = 1
-            ComboBox2.Items.Add("Don't Snap")           'Item = 2
+        If ComboBoxSnap.Items.Count = 0 Then
+            ComboBoxSnap.Items.Add("Snap LLC")          'Item = 0
+            ComboBoxSnap.Items.Add("Snap centroid")     'Item = 1
+            ComboBoxSnap.Items.Add("Don't Snap")        'Item = 2
         End If
-        ComboBox2.SelectedIndex = 0                     'Set snap LLC by default
+        ComboBoxSnap.SelectedIndex = 0                  'Set snap LLC by default
         '
-        Label3.Visible = False
-        Label4.Visible = False
+        LabelModifiedLayoutCost.Visible = False
+        LabelOptimalLayoutCost.Visible = False
         '
         FirstDraw = True
         ReScaleRequired = True
@@ -121,13 +119,13 @@ Public Class VIPOptimalOutput
         TextBoxMove.Text = SnapIncrement 'Load box displaying amount moved.
         ' Setting the index fires SelectedIndexChanged, which sets IBUSOptDisplay to 1 and draws
         ' before the explicit Draw below.
-        ComboBox1.SelectedIndex = 0   'Set up combo box for module selection
+        ComboBoxModule.SelectedIndex = 0   'Set up combo box for module selection
         IBUSOptDisplay = 1
         Draw()
         DisplayModuleData()
         ' This is set while FormLoading is still True, so its TextChanged handler returns without
         ' touching SnapIncrement or redrawing.
-        ToolStripTextBoxGridSize.Text = SnapIncrement   'Display grid size
+        TextBoxGridSize.Text = SnapIncrement   'Display grid size
         FirstDraw = False
         FormLoading = False
         ' The overlap tolerance is computed after the first draw, once loading has finished.
@@ -147,31 +145,31 @@ Public Class VIPOptimalOutput
         b = UserScreenWidth - a - ScrollBarSpace : Dscr1W = UserScreenHeight - SystemInformation.ToolWindowCaptionHeight
         DscrX = 0 : DscrY = ToolStripMainHeight
         loc.X = DscrX : loc.Y = DscrY
-        ToolStripLabelXY.Location = loc
+        LabelCursorPosition.Location = loc
         ' The picture takes the width right of the splitter, less the side column, whose width is
         ' taken from the cost-function image.
         pictureP.Width = b - PictureBoxCostFunction.Width
-        pictureP.Height = Dscr1W - LabelTipForUserOnMouseMove.Height - ScrollBarSpace - ToolStripLabelXY.Height
-        ToolStripLabelXY.Width = pictureP.Width
+        pictureP.Height = Dscr1W - LabelTipForUserOnMouseMove.Height - ScrollBarSpace - LabelCursorPosition.Height
+        LabelCursorPosition.Width = pictureP.Width
         '
-        loc.X = ToolStripLabelXY.Location.X
-        loc.Y = ToolStripLabelXY.Location.Y + ToolStripLabelXY.Height
+        loc.X = LabelCursorPosition.Location.X
+        loc.Y = LabelCursorPosition.Location.Y + LabelCursorPosition.Height
         pictureP.Location = loc
         '
         PictureBoxCostFunction.SizeMode = PictureBoxSizeMode.Zoom
         PictureBoxCostFunction.Height = 1.2 * PanelRestoreImportExport.Height
         '
-        'Layout VIPOpimalOutput...
+        'Layout VIPOptimalOutput...
         PanelCount = 5
-        ht = pictureP.Height + ToolStripLabelXY.Height - (LabelCostFunction.Height + PictureBoxCostFunction.Height + ListViewParameters.Height _
+        ht = pictureP.Height + LabelCursorPosition.Height - (LabelCostFunction.Height + PictureBoxCostFunction.Height + ListViewParameters.Height _
                 + PanelModuleToMove.Height + ListOptimal.Height + PanelRestoreImportExport.Height + PanelView.Height)
         ' Space left beside the picture, after subtracting every side control, is split into four
         ' equal gaps. For example, 1400 available minus 1200 used gives gaps of 50. The Integer
         ' assignment rounds the quotient.
         ht = ht / (PanelCount - 1) 'Assumes that PanelRestoreImportExport and PanelModuleToMove could be of same size, 4 gaps
-        loc.X = ToolStripLabelXY.Location.X + pictureP.Width + 1 : loc.Y = ToolStripLabelXY.Location.Y
+        loc.X = LabelCursorPosition.Location.X + pictureP.Width + 1 : loc.Y = LabelCursorPosition.Location.Y
         LabelCostFunction.Location = loc
-        loc.X = ToolStripLabelXY.Location.X + pictureP.Width + 1 : loc.Y = LabelCostFunction.Location.Y + LabelCostFunction.Height
+        loc.X = LabelCursorPosition.Location.X + pictureP.Width + 1 : loc.Y = LabelCostFunction.Location.Y + LabelCostFunction.Height
         PictureBoxCostFunction.Location = loc
         loc.Y = PictureBoxCostFunction.Location.Y + PictureBoxCostFunction.Height + ht
         ListViewParameters.Location = loc
@@ -193,7 +191,7 @@ Public Class VIPOptimalOutput
         LabelTipForUserOnMouseMove.Width = pictureP.Width
         LabelTipForUserOnMouseMove.Height = buttonExit.Height
         ' A zero height hides the label, while DisplayModuleData still keeps its text current.
-        LabelSelectedModuleIDSIze.Height = 0 'hide this
+        LabelSelectedModuleIDSize.Height = 0 'hide this
         loc.X = pictureP.Location.X
         loc.Y = pictureP.Location.Y + pictureP.Height + 5
         LabelTipForUserOnMouseMove.Location = loc
@@ -203,19 +201,19 @@ Public Class VIPOptimalOutput
         buttonExit.Location = loc
         '***********************************************
         '
-        ToolStripTextBoxGridSize.Height = 15 * 1
-        Label3.Visible = False : Label4.Visible = False
+        TextBoxGridSize.Height = 15 * 1
+        LabelModifiedLayoutCost.Visible = False : LabelOptimalLayoutCost.Visible = False
     End Sub
-    Private Sub OptimalOutput_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub VIPOptimalOutput_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The grid size saved at load is put back.
         SnapIncrement = GridSizeSave
         Dispose()
     End Sub
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
-        IBUSOptDisplay = ComboBox1.SelectedIndex + 1
+    Private Sub ComboBoxModule_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxModule.SelectedIndexChanged
+        IBUSOptDisplay = ComboBoxModule.SelectedIndex + 1
         DisplayModuleData()
         Draw()
-        If ComboBox1.SelectedIndex = 0 Then
+        If ComboBoxModule.SelectedIndex = 0 Then
         Else
         End If
     End Sub
@@ -228,9 +226,7 @@ Public Class VIPOptimalOutput
         End If
     End Sub
     Private Sub ButtonZoomIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonZoomIn.Click
-        Dim InOut As Integer
-        InOut = -1
-        ZoomDraw(XYcen(IBUSOptDisplay, 1), XYcen(IBUSOptDisplay, 2), InOut)
+        ZoomDraw(XYcen(IBUSOptDisplay, 1), XYcen(IBUSOptDisplay, 2), -1)
     End Sub
     Private Sub ButtonMoveUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMoveUp.Click
         MoveUp()
@@ -247,9 +243,7 @@ Public Class VIPOptimalOutput
         MoveRight()
     End Sub
     Private Sub ButtonZoomOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonZoomOut.Click
-        Dim InOut As Integer
-        InOut = 1
-        ZoomDraw(XYcen(IBUSOptDisplay, 1), XYcen(IBUSOptDisplay, 2), InOut)
+        ZoomDraw(XYcen(IBUSOptDisplay, 1), XYcen(IBUSOptDisplay, 2), 1)
     End Sub
 
     Private Sub ButtonZoomAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonZoomAll.Click
@@ -276,14 +270,14 @@ Public Class VIPOptimalOutput
 
     Private Sub VIPOptimalOutput_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview lets the form receive arrow keys before the focused control does.
-        If e.KeyValue = 37 Then MoveLeft() 'Left arrow key: KeyCode = Keys.Left
-        If e.KeyValue = 38 Then MoveUp() 'Up arrow key: KeyCode = Keys.Up
-        If e.KeyValue = 39 Then MoveRight() 'Right arrow key: KeyCode = Keys.Right
-        If e.KeyValue = 40 Then MoveDown() 'Down arrow key: KeyCode = Keys.Down
+        If e.KeyValue = Keys.Left Then MoveLeft() 'Left arrow key
+        If e.KeyValue = Keys.Up Then MoveUp() 'Up arrow key
+        If e.KeyValue = Keys.Right Then MoveRight() 'Right arrow key
+        If e.KeyValue = Keys.Down Then MoveDown() 'Down arrow key
     End Sub
 
     '***************************************
-    Private Sub DisplayOptimizatiomParameters()
+    Private Sub DisplayOptimizationParameters()
         Dim NormType As String = "."
         ' A function number of 0 is stored back as 1. Values outside 1..4 keep the designer's
         ' image.
@@ -410,7 +404,7 @@ Public Class VIPOptimalOutput
             ListOptimal.Items(2).SubItems(2).Text = Str(SNAPN(ModifiedLayoutXLength, 0.0001))
             ListOptimal.Items(3).SubItems(2).Text = Str(SNAPN(ModifiedLayoutYWidth, 0.0001))
             ListOptimal.Items(4).SubItems(2).Text = Str(SNAPN(ModifiedLayoutObj, 0.0001))
-            Label3.Text = "User's modified layout cost: " & TempObj
+            LabelModifiedLayoutCost.Text = "User's modified layout cost: " & TempObj
             buttonRestore.Enabled = True
             ' Equality is tested on the 4-decimal strings shown in the table. A layout whose cost
             ' rounds to the optimal cost is reported as not modified, and Restore is disabled.
@@ -420,7 +414,7 @@ Public Class VIPOptimalOutput
                 ListOptimal.Items(2).SubItems(2).Text = "Not Modified"
                 ListOptimal.Items(3).SubItems(2).Text = "Not Modified"
                 ListOptimal.Items(4).SubItems(2).Text = "Not Modified"
-                Label3.Text = "Layout not modified by the user."
+                LabelModifiedLayoutCost.Text = "Layout not modified by the user."
                 buttonRestore.Enabled = False
             Else
             End If
@@ -464,7 +458,7 @@ Public Class VIPOptimalOutput
 
     '***************************************
     '* Draw
-    Private Sub SetWELSALIODrawLneInstanceParameter()
+    Private Sub SetWELSALIODrawLineInstanceParameter()
         'Sets the drawing limits of DrawOptimalOutput around the layout and the boundary.
         Dim DelX, DelY, AreaM, XllcM, YllcM As Single
 
@@ -508,7 +502,7 @@ Public Class VIPOptimalOutput
         '
         Dim xllM, yllM, xurM, yurM, dy, XC1, YC1, XC2, YC2 As Single
         '
-        If ReScaleRequired Then SetWELSALIODrawLneInstanceParameter()
+        If ReScaleRequired Then SetWELSALIODrawLineInstanceParameter()
         DrawOptimalOutput.penColor = Color.Red
         DrawOptimalOutput.DrawGrid()
         ' Show Modules
@@ -650,7 +644,7 @@ Public Class VIPOptimalOutput
     Private Sub DisplayModuleData()
         Dim Xll, Yll, xurM, yurM As Single
         LLURXYCenDim(IBUSOptDisplay, Xll, Yll, xurM, yurM)
-        LabelSelectedModuleIDSIze.Text = "Module " & Str(IBUSOptDisplay) & "; " & "LLC(" & Str(Math.Round(Xll, 3)) & "," & Str(Math.Round(Yll, 3)) & "); " _
+        LabelSelectedModuleIDSize.Text = "Module " & Str(IBUSOptDisplay) & "; " & "LLC(" & Str(Math.Round(Xll, 3)) & "," & Str(Math.Round(Yll, 3)) & "); " _
                 & "Size:(" & Str(Math.Round(XYdim(IBUSOptDisplay, 1), 3)) & "," & Str(Math.Round(XYdim(IBUSOptDisplay, 2), 3)) & ")"
     End Sub
 
@@ -677,10 +671,10 @@ Public Class VIPOptimalOutput
                 xMd = XYdim(IBUSOptDisplay, 1) : yMd = XYdim(IBUSOptDisplay, 2)
                 ' The combo lists modules 1..Nblocks, so index = ID - 1. Setting it fires
                 ' SelectedIndexChanged, which redraws and refreshes the module label.
-                ComboBox1.SelectedIndex = IBUSOptDisplay - 1
+                ComboBoxModule.SelectedIndex = IBUSOptDisplay - 1
                 Exit Sub
             End If
-            ComboBox1.SelectedIndex = IBUSOptDisplay - 1
+            ComboBoxModule.SelectedIndex = IBUSOptDisplay - 1
             pictureP.Cursor = Cursors.SizeAll
             LLURXYCenDim(IBUSOptDisplay, Xllc, Yllc, xUR, yUR)
             xMd = XYdim(IBUSOptDisplay, 1) : yMd = XYdim(IBUSOptDisplay, 2)
@@ -702,7 +696,7 @@ Public Class VIPOptimalOutput
         XCur = DrawOptimalOutput.XCoord(e.X)
         YCur = DrawOptimalOutput.YCoord(e.Y)
         '
-        ToolStripLabelXY.Text = "Cursor Position: " & Str(Math.Round(XCur, 3)) & "," & Str(Math.Round(YCur, 3)) _
+        LabelCursorPosition.Text = "Cursor Position: " & Str(Math.Round(XCur, 3)) & "," & Str(Math.Round(YCur, 3)) _
             & "      Snaps to:" & Str(SNAP(XCur)) & "," & Str(SNAP(YCur))
         '***** selected BUS ID
         GetBUSPlacedID(XCur, YCur, ID, 1.0)
@@ -801,8 +795,8 @@ Public Class VIPOptimalOutput
             dy = Y00 - YMouse0
             cc(1) = XYcen(IBUSOptDisplay, 1)
             cc(2) = XYcen(IBUSOptDisplay, 2)
-            Dim NOverlaped As Integer
-            Select Case ComboBox2.SelectedIndex
+            Dim NOverlapped As Integer
+            Select Case ComboBoxSnap.SelectedIndex
                 ' The lower-left corner is snapped and the centre is recomputed from it. Centroid
                 ' mode snaps the centre itself, so the two modes give different positions for
                 ' modules with odd dimensions.
@@ -822,8 +816,8 @@ Public Class VIPOptimalOutput
                     XYcen(IBUSOptDisplay, 1) = dx + XYcen(IBUSOptDisplay, 1)
                     XYcen(IBUSOptDisplay, 2) = dy + XYcen(IBUSOptDisplay, 2)
             End Select
-            NOverlaped = OvelappingModuleID(IBUSOptDisplay)
-            If NOverlaped = 0 Then
+            NOverlapped = OvelappingModuleID(IBUSOptDisplay)
+            If NOverlapped = 0 Then
                 ReDisplayOptimalLayoutData()
                 ReScaleRequired = False
                 Draw()
@@ -839,7 +833,7 @@ Public Class VIPOptimalOutput
             DisplayModuleData()
             pictureP.Cursor = Cursors.Cross 'Default Cursors
 
-            If NOverlaped > 0 Then
+            If NOverlapped > 0 Then
                 LabelTipForUserOnMouseMove.ForeColor = Color.Red
                 LabelTipForUserOnMouseMove.Text = "Move to place Module " & Str(IBUSOptDisplay) & " in overlapped position has been reversed."
             End If
@@ -899,7 +893,7 @@ Public Class VIPOptimalOutput
     End Sub
 
     Private Sub pictureP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pictureP.Click
-        ToolStripTextBoxGridSize.Focus()
+        TextBoxGridSize.Focus()
         KeyPreview = True
     End Sub
     Private Sub MoveLeft()
@@ -1031,13 +1025,13 @@ Public Class VIPOptimalOutput
         ReScaleRequired = True
         Draw()
     End Sub
-    Private Sub ToolStripTextBoxGridSize_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripTextBoxGridSize.TextChanged
+    Private Sub TextBoxGridSize_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxGridSize.TextChanged
         If FormLoading Then Exit Sub
         ' Text that is not numeric or is negative is reset to "1", which fires this handler again
         ' with valid input. A value of 0 is treated as 1 without changing the text.
-        SnapIncrement = Val(ToolStripTextBoxGridSize.Text)
-        If Not ValidateNumeric(ToolStripTextBoxGridSize.Text) Or SnapIncrement < 0 Then
-            ToolStripTextBoxGridSize.Text = "1"
+        SnapIncrement = Val(TextBoxGridSize.Text)
+        If Not ValidateNumeric(TextBoxGridSize.Text) Or SnapIncrement < 0 Then
+            TextBoxGridSize.Text = "1"
         End If
         If SnapIncrement = 0 Then SnapIncrement = 1
         DrawOptimalOutput.gridSpacing = SnapIncrement
@@ -1120,9 +1114,9 @@ Public Class VIPOptimalOutput
         End If
     End Sub
 
-    Private Sub ListViewParameters_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove, ListViewParameters.MouseMove, LabelTipForUserOnMouseMove.MouseMove, LabelSelectedModuleIDSIze.MouseMove, PictureBoxCostFunction.MouseMove, PanelRestoreImportExport.MouseMove, PanelModuleToMove.MouseMove, PanelView.MouseMove, ListOptimal.MouseMove
+    Private Sub ListViewParameters_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove, ListViewParameters.MouseMove, LabelTipForUserOnMouseMove.MouseMove, LabelSelectedModuleIDSize.MouseMove, PictureBoxCostFunction.MouseMove, PanelRestoreImportExport.MouseMove, PanelModuleToMove.MouseMove, PanelView.MouseMove, ListOptimal.MouseMove
         ' Moving over any side control clears the position readout, which only applies over the
         ' picture.
-        ToolStripLabelXY.Text = "Cursor Position: N/A"
+        LabelCursorPosition.Text = "Cursor Position: N/A"
     End Sub
 End Class
