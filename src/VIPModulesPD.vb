@@ -64,7 +64,7 @@ Public Class VIPModulesPD
         Me.Dispose()
     End Sub
 
-    Private Sub ModulesPD_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub VIPModulesPD_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Handles Load event
 
         FormLoading = True
@@ -147,7 +147,7 @@ Public Class VIPModulesPD
         FormLoading = False
     End Sub
 
-    Private Sub ModulesPD_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub VIPModulesPD_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' Handles Activated event
 
         If Not FormLoading Then
@@ -271,7 +271,7 @@ Public Class VIPModulesPD
             Case 8 ' Left Side Middle
                 PUXValue = 0.0
                 PUYValue = ModuleYWid / 2.0!
-            ' Custom reloads the saved coordinates from the working copy, where P_MouseUp1 saves
+            ' Custom reloads the saved coordinates from the working copy, where P_MouseUp saves
             ' each dragged position.
             Case 9 ' Custom Location
                 PUXValue = BlocksDatTmp(IBUSPD, 5)
@@ -389,13 +389,13 @@ Public Class VIPModulesPD
     End Sub
 
     ' ******************************************************************************
-    ' SubProgram Name: P_MouseDown1, P_MouseMove and P_MouseUp1 event handlers
+    ' SubProgram Name: P_MouseDown, P_MouseMove and P_MouseUp event handlers
     ' Purpose:
     '       Interactively establishes the Pick-up and Drop-off Point coordinates of 
     '       a given module.
     ' ******************************************************************************
     '
-    Private Sub P_MouseDown1(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles P.MouseDown
+    Private Sub P_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles P.MouseDown
         ' Handles the Mouse Down event - Saves the current mouse coordinates
         NoDraw = True
         PMouseDown = True
@@ -476,7 +476,7 @@ Public Class VIPModulesPD
         End If
     End Sub
 
-    Private Sub P_MouseUp1(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles P.MouseUp
+    Private Sub P_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles P.MouseUp
         ' Handles the Mouse Up event - snaps the dragged pick-up or drop-off point to the grid.
 
         Dim toolTip1 As New ToolTip()
@@ -624,7 +624,7 @@ Public Class VIPModulesPD
             DrawPD.Line(X - DxLocal, Y - 2.0! * DxLocal, X + DxLocal, Y - 2.0! * DxLocal)
             DrawPD.Line(X + DxLocal, Y - 2.0! * DxLocal, X, Y)
         Next J
-        ' The apex is recorded for the hit test in P_MouseDown1.
+        ' The apex is recorded for the hit test in P_MouseDown.
         XTriPDrawn = X
         YTriPDrawn = Y
     End Sub
