@@ -20,53 +20,53 @@ Partial Class VIPModulesPD
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(VIPModulesPD))
-        Me.Label2 = New System.Windows.Forms.Label()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.LabelDropOffXY = New System.Windows.Forms.Label()
+        Me.LabelPickUpXY = New System.Windows.Forms.Label()
         Me.PickCombo = New System.Windows.Forms.ComboBox()
         Me.DropCombo = New System.Windows.Forms.ComboBox()
-        Me.GroupBox4 = New System.Windows.Forms.GroupBox()
-        Me.Label8 = New System.Windows.Forms.Label()
+        Me.GroupBoxTips = New System.Windows.Forms.GroupBox()
+        Me.LabelTips = New System.Windows.Forms.Label()
         Me.GridText = New System.Windows.Forms.TextBox()
         Me.ButtonPrev = New System.Windows.Forms.Button()
-        Me.Label7 = New System.Windows.Forms.Label()
+        Me.LabelGridSize = New System.Windows.Forms.Label()
         Me.DisplayCombo = New System.Windows.Forms.ComboBox()
         Me.ButtonNext = New System.Windows.Forms.Button()
-        Me.Label9 = New System.Windows.Forms.Label()
+        Me.LabelModule = New System.Windows.Forms.Label()
         Me.Label12 = New System.Windows.Forms.Label()
-        Me.Label10 = New System.Windows.Forms.Label()
+        Me.LabelSnappedXY = New System.Windows.Forms.Label()
         Me.GroupBox6 = New System.Windows.Forms.GroupBox()
-        Me.PictureBoxP = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxD = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDropOff = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxPickUp = New System.Windows.Forms.PictureBox()
         Me.P = New System.Windows.Forms.PictureBox()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label11 = New System.Windows.Forms.Label()
-        Me.GroupBox4.SuspendLayout()
+        Me.GroupBoxTips.SuspendLayout()
         Me.GroupBox6.SuspendLayout()
-        CType(Me.PictureBoxP, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxD, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDropOff, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxPickUp, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.P, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'Label2
+        'LabelDropOffXY
         '
-        Me.Label2.Location = New System.Drawing.Point(974, 506)
-        Me.Label2.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(226, 30)
-        Me.Label2.TabIndex = 2
-        Me.Label2.Text = "Y-Coordinate"
-        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LabelDropOffXY.Location = New System.Drawing.Point(974, 506)
+        Me.LabelDropOffXY.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.LabelDropOffXY.Name = "LabelDropOffXY"
+        Me.LabelDropOffXY.Size = New System.Drawing.Size(226, 30)
+        Me.LabelDropOffXY.TabIndex = 2
+        Me.LabelDropOffXY.Text = "Y-Coordinate"
+        Me.LabelDropOffXY.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Label1
+        'LabelPickUpXY
         '
-        Me.Label1.Location = New System.Drawing.Point(974, 318)
-        Me.Label1.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(226, 35)
-        Me.Label1.TabIndex = 1
-        Me.Label1.Text = "X-Coordinate"
-        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LabelPickUpXY.Location = New System.Drawing.Point(974, 318)
+        Me.LabelPickUpXY.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.LabelPickUpXY.Name = "LabelPickUpXY"
+        Me.LabelPickUpXY.Size = New System.Drawing.Size(226, 35)
+        Me.LabelPickUpXY.TabIndex = 1
+        Me.LabelPickUpXY.Text = "X-Coordinate"
+        Me.LabelPickUpXY.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'PickCombo
         '
@@ -90,31 +90,31 @@ Partial Class VIPModulesPD
         Me.DropCombo.Size = New System.Drawing.Size(220, 33)
         Me.DropCombo.TabIndex = 0
         '
-        'GroupBox4
+        'GroupBoxTips
         '
-        Me.GroupBox4.BackColor = System.Drawing.Color.FloralWhite
-        Me.GroupBox4.Controls.Add(Me.Label8)
-        Me.GroupBox4.ForeColor = System.Drawing.Color.Blue
-        Me.GroupBox4.Location = New System.Drawing.Point(24, 969)
-        Me.GroupBox4.Margin = New System.Windows.Forms.Padding(6)
-        Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Padding = New System.Windows.Forms.Padding(6)
-        Me.GroupBox4.Size = New System.Drawing.Size(1240, 233)
-        Me.GroupBox4.TabIndex = 2
-        Me.GroupBox4.TabStop = False
-        Me.GroupBox4.Text = "Tips"
+        Me.GroupBoxTips.BackColor = System.Drawing.Color.FloralWhite
+        Me.GroupBoxTips.Controls.Add(Me.LabelTips)
+        Me.GroupBoxTips.ForeColor = System.Drawing.Color.Blue
+        Me.GroupBoxTips.Location = New System.Drawing.Point(24, 969)
+        Me.GroupBoxTips.Margin = New System.Windows.Forms.Padding(6)
+        Me.GroupBoxTips.Name = "GroupBoxTips"
+        Me.GroupBoxTips.Padding = New System.Windows.Forms.Padding(6)
+        Me.GroupBoxTips.Size = New System.Drawing.Size(1240, 233)
+        Me.GroupBoxTips.TabIndex = 2
+        Me.GroupBoxTips.TabStop = False
+        Me.GroupBoxTips.Text = "Tips"
         '
-        'Label8
+        'LabelTips
         '
-        Me.Label8.BackColor = System.Drawing.Color.FloralWhite
-        Me.Label8.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label8.ForeColor = System.Drawing.Color.Blue
-        Me.Label8.Location = New System.Drawing.Point(12, 31)
-        Me.Label8.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
-        Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(1198, 183)
-        Me.Label8.TabIndex = 0
-        Me.Label8.Text = "Label8"
+        Me.LabelTips.BackColor = System.Drawing.Color.FloralWhite
+        Me.LabelTips.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelTips.ForeColor = System.Drawing.Color.Blue
+        Me.LabelTips.Location = New System.Drawing.Point(12, 31)
+        Me.LabelTips.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.LabelTips.Name = "LabelTips"
+        Me.LabelTips.Size = New System.Drawing.Size(1198, 183)
+        Me.LabelTips.TabIndex = 0
+        Me.LabelTips.Text = "Label8"
         '
         'GridText
         '
@@ -135,18 +135,18 @@ Partial Class VIPModulesPD
         Me.ButtonPrev.Text = "Prev"
         Me.ButtonPrev.UseVisualStyleBackColor = True
         '
-        'Label7
+        'LabelGridSize
         '
-        Me.Label7.AutoSize = True
-        Me.Label7.Cursor = System.Windows.Forms.Cursors.No
-        Me.Label7.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label7.ForeColor = System.Drawing.Color.Indigo
-        Me.Label7.Location = New System.Drawing.Point(1002, 610)
-        Me.Label7.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
-        Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(154, 27)
-        Me.Label7.TabIndex = 7
-        Me.Label7.Text = "Grid/Snap Size"
+        Me.LabelGridSize.AutoSize = True
+        Me.LabelGridSize.Cursor = System.Windows.Forms.Cursors.No
+        Me.LabelGridSize.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelGridSize.ForeColor = System.Drawing.Color.Indigo
+        Me.LabelGridSize.Location = New System.Drawing.Point(1002, 610)
+        Me.LabelGridSize.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.LabelGridSize.Name = "LabelGridSize"
+        Me.LabelGridSize.Size = New System.Drawing.Size(154, 27)
+        Me.LabelGridSize.TabIndex = 7
+        Me.LabelGridSize.Text = "Grid/Snap Size"
         '
         'DisplayCombo
         '
@@ -167,16 +167,16 @@ Partial Class VIPModulesPD
         Me.ButtonNext.Text = "Next"
         Me.ButtonNext.UseVisualStyleBackColor = True
         '
-        'Label9
+        'LabelModule
         '
-        Me.Label9.AutoSize = True
-        Me.Label9.BackColor = System.Drawing.Color.LightCyan
-        Me.Label9.Location = New System.Drawing.Point(532, 31)
-        Me.Label9.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
-        Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(77, 25)
-        Me.Label9.TabIndex = 6
-        Me.Label9.Text = "Label9"
+        Me.LabelModule.AutoSize = True
+        Me.LabelModule.BackColor = System.Drawing.Color.LightCyan
+        Me.LabelModule.Location = New System.Drawing.Point(532, 31)
+        Me.LabelModule.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.LabelModule.Name = "LabelModule"
+        Me.LabelModule.Size = New System.Drawing.Size(77, 25)
+        Me.LabelModule.TabIndex = 6
+        Me.LabelModule.Text = "Label9"
         '
         'Label12
         '
@@ -191,35 +191,35 @@ Partial Class VIPModulesPD
         Me.Label12.TabIndex = 9
         Me.Label12.Text = "Pick-up point "
         '
-        'Label10
+        'LabelSnappedXY
         '
-        Me.Label10.BackColor = System.Drawing.Color.LightCyan
-        Me.Label10.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label10.Location = New System.Drawing.Point(12, 25)
-        Me.Label10.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
-        Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(136, 25)
-        Me.Label10.TabIndex = 14
-        Me.Label10.Text = "Snapped x,y"
+        Me.LabelSnappedXY.BackColor = System.Drawing.Color.LightCyan
+        Me.LabelSnappedXY.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelSnappedXY.Location = New System.Drawing.Point(12, 25)
+        Me.LabelSnappedXY.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.LabelSnappedXY.Name = "LabelSnappedXY"
+        Me.LabelSnappedXY.Size = New System.Drawing.Size(136, 25)
+        Me.LabelSnappedXY.TabIndex = 14
+        Me.LabelSnappedXY.Text = "Snapped x,y"
         '
         'GroupBox6
         '
         Me.GroupBox6.Controls.Add(Me.GridText)
-        Me.GroupBox6.Controls.Add(Me.Label7)
-        Me.GroupBox6.Controls.Add(Me.PictureBoxP)
+        Me.GroupBox6.Controls.Add(Me.LabelGridSize)
+        Me.GroupBox6.Controls.Add(Me.PictureBoxDropOff)
         Me.GroupBox6.Controls.Add(Me.ButtonPrev)
-        Me.GroupBox6.Controls.Add(Me.PictureBoxD)
+        Me.GroupBox6.Controls.Add(Me.PictureBoxPickUp)
         Me.GroupBox6.Controls.Add(Me.DropCombo)
         Me.GroupBox6.Controls.Add(Me.ButtonNext)
         Me.GroupBox6.Controls.Add(Me.DisplayCombo)
-        Me.GroupBox6.Controls.Add(Me.Label2)
-        Me.GroupBox6.Controls.Add(Me.Label10)
-        Me.GroupBox6.Controls.Add(Me.Label1)
+        Me.GroupBox6.Controls.Add(Me.LabelDropOffXY)
+        Me.GroupBox6.Controls.Add(Me.LabelSnappedXY)
+        Me.GroupBox6.Controls.Add(Me.LabelPickUpXY)
         Me.GroupBox6.Controls.Add(Me.P)
         Me.GroupBox6.Controls.Add(Me.PickCombo)
         Me.GroupBox6.Controls.Add(Me.Label3)
         Me.GroupBox6.Controls.Add(Me.Label12)
-        Me.GroupBox6.Controls.Add(Me.Label9)
+        Me.GroupBox6.Controls.Add(Me.LabelModule)
         Me.GroupBox6.Controls.Add(Me.Label4)
         Me.GroupBox6.Controls.Add(Me.Label11)
         Me.GroupBox6.Location = New System.Drawing.Point(24, 6)
@@ -230,27 +230,27 @@ Partial Class VIPModulesPD
         Me.GroupBox6.TabIndex = 15
         Me.GroupBox6.TabStop = False
         '
-        'PictureBoxP
+        'PictureBoxDropOff
         '
-        Me.PictureBoxP.BackColor = System.Drawing.Color.LightCyan
-        Me.PictureBoxP.Image = My.Resources.Resources.Drop_off_exact
-        Me.PictureBoxP.Location = New System.Drawing.Point(612, 885)
-        Me.PictureBoxP.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBoxP.Name = "PictureBoxP"
-        Me.PictureBoxP.Size = New System.Drawing.Size(32, 31)
-        Me.PictureBoxP.TabIndex = 17
-        Me.PictureBoxP.TabStop = False
+        Me.PictureBoxDropOff.BackColor = System.Drawing.Color.LightCyan
+        Me.PictureBoxDropOff.Image = My.Resources.Resources.Drop_off_exact
+        Me.PictureBoxDropOff.Location = New System.Drawing.Point(612, 885)
+        Me.PictureBoxDropOff.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxDropOff.Name = "PictureBoxDropOff"
+        Me.PictureBoxDropOff.Size = New System.Drawing.Size(32, 31)
+        Me.PictureBoxDropOff.TabIndex = 17
+        Me.PictureBoxDropOff.TabStop = False
         '
-        'PictureBoxD
+        'PictureBoxPickUp
         '
-        Me.PictureBoxD.BackColor = System.Drawing.SystemColors.Control
-        Me.PictureBoxD.Image = My.Resources.Resources.Pick_up_exact
-        Me.PictureBoxD.Location = New System.Drawing.Point(136, 885)
-        Me.PictureBoxD.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBoxD.Name = "PictureBoxD"
-        Me.PictureBoxD.Size = New System.Drawing.Size(32, 31)
-        Me.PictureBoxD.TabIndex = 15
-        Me.PictureBoxD.TabStop = False
+        Me.PictureBoxPickUp.BackColor = System.Drawing.SystemColors.Control
+        Me.PictureBoxPickUp.Image = My.Resources.Resources.Pick_up_exact
+        Me.PictureBoxPickUp.Location = New System.Drawing.Point(136, 885)
+        Me.PictureBoxPickUp.Margin = New System.Windows.Forms.Padding(6)
+        Me.PictureBoxPickUp.Name = "PictureBoxPickUp"
+        Me.PictureBoxPickUp.Size = New System.Drawing.Size(32, 31)
+        Me.PictureBoxPickUp.TabIndex = 15
+        Me.PictureBoxPickUp.TabStop = False
         '
         'P
         '
@@ -309,7 +309,7 @@ Partial Class VIPModulesPD
         Me.AutoValidate = System.Windows.Forms.AutoValidate.EnablePreventFocusChange
         Me.ClientSize = New System.Drawing.Size(1310, 1208)
         Me.Controls.Add(Me.GroupBox6)
-        Me.Controls.Add(Me.GroupBox4)
+        Me.Controls.Add(Me.GroupBoxTips)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Margin = New System.Windows.Forms.Padding(6)
         Me.MaximizeBox = False
@@ -317,34 +317,34 @@ Partial Class VIPModulesPD
         Me.Name = "VIPModulesPD"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "VIP-RALBEVO 18 - Pick-up and Drop-off Points"
-        Me.GroupBox4.ResumeLayout(False)
+        Me.GroupBoxTips.ResumeLayout(False)
         Me.GroupBox6.ResumeLayout(False)
         Me.GroupBox6.PerformLayout()
-        CType(Me.PictureBoxP, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxD, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDropOff, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxPickUp, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.P, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxTips As System.Windows.Forms.GroupBox
     Friend WithEvents PickCombo As System.Windows.Forms.ComboBox
     Friend WithEvents DropCombo As System.Windows.Forms.ComboBox
     Friend WithEvents DisplayCombo As System.Windows.Forms.ComboBox
-    Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents LabelDropOffXY As System.Windows.Forms.Label
+    Friend WithEvents LabelPickUpXY As System.Windows.Forms.Label
     Friend WithEvents ButtonPrev As System.Windows.Forms.Button
     Friend WithEvents ButtonNext As System.Windows.Forms.Button
     Friend WithEvents GridText As System.Windows.Forms.TextBox
-    Friend WithEvents Label7 As System.Windows.Forms.Label
-    Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents LabelGridSize As System.Windows.Forms.Label
+    Friend WithEvents LabelTips As System.Windows.Forms.Label
+    Friend WithEvents LabelModule As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents LabelSnappedXY As System.Windows.Forms.Label
     Friend WithEvents P As System.Windows.Forms.PictureBox
     Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
     Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents PictureBoxD As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxP As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxPickUp As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDropOff As System.Windows.Forms.PictureBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
 End Class

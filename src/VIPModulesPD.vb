@@ -134,7 +134,7 @@ Public Class VIPModulesPD
         Msg1 += "     (3)  User may specify custom pick-up and drop-off locations graphically using mouse pointer follows:" & vbLf
         Msg1 += "           Click pick-up or drop-off icon (green or red triangle) and then drag it to any desired location."
 
-        Label8.Text = Msg1
+        LabelTips.Text = Msg1
 
         P.Cursor = Cursors.Cross
 
@@ -432,16 +432,16 @@ Public Class VIPModulesPD
         '       displayed interactively.  
         '       The currect pointer coordinates is then saved right away
 
-        Label10.Visible = True
+        LabelSnappedXY.Visible = True
         Dim Xraw, Yraw, Xsnapped, Ysnapped As Single
         Xraw = DrawPD.XCoord(e.X)
         Yraw = DrawPD.YCoord(e.Y)
         Xsnapped = DrawPD.SNAP(Xraw, DrawPD.gridSpacing)
         Ysnapped = DrawPD.SNAP(Yraw, DrawPD.gridSpacing)
-        Label10.Text = CStr(Xsnapped) & ", " & CStr(Ysnapped)
+        LabelSnappedXY.Text = CStr(Xsnapped) & ", " & CStr(Ysnapped)
         ' Hides the readout outside 90% of the axis range. With xMax 40 that is beyond x = 36.
         ' With xMin 0 the lower test only hides negative values.
-        If Xraw > 0.9 * DrawPD.xMax Or Xraw < 0.9 * DrawPD.xMin Or Yraw > 0.9 * DrawPD.yMax Or Yraw < 0.9 * DrawPD.yMin Then Label10.Visible = False
+        If Xraw > 0.9 * DrawPD.xMax Or Xraw < 0.9 * DrawPD.xMin Or Yraw > 0.9 * DrawPD.yMax Or Yraw < 0.9 * DrawPD.yMin Then LabelSnappedXY.Visible = False
 
         If PMouseDown Then
             ' While dragging, Draw skips the stored triangles. Only the triangles drawn below
@@ -586,7 +586,7 @@ Public Class VIPModulesPD
 
         ' Module number
         Text1 = "Module " & CStr(I)
-        Label9.Text = Text1
+        LabelModule.Text = Text1
 
         ' Draw the module
         DrawPD.Rectangle(0.0!, 0.0!, Dx, Dy)
@@ -603,11 +603,11 @@ Public Class VIPModulesPD
             X = PUXValue
             Y = PUYValue
             DrawTriangleP(X, Y, DxTri, Color.Green)
-            Label1.Text = "(" & Str(X) & " , " & Str(Y) & ")"
+            LabelPickUpXY.Text = "(" & Str(X) & " , " & Str(Y) & ")"
             X = DUXValue
             Y = DUYValue
             DrawTriangleD(X, Y, DxTri, Color.Red)
-            Label2.Text = "(" & Str(X) & " , " & Str(Y) & ")"
+            LabelDropOffXY.Text = "(" & Str(X) & " , " & Str(Y) & ")"
         End If
 
     End Sub
