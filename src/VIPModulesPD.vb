@@ -406,7 +406,7 @@ Public Class VIPModulesPD
         PickSelected = False
         DropSelected = False
         ' Check whether user clicked on PD icon(s)
-        If Math.Abs((XMouseD) - XTriPDrawn) < DxTri _
+        If Math.Abs(XMouseD - XTriPDrawn) < DxTri _
           And (YTriPDrawn - YMouseD) > 0 _
           And (Math.Abs(YTriPDrawn - YMouseD) < 2.0! * DxTri) _
           Then
@@ -551,7 +551,7 @@ Public Class VIPModulesPD
         ' Non-numeric text gives 0 from Val. Such values and anything up to 0.001 leave
         ' SnapIncrement unchanged.
         If SnapSizeLocal <= 0.001 Then Exit Sub
-        SnapIncrement = CSng(Val(GridText.Text))
+        SnapIncrement = SnapSizeLocal
         DrawGrid()
         Draw()
     End Sub
