@@ -25,9 +25,9 @@ Partial Class VIPAnchor
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(VIPAnchor))
         Me.groupZoom = New System.Windows.Forms.GroupBox()
-        Me.Label2 = New System.Windows.Forms.Label()
+        Me.labelSnap = New System.Windows.Forms.Label()
         Me.checkSnapOn = New System.Windows.Forms.CheckBox()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.labelGridSize = New System.Windows.Forms.Label()
         Me.ButtonZoomOutAnchor = New System.Windows.Forms.Button()
         Me.ButtonZoomInAnchor = New System.Windows.Forms.Button()
         Me.ButtonZoomAllAnchor = New System.Windows.Forms.Button()
@@ -38,22 +38,22 @@ Partial Class VIPAnchor
         Me.LabelPictureBoxTips = New System.Windows.Forms.Label()
         Me.DataGridViewAnchor = New System.Windows.Forms.DataGridView()
         Me.LabelTipZoom = New System.Windows.Forms.Label()
-        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.groupBanner = New System.Windows.Forms.GroupBox()
+        Me.pictureBanner = New System.Windows.Forms.PictureBox()
         Me.pictureAnchor = New System.Windows.Forms.PictureBox()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.groupZoom.SuspendLayout()
         CType(Me.DataGridViewAnchor, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.GroupBox1.SuspendLayout()
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.groupBanner.SuspendLayout()
+        CType(Me.pictureBanner, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.pictureAnchor, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'groupZoom
         '
-        Me.groupZoom.Controls.Add(Me.Label2)
+        Me.groupZoom.Controls.Add(Me.labelSnap)
         Me.groupZoom.Controls.Add(Me.checkSnapOn)
-        Me.groupZoom.Controls.Add(Me.Label1)
+        Me.groupZoom.Controls.Add(Me.labelGridSize)
         Me.groupZoom.Controls.Add(Me.ButtonZoomOutAnchor)
         Me.groupZoom.Controls.Add(Me.ButtonZoomInAnchor)
         Me.groupZoom.Controls.Add(Me.ButtonZoomAllAnchor)
@@ -66,16 +66,16 @@ Partial Class VIPAnchor
         Me.groupZoom.TabIndex = 0
         Me.groupZoom.TabStop = False
         '
-        'Label2
+        'labelSnap
         '
-        Me.Label2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label2.Location = New System.Drawing.Point(491, 21)
-        Me.Label2.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(106, 29)
-        Me.Label2.TabIndex = 13
-        Me.Label2.Text = "Snap"
-        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.labelSnap.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.labelSnap.Location = New System.Drawing.Point(491, 21)
+        Me.labelSnap.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.labelSnap.Name = "labelSnap"
+        Me.labelSnap.Size = New System.Drawing.Size(106, 29)
+        Me.labelSnap.TabIndex = 13
+        Me.labelSnap.Text = "Snap"
+        Me.labelSnap.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'checkSnapOn
         '
@@ -88,15 +88,15 @@ Partial Class VIPAnchor
         Me.checkSnapOn.Text = "On/Off"
         Me.checkSnapOn.UseVisualStyleBackColor = True
         '
-        'Label1
+        'labelGridSize
         '
-        Me.Label1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label1.Location = New System.Drawing.Point(309, 21)
-        Me.Label1.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(161, 25)
-        Me.Label1.TabIndex = 13
-        Me.Label1.Text = "Grid/Snap Size"
+        Me.labelGridSize.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.labelGridSize.Location = New System.Drawing.Point(309, 21)
+        Me.labelGridSize.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.labelGridSize.Name = "labelGridSize"
+        Me.labelGridSize.Size = New System.Drawing.Size(161, 25)
+        Me.labelGridSize.TabIndex = 13
+        Me.labelGridSize.Text = "Grid/Snap Size"
         '
         'ButtonZoomOutAnchor
         '
@@ -214,27 +214,27 @@ Partial Class VIPAnchor
         Me.LabelTipZoom.Text = "Grid/Snap on: module is placed at a grid location."
         Me.LabelTipZoom.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'GroupBox1
+        'groupBanner
         '
-        Me.GroupBox1.Controls.Add(Me.PictureBox1)
-        Me.GroupBox1.Location = New System.Drawing.Point(0, 992)
-        Me.GroupBox1.Margin = New System.Windows.Forms.Padding(6)
-        Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Padding = New System.Windows.Forms.Padding(6)
-        Me.GroupBox1.Size = New System.Drawing.Size(1885, 258)
-        Me.GroupBox1.TabIndex = 27
-        Me.GroupBox1.TabStop = False
+        Me.groupBanner.Controls.Add(Me.pictureBanner)
+        Me.groupBanner.Location = New System.Drawing.Point(0, 992)
+        Me.groupBanner.Margin = New System.Windows.Forms.Padding(6)
+        Me.groupBanner.Name = "groupBanner"
+        Me.groupBanner.Padding = New System.Windows.Forms.Padding(6)
+        Me.groupBanner.Size = New System.Drawing.Size(1885, 258)
+        Me.groupBanner.TabIndex = 27
+        Me.groupBanner.TabStop = False
         '
-        'PictureBox1
+        'pictureBanner
         '
-        Me.PictureBox1.Image = Global.VIP18.My.Resources.Resources.BannerFAMForFormAnchor
-        Me.PictureBox1.Location = New System.Drawing.Point(15, 0)
-        Me.PictureBox1.Margin = New System.Windows.Forms.Padding(6)
-        Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.Size = New System.Drawing.Size(1861, 280)
-        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
-        Me.PictureBox1.TabIndex = 0
-        Me.PictureBox1.TabStop = False
+        Me.pictureBanner.Image = Global.VIP18.My.Resources.Resources.BannerFAMForFormAnchor
+        Me.pictureBanner.Location = New System.Drawing.Point(15, 0)
+        Me.pictureBanner.Margin = New System.Windows.Forms.Padding(6)
+        Me.pictureBanner.Name = "pictureBanner"
+        Me.pictureBanner.Size = New System.Drawing.Size(1861, 280)
+        Me.pictureBanner.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
+        Me.pictureBanner.TabIndex = 0
+        Me.pictureBanner.TabStop = False
         '
         'pictureAnchor
         '
@@ -254,7 +254,7 @@ Partial Class VIPAnchor
         Me.AutoScroll = True
         Me.BackColor = System.Drawing.Color.Gainsboro
         Me.ClientSize = New System.Drawing.Size(1888, 1273)
-        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.groupBanner)
         Me.Controls.Add(Me.LabelTipZoom)
         Me.Controls.Add(Me.LabelDatagridviewTips)
         Me.Controls.Add(Me.DataGridViewAnchor)
@@ -273,8 +273,8 @@ Partial Class VIPAnchor
         Me.groupZoom.ResumeLayout(False)
         Me.groupZoom.PerformLayout()
         CType(Me.DataGridViewAnchor, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.GroupBox1.ResumeLayout(False)
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.groupBanner.ResumeLayout(False)
+        CType(Me.pictureBanner, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.pictureAnchor, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
@@ -291,11 +291,11 @@ Partial Class VIPAnchor
     Friend WithEvents ButtonZoomOutAnchor As System.Windows.Forms.Button
     Friend WithEvents ButtonZoomInAnchor As System.Windows.Forms.Button
     Friend WithEvents ButtonZoomAllAnchor As System.Windows.Forms.Button
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents labelGridSize As System.Windows.Forms.Label
     Friend WithEvents DataGridViewAnchor As System.Windows.Forms.DataGridView
     Friend WithEvents LabelTipZoom As System.Windows.Forms.Label
-    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents groupBanner As System.Windows.Forms.GroupBox
+    Friend WithEvents pictureBanner As System.Windows.Forms.PictureBox
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents labelSnap As System.Windows.Forms.Label
 End Class

@@ -16,7 +16,7 @@ Public Class VIPAnchor
     ''' Undo copy of BlocksDatTmp columns 1 to 4 for the selected module, kept in indices 1 to 4 and
     ''' taken on each click in the picture. idUndoModule is the module it was taken from.
     ''' </summary>
-    Dim temp(5) As Single
+    Dim undoValues(5) As Single
     Dim idUndoModule As Integer
     Dim idSelectedAnchoredModule As Integer
     Dim idClickedModule As Integer
@@ -102,7 +102,7 @@ Public Class VIPAnchor
         FormLoading = True
         checkSnapOn.Checked = True
         pictureAnchor.Cursor = Cursors.SizeAll
-        PictureBox1.Image = My.Resources.BannerAnchorForFormAnchor
+        pictureBanner.Image = My.Resources.BannerAnchorForFormAnchor
         DataGridViewAnchor.AllowUserToOrderColumns = False
         textGridSize.Text = Str(SnapIncrement)
         TableAnchorLoad()
@@ -150,21 +150,21 @@ Public Class VIPAnchor
     End Sub
     Sub CreateAnchoredModulesGridRow()
         Dim KAnchored As Integer
-        Dim ActiveModule As Integer = -1
+        Dim IRow As Integer = -1
 
         For IBlk As Integer = 1 To Nblocks
             KAnchored = CInt(BlocksDat(IBlk, 17))
             If KAnchored > 0 Then
                 ' Rows are numbered from 0 in id order, the same order in which they are added to
                 ' TableAnchor.
-                ActiveModule = ActiveModule + 1
-                IRowForIBLK(IBlk) = ActiveModule
-                RowsAnchor(ActiveModule) = TableAnchor.NewRow
-                TableAnchor.Rows.Add(RowsAnchor(ActiveModule))
-                LoadDataGridAnchorRow(ActiveModule, KAnchored, IBlk)
+                IRow = IRow + 1
+                IRowForIBLK(IBlk) = IRow
+                RowsAnchor(IRow) = TableAnchor.NewRow
+                TableAnchor.Rows.Add(RowsAnchor(IRow))
+                LoadDataGridAnchorRow(IRow, KAnchored, IBlk)
             End If
         Next IBlk
-        If ActiveModule >= 0 Then
+        If IRow >= 0 Then
             DataGridViewAnchor.Rows(0).Selected = True
         End If
     End Sub
@@ -262,7 +262,7 @@ Public Class VIPAnchor
         If e.ColumnIndex = 4 Then LabelDatagridviewTips.Text = "Y-coordinate of lower left corner of placed module."
         If e.ColumnIndex = 5 Then
             LabelDatagridviewTips.Text = "FAM (Forbidded Area Module) has no flow associated with it."
-            PictureBox1.Image = My.Resources.BannerFAMForFormAnchor
+            pictureBanner.Image = My.Resources.BannerFAMForFormAnchor
         End If
         If e.RowIndex >= 0 Then
             If e.ColumnIndex = 0 Then LabelDatagridviewTips.Text = "Module ID in this column cannot be modified."
@@ -339,8 +339,8 @@ Public Class VIPAnchor
         If Nblocks = 0 Then Exit Sub
         If FormLoading = True Then Exit Sub
         PMouseDown = True
-        XMouse1 = drawAnchor.XCoord((e.X))
-        YMouse1 = drawAnchor.YCoord((e.Y))
+        XMouse1 = drawAnchor.XCoord(e.X)
+        YMouse1 = drawAnchor.YCoord(e.Y)
         X2 = XMouse1
         Y2 = YMouse1
 
@@ -353,10 +353,10 @@ Public Class VIPAnchor
             idSelectedAnchoredModule = idClickedModule
             pictureAnchor.Cursor = Cursors.SizeAll
             LabelPictureBoxTips.Text = "Drag the selected module to the desired position of its lower left corner."
-            temp(1) = BlocksDatTmp(idSelectedAnchoredModule, 1)
-            temp(2) = BlocksDatTmp(idSelectedAnchoredModule, 2)
-            temp(3) = BlocksDatTmp(idSelectedAnchoredModule, 3)
-            temp(4) = BlocksDatTmp(idSelectedAnchoredModule, 4)
+            undoValues(1) = BlocksDatTmp(idSelectedAnchoredModule, 1)
+            undoValues(2) = BlocksDatTmp(idSelectedAnchoredModule, 2)
+            undoValues(3) = BlocksDatTmp(idSelectedAnchoredModule, 3)
+            undoValues(4) = BlocksDatTmp(idSelectedAnchoredModule, 4)
             idUndoModule = idSelectedAnchoredModule
             xMd = BlocksDatTmp(idSelectedAnchoredModule, 3)
             yMd = BlocksDatTmp(idSelectedAnchoredModule, 4)
@@ -366,10 +366,10 @@ Public Class VIPAnchor
         Else
             ' A selected module that is not anchored has no grid row to place.
             If BlocksDat17(idSelectedAnchoredModule) = 0 Then Exit Sub
-            temp(1) = BlocksDatTmp(idSelectedAnchoredModule, 1)
-            temp(2) = BlocksDatTmp(idSelectedAnchoredModule, 2)
-            temp(3) = BlocksDatTmp(idSelectedAnchoredModule, 3)
-            temp(4) = BlocksDatTmp(idSelectedAnchoredModule, 4)
+            undoValues(1) = BlocksDatTmp(idSelectedAnchoredModule, 1)
+            undoValues(2) = BlocksDatTmp(idSelectedAnchoredModule, 2)
+            undoValues(3) = BlocksDatTmp(idSelectedAnchoredModule, 3)
+            undoValues(4) = BlocksDatTmp(idSelectedAnchoredModule, 4)
             idUndoModule = idSelectedAnchoredModule
             Dim Cell As DataGridViewCell
             If checkSnapOn.Checked = True Then
@@ -393,11 +393,11 @@ Public Class VIPAnchor
         Dim X1, Y1, UX, UY, SnapX, SnapY As Single
         If FormLoading = True Then Exit Sub
 
-        PictureBox1.Image = My.Resources.BannerAnchorForFormAnchor
+        pictureBanner.Image = My.Resources.BannerAnchorForFormAnchor
         LabelDatagridviewTips.Text = "Anchored modules input and display table"
         labelGrid.Visible = True
-        X1 = drawAnchor.XCoord((e.X))
-        Y1 = drawAnchor.YCoord((e.Y))
+        X1 = drawAnchor.XCoord(e.X)
+        Y1 = drawAnchor.YCoord(e.Y)
 
         If checkSnapOn.Checked = True Then
             SnapX = SNAP(X1)
@@ -447,13 +447,13 @@ Public Class VIPAnchor
         LabelPictureBoxTips.Text = "Click to place the selected module at the mouse pointer position: (" & labelGrid.Text & ")"
     End Sub
     Private Sub DrawZoomAllView()
-        ' Order matters here: CalculateBMinMAx only widens the extents that
+        ' Order matters here: CalculateBMinMax only widens the extents that
         ' CalculateBoundaryMinMax sets.
         VIPBoundary.CalculateBoundaryMinMax()
-        CalculateBMinMAx()
+        CalculateBMinMax()
         DrawAnchoredLayout()
     End Sub
-    Private Sub CalculateBMinMAx()
+    Private Sub CalculateBMinMax()
         Dim k As Integer
 
         For I As Integer = 1 To Nblocks
@@ -536,7 +536,6 @@ Public Class VIPAnchor
     End Sub
     Private Sub DrawFixedBlocks()
         Dim X1, X2, Y1, Y2 As Single
-        Dim S As String
         drawAnchor.lineWidth = 1
         For I = 1 To Nblocks
             If BlocksDat17(I) < 2 Then GoTo EndOfLoop
@@ -550,8 +549,7 @@ Public Class VIPAnchor
             drawAnchor.RectangleFN(X1, Y1, BlocksDatTmp(I, 3), BlocksDatTmp(I, 4))
             drawAnchor.penColor = Color.Black
             drawAnchor.RectangleN(X1, Y1, BlocksDatTmp(I, 3), BlocksDatTmp(I, 4))
-            S = CStr(I)
-            drawAnchor.Text(S, (X1 + X2) / 2, (Y1 + Y2) / 2)
+            drawAnchor.Text(CStr(I), (X1 + X2) / 2, (Y1 + Y2) / 2)
 EndOfLoop:
         Next I
         ' Drawn last so the blue outline of the selected module sits on top.
@@ -574,7 +572,7 @@ EndOfLoop:
     ''' </summary>
     Private Sub FinalizeChanges()
         Dim ID1, ID2 As Integer
-        GetOverlapingModules(ID1, ID2)
+        GetOverlappingModules(ID1, ID2)
         If ID1 > 0 And ID2 > 0 Then
             Dim Response As String
             Dim MyTitle As String = "Overlapped Modules"
@@ -615,7 +613,7 @@ EndOfLoop:
         ' were taken from, and into its grid row. Only one step can be undone.
         If BlocksDat17(idUndoModule) < 2 Then Exit Sub
         For I = 1 To 4
-            BlocksDatTmp(idUndoModule, I) = temp(I)
+            BlocksDatTmp(idUndoModule, I) = undoValues(I)
         Next
         FormLoading = True
         LoadDataGridAnchorRow(IRowForIBLK(idUndoModule), CInt(BlocksDat17(idUndoModule)), idUndoModule)
@@ -627,7 +625,7 @@ EndOfLoop:
     ''' <summary>
     ''' Returns the first overlapping pair of placed modules in id order, or 0, 0 if none overlap.
     ''' </summary>
-    Private Sub GetOverlapingModules(ByRef I1 As Integer, ByRef I2 As Integer)
+    Private Sub GetOverlappingModules(ByRef I1 As Integer, ByRef I2 As Integer)
         Dim AX1, AX2, AY1, AY2, BX1, BX2, BY1, BY2, AreaOverlapped, AreaMin As Single
         I1 = 0
         I2 = 0
@@ -662,8 +660,8 @@ EndOfLoop:
         Dim FractionToZoom As Single = 0.3
         Dim XMID, YMID, DXM2, DYM2 As Single
 
-        XMID = (BlocksDatTmp(idSelectedAnchoredModule, 1))
-        YMID = (BlocksDatTmp(idSelectedAnchoredModule, 2))
+        XMID = BlocksDatTmp(idSelectedAnchoredModule, 1)
+        YMID = BlocksDatTmp(idSelectedAnchoredModule, 2)
         DXM2 = BlocksDatTmp(idSelectedAnchoredModule, 3) / 2.0
         DYM2 = BlocksDatTmp(idSelectedAnchoredModule, 4) / 2.0
         ' A zero or negative extent leaves the view unchanged.
