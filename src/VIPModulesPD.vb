@@ -8,7 +8,7 @@ Public Class VIPModulesPD
     Dim ReturnFromDataChange As Boolean
     Dim NoDraw As Boolean
     Dim PDIconNotDragged As Boolean
-    Dim Combo1Clicked, Combo2Clicked, PickSelected, DropSelected As Boolean
+    Dim PickComboClicked, DropComboClicked, PickSelected, DropSelected As Boolean
     Dim ChangesOccurredInThisForm As Boolean = False
     Dim Canceled As Boolean = False
     Dim ProjectSavedTmp, PDHasBeenModifiedTmp As Boolean
@@ -282,8 +282,8 @@ Public Class VIPModulesPD
     End Sub
 
     Private Sub PickCombo_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles PickCombo.GotFocus
-        Combo2Clicked = False
-        Combo1Clicked = True
+        DropComboClicked = False
+        PickComboClicked = True
     End Sub
 
     Private Sub DropCombo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DropCombo.Click, DropCombo.SelectedIndexChanged
@@ -334,8 +334,8 @@ Public Class VIPModulesPD
     End Sub
 
     Private Sub DropCombo_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DropCombo.GotFocus
-        Combo2Clicked = True
-        Combo1Clicked = False
+        DropComboClicked = True
+        PickComboClicked = False
     End Sub
 
     Private Sub DisplayCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisplayCombo.SelectedIndexChanged
