@@ -30,7 +30,7 @@ Partial Class VIPBoundary
         Me.buttonCloseBoundary = New System.Windows.Forms.Button()
         Me.buttonUndo = New System.Windows.Forms.Button()
         Me.buttonClear = New System.Windows.Forms.Button()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.labelGridSize = New System.Windows.Forms.Label()
         Me.textGridSize = New System.Windows.Forms.TextBox()
         Me.labelGrid = New System.Windows.Forms.Label()
         Me.LabelPictureBoxTips = New System.Windows.Forms.Label()
@@ -107,13 +107,13 @@ Partial Class VIPBoundary
         Me.buttonClear.Text = "Clear"
         Me.buttonClear.UseVisualStyleBackColor = True
         '
-        'Label1
+        'labelGridSize
         '
-        Me.Label1.Location = New System.Drawing.Point(266, 540)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(100, 22)
-        Me.Label1.TabIndex = 5
-        Me.Label1.Text = "Grid/Snap Size"
+        Me.labelGridSize.Location = New System.Drawing.Point(266, 540)
+        Me.labelGridSize.Name = "labelGridSize"
+        Me.labelGridSize.Size = New System.Drawing.Size(100, 22)
+        Me.labelGridSize.TabIndex = 5
+        Me.labelGridSize.Text = "Grid/Snap Size"
         '
         'textGridSize
         '
@@ -151,7 +151,7 @@ Partial Class VIPBoundary
         Me.Controls.Add(Me.LabelPictureBoxTips)
         Me.Controls.Add(Me.labelGrid)
         Me.Controls.Add(Me.textGridSize)
-        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.labelGridSize)
         Me.Controls.Add(Me.buttonClear)
         Me.Controls.Add(Me.buttonUndo)
         Me.Controls.Add(Me.buttonCloseBoundary)
@@ -176,7 +176,7 @@ Partial Class VIPBoundary
     Friend WithEvents buttonCloseBoundary As System.Windows.Forms.Button
     Friend WithEvents buttonUndo As System.Windows.Forms.Button
     Friend WithEvents buttonClear As System.Windows.Forms.Button
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents labelGridSize As System.Windows.Forms.Label
     Friend WithEvents textGridSize As System.Windows.Forms.TextBox
     Friend WithEvents labelGrid As System.Windows.Forms.Label
     Friend WithEvents LabelPictureBoxTips As System.Windows.Forms.Label
