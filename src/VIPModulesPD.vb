@@ -8,7 +8,7 @@ Public Class VIPModulesPD
     Dim ReturnFromDataChange As Boolean
     Dim NoDraw As Boolean
     Dim PDIconNotDragged As Boolean
-    Dim Combo1Clicked, Combo2Clicked, PickSelected, DropSelected As Boolean
+    Dim PickComboClicked, DropComboClicked, PickSelected, DropSelected As Boolean
     Dim ChangesOccurredInThisForm As Boolean = False
     Dim Canceled As Boolean = False
     Dim ProjectSavedTmp, PDHasBeenModifiedTmp As Boolean
@@ -64,7 +64,7 @@ Public Class VIPModulesPD
         Me.Dispose()
     End Sub
 
-    Private Sub ModulesPD_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub VIPModulesPD_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Handles Load event
 
         FormLoading = True
@@ -134,7 +134,7 @@ Public Class VIPModulesPD
         Msg1 += "     (3)  User may specify custom pick-up and drop-off locations graphically using mouse pointer follows:" & vbLf
         Msg1 += "           Click pick-up or drop-off icon (green or red triangle) and then drag it to any desired location."
 
-        Label8.Text = Msg1
+        LabelTips.Text = Msg1
 
         P.Cursor = Cursors.Cross
 
@@ -147,7 +147,7 @@ Public Class VIPModulesPD
         FormLoading = False
     End Sub
 
-    Private Sub ModulesPD_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub VIPModulesPD_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' Handles Activated event
 
         If Not FormLoading Then
@@ -271,7 +271,7 @@ Public Class VIPModulesPD
             Case 8 ' Left Side Middle
                 PUXValue = 0.0
                 PUYValue = ModuleYWid / 2.0!
-            ' Custom reloads the saved coordinates from the working copy, where P_MouseUp1 saves
+            ' Custom reloads the saved coordinates from the working copy, where P_MouseUp saves
             ' each dragged position.
             Case 9 ' Custom Location
                 PUXValue = BlocksDatTmp(IBUSPD, 5)
@@ -282,8 +282,8 @@ Public Class VIPModulesPD
     End Sub
 
     Private Sub PickCombo_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles PickCombo.GotFocus
-        Combo2Clicked = False
-        Combo1Clicked = True
+        DropComboClicked = False
+        PickComboClicked = True
     End Sub
 
     Private Sub DropCombo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DropCombo.Click, DropCombo.SelectedIndexChanged
@@ -334,8 +334,8 @@ Public Class VIPModulesPD
     End Sub
 
     Private Sub DropCombo_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DropCombo.GotFocus
-        Combo2Clicked = True
-        Combo1Clicked = False
+        DropComboClicked = True
+        PickComboClicked = False
     End Sub
 
     Private Sub DisplayCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisplayCombo.SelectedIndexChanged
@@ -389,13 +389,13 @@ Public Class VIPModulesPD
     End Sub
 
     ' ******************************************************************************
-    ' SubProgram Name: P_MouseDown1, P_MouseMove and P_MouseUp1 event handlers
+    ' SubProgram Name: P_MouseDown, P_MouseMove and P_MouseUp event handlers
     ' Purpose:
     '       Interactively establishes the Pick-up and Drop-off Point coordinates of 
     '       a given module.
     ' ******************************************************************************
     '
-    Private Sub P_MouseDown1(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles P.MouseDown
+    Private Sub P_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles P.MouseDown
         ' Handles the Mouse Down event - Saves the current mouse coordinates
         NoDraw = True
         PMouseDown = True
@@ -406,7 +406,7 @@ Public Class VIPModulesPD
         PickSelected = False
         DropSelected = False
         ' Check whether user clicked on PD icon(s)
-        If Math.Abs((XMouseD) - XTriPDrawn) < DxTri _
+        If Math.Abs(XMouseD - XTriPDrawn) < DxTri _
           And (YTriPDrawn - YMouseD) > 0 _
           And (Math.Abs(YTriPDrawn - YMouseD) < 2.0! * DxTri) _
           Then
@@ -432,16 +432,16 @@ Public Class VIPModulesPD
         '       displayed interactively.  
         '       The currect pointer coordinates is then saved right away
 
-        Label10.Visible = True
+        LabelSnappedXY.Visible = True
         Dim Xraw, Yraw, Xsnapped, Ysnapped As Single
         Xraw = DrawPD.XCoord(e.X)
         Yraw = DrawPD.YCoord(e.Y)
         Xsnapped = DrawPD.SNAP(Xraw, DrawPD.gridSpacing)
         Ysnapped = DrawPD.SNAP(Yraw, DrawPD.gridSpacing)
-        Label10.Text = CStr(Xsnapped) & ", " & CStr(Ysnapped)
+        LabelSnappedXY.Text = CStr(Xsnapped) & ", " & CStr(Ysnapped)
         ' Hides the readout outside 90% of the axis range. With xMax 40 that is beyond x = 36.
         ' With xMin 0 the lower test only hides negative values.
-        If Xraw > 0.9 * DrawPD.xMax Or Xraw < 0.9 * DrawPD.xMin Or Yraw > 0.9 * DrawPD.yMax Or Yraw < 0.9 * DrawPD.yMin Then Label10.Visible = False
+        If Xraw > 0.9 * DrawPD.xMax Or Xraw < 0.9 * DrawPD.xMin Or Yraw > 0.9 * DrawPD.yMax Or Yraw < 0.9 * DrawPD.yMin Then LabelSnappedXY.Visible = False
 
         If PMouseDown Then
             ' While dragging, Draw skips the stored triangles. Only the triangles drawn below
@@ -476,7 +476,7 @@ Public Class VIPModulesPD
         End If
     End Sub
 
-    Private Sub P_MouseUp1(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles P.MouseUp
+    Private Sub P_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles P.MouseUp
         ' Handles the Mouse Up event - snaps the dragged pick-up or drop-off point to the grid.
 
         Dim toolTip1 As New ToolTip()
@@ -551,7 +551,7 @@ Public Class VIPModulesPD
         ' Non-numeric text gives 0 from Val. Such values and anything up to 0.001 leave
         ' SnapIncrement unchanged.
         If SnapSizeLocal <= 0.001 Then Exit Sub
-        SnapIncrement = CSng(Val(GridText.Text))
+        SnapIncrement = SnapSizeLocal
         DrawGrid()
         Draw()
     End Sub
@@ -586,7 +586,7 @@ Public Class VIPModulesPD
 
         ' Module number
         Text1 = "Module " & CStr(I)
-        Label9.Text = Text1
+        LabelModule.Text = Text1
 
         ' Draw the module
         DrawPD.Rectangle(0.0!, 0.0!, Dx, Dy)
@@ -603,11 +603,11 @@ Public Class VIPModulesPD
             X = PUXValue
             Y = PUYValue
             DrawTriangleP(X, Y, DxTri, Color.Green)
-            Label1.Text = "(" & Str(X) & " , " & Str(Y) & ")"
+            LabelPickUpXY.Text = "(" & Str(X) & " , " & Str(Y) & ")"
             X = DUXValue
             Y = DUYValue
             DrawTriangleD(X, Y, DxTri, Color.Red)
-            Label2.Text = "(" & Str(X) & " , " & Str(Y) & ")"
+            LabelDropOffXY.Text = "(" & Str(X) & " , " & Str(Y) & ")"
         End If
 
     End Sub
@@ -624,7 +624,7 @@ Public Class VIPModulesPD
             DrawPD.Line(X - DxLocal, Y - 2.0! * DxLocal, X + DxLocal, Y - 2.0! * DxLocal)
             DrawPD.Line(X + DxLocal, Y - 2.0! * DxLocal, X, Y)
         Next J
-        ' The apex is recorded for the hit test in P_MouseDown1.
+        ' The apex is recorded for the hit test in P_MouseDown.
         XTriPDrawn = X
         YTriPDrawn = Y
     End Sub
