@@ -1,4 +1,4 @@
-' Job 27: Copyright and the logo open VIPAbout in the right panel; HOME closes it.
+' Copyright and the logo open VIPAbout in the right panel; HOME closes it.
 Public Class AboutTests
 
 

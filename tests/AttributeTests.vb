@@ -1,5 +1,5 @@
 ' Module attribute screens opened from the left panel's labels: Preferences, Generate AR,
-' Matrices, PD Points and Enclosure Aspect Ratio (JOBS.md 7, 8, 9, 11, 14).
+' Matrices, PD Points and Enclosure Aspect Ratio.
 Public Class AttributeTests
 
     Private ReadOnly Main As VIPSplitContainer = StartMain()

@@ -1,4 +1,4 @@
-' Job 6: the Benchmarks combo copies a shipped problem into VIPAppDir and opens it.
+' The Benchmarks combo copies a shipped problem into VIPAppDir and opens it.
 Public Class BenchmarkTests
 
     <Fact> Public Sub Benchmark_OpensShippedProblemAndReportsMissingOne()

@@ -1,4 +1,4 @@
-' Jobs 15 (boundary polygon and its blocks) and 12 (anchor modules by drawing), opened from their
+' The boundary polygon and its blocks, and anchor modules by drawing, opened from their
 ' labels and drawn by mouse clicks on the forms' pictures.
 Imports System.Reflection
 

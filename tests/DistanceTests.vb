@@ -1,4 +1,4 @@
-' Job 13: upper bounds on distances between modules (VIPDistance), entered through the form
+' Upper bounds on distances between modules (VIPDistance), entered through the form
 ' opened by the Distance Bounds label, kept through Save and Open.
 
 Public Class DistanceTests

@@ -1,4 +1,4 @@
-' Job 18, import of a layout in Analyze (VIPImportLayout).
+' Import of a layout in Analyze (VIPImportLayout).
 Public Class ImportLayoutTests
 
     ' Two hard modules, 4x2 and 2x2, side by side with flow 5 between them; the .PLT holds the

@@ -1,4 +1,4 @@
-' Job 19: module data and matrices exported by VIPExport come back through VIPImportModules.
+' Module data and matrices exported by VIPExport come back through VIPImportModules.
 Public Class ImportModulesTests
     Const Folder As String = "/tmp/vipimporttest"
 

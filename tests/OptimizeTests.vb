@@ -1,4 +1,4 @@
-' Job 17, optimize: LabelOptimize_Click writes the .INP, runs the engine (the VIP10.DLL stand-in)
+' Optimize: LabelOptimize_Click writes the .INP, runs the engine (the VIP10.DLL stand-in)
 ' and draws the layout it reads back from the .PLT.
 Public Class OptimizeTests
 

@@ -1,4 +1,4 @@
-' Jobs 20-23 and the banner link of 28: Export (CSV, AutoCAD script), Print Module Data, Display
+' Export (CSV, AutoCAD script), Print Module Data, Display
 ' and Print Layout Data (.OUT), the banner. Printing goes to stubs/printer-setup.sh's PDF printer;
 ' NOTEPAD.EXE and IExplore are the stand-ins in stubs/bin (test.sh puts them on PATH).
 Imports System.Text.RegularExpressions

@@ -1,4 +1,4 @@
-' Job 26: PC Identification writes <CPU id>.TXT (CPU id, disk serial, MAC) into the picked folder.
+' PC Identification writes <CPU id>.TXT (CPU id, disk serial, MAC) into the picked folder.
 Public Class PCIdentificationTests
 
     <Fact>

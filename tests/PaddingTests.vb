@@ -1,4 +1,4 @@
-' Job 10: padding of hard modules (VIPModulePadding), entered through the form opened by the
+' Padding of hard modules (VIPModulePadding), entered through the form opened by the
 ' Padding label, kept through Save and Open.
 
 Public Class PaddingTests

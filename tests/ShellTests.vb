@@ -1,6 +1,5 @@
-' Jobs of the shell: the start, modules, New/Open/Save, the module attribute screens,
-' constraints, optimization settings, licence and headings (JOBS.md 1-5, 7-9, 11, 14, 16, 24,
-' 25, 28).
+' The shell: the start, modules, New/Open/Save, the module attribute screens, constraints,
+' optimization settings, licence and headings.
 Public Class ShellTests
 
     Private ReadOnly Main As VIPSplitContainer = StartMain()
