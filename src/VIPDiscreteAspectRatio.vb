@@ -61,7 +61,7 @@ Public Class VIPDiscreteAspectRatio
 
         Me.Dispose()
     End Sub
-    Private Sub DiscreteAspectRatio_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub VIPDiscreteAspectRatio_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' While FormLoading is true, the handlers skip setting ChangesOccurredInThisForm. Setting
         ' upDownSetID in LoadsDisplay then does not count as a user change.
         FormLoading = True

@@ -4,7 +4,7 @@ Public Class VIPEnclosure
     Private buttonOn As Boolean = False
     Private FormLoading As Boolean = True
 
-    Private Sub VIPConstraints_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub VIPEnclosure_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Zero means no aspect ratio is set, so the None option is shown and the text box is
         ' locked.
@@ -25,7 +25,7 @@ Public Class VIPEnclosure
         FormLoading = False
     End Sub
 
-    Private Sub VIPConstraints_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub VIPEnclosure_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
 
         If radioNone.Checked Then
             RALBEVOCore.RalbeVoEnclosure = 0.0

@@ -620,7 +620,7 @@ Public Class VIPModulePreferences
     ''' Anchored modules may not rotate, so choosing rotation while Anchored is undone. Setting
     ''' radioFixed raises this handler again with radioMayRotate unchecked, which ends the cycle.
     ''' </summary>
-    Private Sub radioMayFlip_CheckedChanged(sender As Object, e As EventArgs) Handles radioMayRotate.CheckedChanged
+    Private Sub radioMayRotate_CheckedChanged(sender As Object, e As EventArgs) Handles radioMayRotate.CheckedChanged
         If FormLoading = True Then Return
 
         If radioAnchored.Checked = True Then
