@@ -24,7 +24,7 @@ Partial Class VIPHardDimensions
     Private Sub InitializeComponent()
         Me.textHardModuleWidth = New System.Windows.Forms.TextBox()
         Me.textHardModuleLength = New System.Windows.Forms.TextBox()
-        Me.Label8 = New System.Windows.Forms.Label()
+        Me.labelModLen = New System.Windows.Forms.Label()
         Me.labelModWid = New System.Windows.Forms.Label()
         Me.ButtonSave = New System.Windows.Forms.Button()
         Me.ButtonCancel = New System.Windows.Forms.Button()
@@ -46,15 +46,15 @@ Partial Class VIPHardDimensions
         Me.textHardModuleLength.Size = New System.Drawing.Size(88, 20)
         Me.textHardModuleLength.TabIndex = 0
         '
-        'Label8
+        'labelModLen
         '
-        Me.Label8.AutoSize = True
-        Me.Label8.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label8.Location = New System.Drawing.Point(57, 31)
-        Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(145, 13)
-        Me.Label8.TabIndex = 2
-        Me.Label8.Text = "Module Length (Along X-axis)"
+        Me.labelModLen.AutoSize = True
+        Me.labelModLen.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.labelModLen.Location = New System.Drawing.Point(57, 31)
+        Me.labelModLen.Name = "labelModLen"
+        Me.labelModLen.Size = New System.Drawing.Size(145, 13)
+        Me.labelModLen.TabIndex = 2
+        Me.labelModLen.Text = "Module Length (Along X-axis)"
         '
         'labelModWid
         '
@@ -94,7 +94,7 @@ Partial Class VIPHardDimensions
         Me.Controls.Add(Me.textHardModuleWidth)
         Me.Controls.Add(Me.ButtonSave)
         Me.Controls.Add(Me.textHardModuleLength)
-        Me.Controls.Add(Me.Label8)
+        Me.Controls.Add(Me.labelModLen)
         Me.Controls.Add(Me.labelModWid)
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -106,7 +106,7 @@ Partial Class VIPHardDimensions
     End Sub
     Friend WithEvents textHardModuleWidth As System.Windows.Forms.TextBox
     Friend WithEvents textHardModuleLength As System.Windows.Forms.TextBox
-    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents labelModLen As System.Windows.Forms.Label
     Friend WithEvents labelModWid As System.Windows.Forms.Label
     Friend WithEvents ButtonSave As System.Windows.Forms.Button
     Friend WithEvents ButtonCancel As System.Windows.Forms.Button

@@ -30,40 +30,40 @@ Partial Class VIPModulePreferences
         Me.comboSameSize = New System.Windows.Forms.ComboBox()
         Me.GroupBoxHardModuleDefaults = New System.Windows.Forms.GroupBox()
         Me.GroupBoxHardModuleSize = New System.Windows.Forms.GroupBox()
-        Me.Label8 = New System.Windows.Forms.Label()
+        Me.labelModLen = New System.Windows.Forms.Label()
         Me.labelModWid = New System.Windows.Forms.Label()
         Me.textHardModuleLength = New System.Windows.Forms.TextBox()
         Me.textHardModuleWidth = New System.Windows.Forms.TextBox()
-        Me.GroupBoxHardModuleOreintation = New System.Windows.Forms.GroupBox()
+        Me.GroupBoxHardModuleOrientation = New System.Windows.Forms.GroupBox()
         Me.radioMayRotate = New System.Windows.Forms.RadioButton()
         Me.radioFixed = New System.Windows.Forms.RadioButton()
         Me.GroupBoxHardModuleMobility = New System.Windows.Forms.GroupBox()
         Me.radioMovable = New System.Windows.Forms.RadioButton()
         Me.radioAnchored = New System.Windows.Forms.RadioButton()
         Me.GroupBoxSoftModuleDefaults = New System.Windows.Forms.GroupBox()
-        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
+        Me.GroupBoxSoftModuleAreaAndBounds = New System.Windows.Forms.GroupBox()
         Me.textMaxAR = New System.Windows.Forms.TextBox()
         Me.labelMinAR = New System.Windows.Forms.Label()
         Me.textModuleArea = New System.Windows.Forms.TextBox()
         Me.textMinAR = New System.Windows.Forms.TextBox()
         Me.labelModArea = New System.Windows.Forms.Label()
         Me.labelMaxAR = New System.Windows.Forms.Label()
-        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.GroupBoxSoftModuleARKind = New System.Windows.Forms.GroupBox()
         Me.RadioContinuousAr = New System.Windows.Forms.RadioButton()
         Me.RadioDiscreteAR = New System.Windows.Forms.RadioButton()
         Me.labelDiscreteSetID = New System.Windows.Forms.Label()
         Me.upDownAspect = New System.Windows.Forms.NumericUpDown()
         Me.ButtonGenerateARSet = New System.Windows.Forms.Button()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.labelTips = New System.Windows.Forms.Label()
         Me.GroupBoxTips = New System.Windows.Forms.GroupBox()
         Me.GroupBoxModuleType.SuspendLayout()
         Me.GroupBoxHardModuleDefaults.SuspendLayout()
         Me.GroupBoxHardModuleSize.SuspendLayout()
-        Me.GroupBoxHardModuleOreintation.SuspendLayout()
+        Me.GroupBoxHardModuleOrientation.SuspendLayout()
         Me.GroupBoxHardModuleMobility.SuspendLayout()
         Me.GroupBoxSoftModuleDefaults.SuspendLayout()
-        Me.GroupBox2.SuspendLayout()
-        Me.GroupBox1.SuspendLayout()
+        Me.GroupBoxSoftModuleAreaAndBounds.SuspendLayout()
+        Me.GroupBoxSoftModuleARKind.SuspendLayout()
         CType(Me.upDownAspect, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBoxTips.SuspendLayout()
         Me.SuspendLayout()
@@ -133,7 +133,7 @@ Partial Class VIPModulePreferences
         'GroupBoxHardModuleDefaults
         '
         Me.GroupBoxHardModuleDefaults.Controls.Add(Me.GroupBoxHardModuleSize)
-        Me.GroupBoxHardModuleDefaults.Controls.Add(Me.GroupBoxHardModuleOreintation)
+        Me.GroupBoxHardModuleDefaults.Controls.Add(Me.GroupBoxHardModuleOrientation)
         Me.GroupBoxHardModuleDefaults.Controls.Add(Me.GroupBoxHardModuleMobility)
         Me.GroupBoxHardModuleDefaults.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.GroupBoxHardModuleDefaults.Location = New System.Drawing.Point(21, 227)
@@ -147,7 +147,7 @@ Partial Class VIPModulePreferences
         '
         'GroupBoxHardModuleSize
         '
-        Me.GroupBoxHardModuleSize.Controls.Add(Me.Label8)
+        Me.GroupBoxHardModuleSize.Controls.Add(Me.labelModLen)
         Me.GroupBoxHardModuleSize.Controls.Add(Me.labelModWid)
         Me.GroupBoxHardModuleSize.Controls.Add(Me.textHardModuleLength)
         Me.GroupBoxHardModuleSize.Controls.Add(Me.textHardModuleWidth)
@@ -161,16 +161,16 @@ Partial Class VIPModulePreferences
         Me.GroupBoxHardModuleSize.TabStop = False
         Me.GroupBoxHardModuleSize.Text = "Size"
         '
-        'Label8
+        'labelModLen
         '
-        Me.Label8.AutoSize = True
-        Me.Label8.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label8.Location = New System.Drawing.Point(13, 96)
-        Me.Label8.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
-        Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(221, 27)
-        Me.Label8.TabIndex = 2
-        Me.Label8.Text = "Length (Along X-axis)"
+        Me.labelModLen.AutoSize = True
+        Me.labelModLen.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.labelModLen.Location = New System.Drawing.Point(13, 96)
+        Me.labelModLen.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.labelModLen.Name = "labelModLen"
+        Me.labelModLen.Size = New System.Drawing.Size(221, 27)
+        Me.labelModLen.TabIndex = 2
+        Me.labelModLen.Text = "Length (Along X-axis)"
         '
         'labelModWid
         '
@@ -203,19 +203,19 @@ Partial Class VIPModulePreferences
         Me.textHardModuleWidth.TabIndex = 1
         Me.textHardModuleWidth.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'GroupBoxHardModuleOreintation
+        'GroupBoxHardModuleOrientation
         '
-        Me.GroupBoxHardModuleOreintation.Controls.Add(Me.radioMayRotate)
-        Me.GroupBoxHardModuleOreintation.Controls.Add(Me.radioFixed)
-        Me.GroupBoxHardModuleOreintation.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GroupBoxHardModuleOreintation.Location = New System.Drawing.Point(771, 82)
-        Me.GroupBoxHardModuleOreintation.Margin = New System.Windows.Forms.Padding(6)
-        Me.GroupBoxHardModuleOreintation.Name = "GroupBoxHardModuleOreintation"
-        Me.GroupBoxHardModuleOreintation.Padding = New System.Windows.Forms.Padding(6)
-        Me.GroupBoxHardModuleOreintation.Size = New System.Drawing.Size(485, 267)
-        Me.GroupBoxHardModuleOreintation.TabIndex = 50
-        Me.GroupBoxHardModuleOreintation.TabStop = False
-        Me.GroupBoxHardModuleOreintation.Text = "Orientation"
+        Me.GroupBoxHardModuleOrientation.Controls.Add(Me.radioMayRotate)
+        Me.GroupBoxHardModuleOrientation.Controls.Add(Me.radioFixed)
+        Me.GroupBoxHardModuleOrientation.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupBoxHardModuleOrientation.Location = New System.Drawing.Point(771, 82)
+        Me.GroupBoxHardModuleOrientation.Margin = New System.Windows.Forms.Padding(6)
+        Me.GroupBoxHardModuleOrientation.Name = "GroupBoxHardModuleOrientation"
+        Me.GroupBoxHardModuleOrientation.Padding = New System.Windows.Forms.Padding(6)
+        Me.GroupBoxHardModuleOrientation.Size = New System.Drawing.Size(485, 267)
+        Me.GroupBoxHardModuleOrientation.TabIndex = 50
+        Me.GroupBoxHardModuleOrientation.TabStop = False
+        Me.GroupBoxHardModuleOrientation.Text = "Orientation"
         '
         'radioMayRotate
         '
@@ -285,8 +285,8 @@ Partial Class VIPModulePreferences
         '
         'GroupBoxSoftModuleDefaults
         '
-        Me.GroupBoxSoftModuleDefaults.Controls.Add(Me.GroupBox2)
-        Me.GroupBoxSoftModuleDefaults.Controls.Add(Me.GroupBox1)
+        Me.GroupBoxSoftModuleDefaults.Controls.Add(Me.GroupBoxSoftModuleAreaAndBounds)
+        Me.GroupBoxSoftModuleDefaults.Controls.Add(Me.GroupBoxSoftModuleARKind)
         Me.GroupBoxSoftModuleDefaults.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.GroupBoxSoftModuleDefaults.Location = New System.Drawing.Point(21, 1086)
         Me.GroupBoxSoftModuleDefaults.Margin = New System.Windows.Forms.Padding(6)
@@ -297,19 +297,19 @@ Partial Class VIPModulePreferences
         Me.GroupBoxSoftModuleDefaults.TabStop = False
         Me.GroupBoxSoftModuleDefaults.Text = "Soft Module Preferences"
         '
-        'GroupBox2
+        'GroupBoxSoftModuleAreaAndBounds
         '
-        Me.GroupBox2.Controls.Add(Me.textMaxAR)
-        Me.GroupBox2.Controls.Add(Me.labelMinAR)
-        Me.GroupBox2.Controls.Add(Me.textModuleArea)
-        Me.GroupBox2.Controls.Add(Me.textMinAR)
-        Me.GroupBox2.Controls.Add(Me.labelModArea)
-        Me.GroupBox2.Controls.Add(Me.labelMaxAR)
-        Me.GroupBox2.Location = New System.Drawing.Point(19, 49)
-        Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(508, 266)
-        Me.GroupBox2.TabIndex = 16
-        Me.GroupBox2.TabStop = False
+        Me.GroupBoxSoftModuleAreaAndBounds.Controls.Add(Me.textMaxAR)
+        Me.GroupBoxSoftModuleAreaAndBounds.Controls.Add(Me.labelMinAR)
+        Me.GroupBoxSoftModuleAreaAndBounds.Controls.Add(Me.textModuleArea)
+        Me.GroupBoxSoftModuleAreaAndBounds.Controls.Add(Me.textMinAR)
+        Me.GroupBoxSoftModuleAreaAndBounds.Controls.Add(Me.labelModArea)
+        Me.GroupBoxSoftModuleAreaAndBounds.Controls.Add(Me.labelMaxAR)
+        Me.GroupBoxSoftModuleAreaAndBounds.Location = New System.Drawing.Point(19, 49)
+        Me.GroupBoxSoftModuleAreaAndBounds.Name = "GroupBoxSoftModuleAreaAndBounds"
+        Me.GroupBoxSoftModuleAreaAndBounds.Size = New System.Drawing.Size(508, 266)
+        Me.GroupBoxSoftModuleAreaAndBounds.TabIndex = 16
+        Me.GroupBoxSoftModuleAreaAndBounds.TabStop = False
         '
         'textMaxAR
         '
@@ -371,19 +371,19 @@ Partial Class VIPModulePreferences
         Me.labelMaxAR.TabIndex = 3
         Me.labelMaxAR.Text = "AR Upper Bound"
         '
-        'GroupBox1
+        'GroupBoxSoftModuleARKind
         '
-        Me.GroupBox1.Controls.Add(Me.RadioContinuousAr)
-        Me.GroupBox1.Controls.Add(Me.RadioDiscreteAR)
-        Me.GroupBox1.Controls.Add(Me.labelDiscreteSetID)
-        Me.GroupBox1.Controls.Add(Me.upDownAspect)
-        Me.GroupBox1.Location = New System.Drawing.Point(748, 49)
-        Me.GroupBox1.Margin = New System.Windows.Forms.Padding(6)
-        Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Padding = New System.Windows.Forms.Padding(6)
-        Me.GroupBox1.Size = New System.Drawing.Size(508, 262)
-        Me.GroupBox1.TabIndex = 15
-        Me.GroupBox1.TabStop = False
+        Me.GroupBoxSoftModuleARKind.Controls.Add(Me.RadioContinuousAr)
+        Me.GroupBoxSoftModuleARKind.Controls.Add(Me.RadioDiscreteAR)
+        Me.GroupBoxSoftModuleARKind.Controls.Add(Me.labelDiscreteSetID)
+        Me.GroupBoxSoftModuleARKind.Controls.Add(Me.upDownAspect)
+        Me.GroupBoxSoftModuleARKind.Location = New System.Drawing.Point(748, 49)
+        Me.GroupBoxSoftModuleARKind.Margin = New System.Windows.Forms.Padding(6)
+        Me.GroupBoxSoftModuleARKind.Name = "GroupBoxSoftModuleARKind"
+        Me.GroupBoxSoftModuleARKind.Padding = New System.Windows.Forms.Padding(6)
+        Me.GroupBoxSoftModuleARKind.Size = New System.Drawing.Size(508, 262)
+        Me.GroupBoxSoftModuleARKind.TabIndex = 15
+        Me.GroupBoxSoftModuleARKind.TabStop = False
         '
         'RadioContinuousAr
         '
@@ -445,21 +445,21 @@ Partial Class VIPModulePreferences
         Me.ButtonGenerateARSet.UseVisualStyleBackColor = True
         Me.ButtonGenerateARSet.Visible = False
         '
-        'Label1
+        'labelTips
         '
-        Me.Label1.BackColor = System.Drawing.Color.FloralWhite
-        Me.Label1.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label1.Location = New System.Drawing.Point(18, 32)
-        Me.Label1.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(1261, 163)
-        Me.Label1.TabIndex = 58
-        Me.Label1.Text = resources.GetString("Label1.Text")
+        Me.labelTips.BackColor = System.Drawing.Color.FloralWhite
+        Me.labelTips.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.labelTips.Location = New System.Drawing.Point(18, 32)
+        Me.labelTips.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.labelTips.Name = "labelTips"
+        Me.labelTips.Size = New System.Drawing.Size(1261, 163)
+        Me.labelTips.TabIndex = 58
+        Me.labelTips.Text = resources.GetString("labelTips.Text")
         '
         'GroupBoxTips
         '
         Me.GroupBoxTips.BackColor = System.Drawing.Color.FloralWhite
-        Me.GroupBoxTips.Controls.Add(Me.Label1)
+        Me.GroupBoxTips.Controls.Add(Me.labelTips)
         Me.GroupBoxTips.ForeColor = System.Drawing.Color.Blue
         Me.GroupBoxTips.Location = New System.Drawing.Point(21, 843)
         Me.GroupBoxTips.Margin = New System.Windows.Forms.Padding(6)
@@ -495,15 +495,15 @@ Partial Class VIPModulePreferences
         Me.GroupBoxHardModuleDefaults.ResumeLayout(False)
         Me.GroupBoxHardModuleSize.ResumeLayout(False)
         Me.GroupBoxHardModuleSize.PerformLayout()
-        Me.GroupBoxHardModuleOreintation.ResumeLayout(False)
-        Me.GroupBoxHardModuleOreintation.PerformLayout()
+        Me.GroupBoxHardModuleOrientation.ResumeLayout(False)
+        Me.GroupBoxHardModuleOrientation.PerformLayout()
         Me.GroupBoxHardModuleMobility.ResumeLayout(False)
         Me.GroupBoxHardModuleMobility.PerformLayout()
         Me.GroupBoxSoftModuleDefaults.ResumeLayout(False)
-        Me.GroupBox2.ResumeLayout(False)
-        Me.GroupBox2.PerformLayout()
-        Me.GroupBox1.ResumeLayout(False)
-        Me.GroupBox1.PerformLayout()
+        Me.GroupBoxSoftModuleAreaAndBounds.ResumeLayout(False)
+        Me.GroupBoxSoftModuleAreaAndBounds.PerformLayout()
+        Me.GroupBoxSoftModuleARKind.ResumeLayout(False)
+        Me.GroupBoxSoftModuleARKind.PerformLayout()
         CType(Me.upDownAspect, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBoxTips.ResumeLayout(False)
         Me.ResumeLayout(False)
@@ -523,7 +523,7 @@ Partial Class VIPModulePreferences
     Friend WithEvents textMaxAR As System.Windows.Forms.TextBox
     Friend WithEvents labelMinAR As System.Windows.Forms.Label
     Friend WithEvents GroupBoxHardModuleDefaults As System.Windows.Forms.GroupBox
-    Friend WithEvents GroupBoxHardModuleOreintation As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxHardModuleOrientation As System.Windows.Forms.GroupBox
     Friend WithEvents radioMayRotate As System.Windows.Forms.RadioButton
     Friend WithEvents radioFixed As System.Windows.Forms.RadioButton
     Friend WithEvents GroupBoxHardModuleMobility As System.Windows.Forms.GroupBox
@@ -531,15 +531,15 @@ Partial Class VIPModulePreferences
     Friend WithEvents radioAnchored As System.Windows.Forms.RadioButton
     Friend WithEvents textHardModuleWidth As System.Windows.Forms.TextBox
     Friend WithEvents textHardModuleLength As System.Windows.Forms.TextBox
-    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents labelModLen As System.Windows.Forms.Label
     Friend WithEvents labelModWid As System.Windows.Forms.Label
     Friend WithEvents radioCreateSoftAsSpec As System.Windows.Forms.RadioButton
     Friend WithEvents comboSameSize As System.Windows.Forms.ComboBox
     Friend WithEvents radioCreateHardAsSpec As System.Windows.Forms.RadioButton
     Friend WithEvents radioCreateSameSize As System.Windows.Forms.RadioButton
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents labelTips As System.Windows.Forms.Label
     Friend WithEvents GroupBoxTips As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBoxHardModuleSize As System.Windows.Forms.GroupBox
-    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxSoftModuleARKind As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxSoftModuleAreaAndBounds As System.Windows.Forms.GroupBox
 End Class

@@ -336,7 +336,7 @@ Public Class VIPModulePreferences
 
         GroupBoxTips.Width = GroupBoxModuleType.Width
 
-        GroupBoxTips.Height = 2 * Label1.Location.Y + Label1.Height
+        GroupBoxTips.Height = 2 * labelTips.Location.Y + labelTips.Height
 
     End Sub
     Private Sub radioCreateSameSize_CheckedChanged(sender As Object, e As EventArgs) Handles radioCreateSameSize.CheckedChanged
