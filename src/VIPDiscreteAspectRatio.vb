@@ -196,7 +196,7 @@ Public Class VIPDiscreteAspectRatio
         ' Columns are added until setID has its own, so a set may lie several columns past the last.
         Do While setID > dataGridViewAspectRatio.Columns.Count
             dataGridViewAspectRatio.Columns.Add(Str(dataGridViewAspectRatio.Columns.Count),
-                                                "Set " & (CStr(dataGridViewAspectRatio.Columns.Count + 1)))
+                                                "Set " & (dataGridViewAspectRatio.Columns.Count + 1))
             dataGridViewAspectRatio.Columns.Item(dataGridViewAspectRatio.Columns.Count - 1).Width = 48
             dataGridViewAspectRatio.Columns.Item(dataGridViewAspectRatio.Columns.Count - 1).SortMode() = DataGridViewColumnSortMode.NotSortable
             SetRowHeader()
@@ -310,7 +310,7 @@ Public Class VIPDiscreteAspectRatio
     Private Sub dataGridViewAspectRatio_CellClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dataGridViewAspectRatio.CellClick
         ' set new value for next generate
         ' ColumnIndex + 1 is the set number, SetID
-        If CDec(e.ColumnIndex + 1) <> upDownSetID.Value Then
+        If e.ColumnIndex + 1 <> upDownSetID.Value Then
             upDownSetID.Value = e.ColumnIndex + 1
             buttonGenerate.Text = "Generate Set " & upDownSetID.Value
         End If

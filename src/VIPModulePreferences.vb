@@ -44,8 +44,7 @@ Public Class VIPModulePreferences
 
             Dim Ans, Msg, Style As String
             Msg = "Save changes to Module Preferences (Defaults)?"
-            ' 3 is the Yes/No/Cancel button set.
-            Style = 3
+            Style = MsgBoxStyle.YesNoCancel
 
             Ans = MsgBox(Msg, Style)
 

@@ -184,7 +184,7 @@ void RALBEVOfort(const char *arr) {
     sizes(); place();
     obj = objcal();
     area = areap(&xmn, &ymn, &xmx, &ymx);
-    objw = obj * 1 + area * w;
+    objw = obj + area * w;
     nv = outside();
     snprintf(fn, sizeof fn, "%s.PLT", pre);
     if (!(f = fopen(fn, "w"))) goto done;
