@@ -44,8 +44,7 @@ Public Class VIPModulePreferences
 
             Dim Ans, Msg, Style As String
             Msg = "Save changes to Module Preferences (Defaults)?"
-            ' 3 is the Yes/No/Cancel button set.
-            Style = 3
+            Style = MsgBoxStyle.YesNoCancel
 
             Ans = MsgBox(Msg, Style)
 
@@ -336,7 +335,7 @@ Public Class VIPModulePreferences
 
         GroupBoxTips.Width = GroupBoxModuleType.Width
 
-        GroupBoxTips.Height = 2 * Label1.Location.Y + Label1.Height
+        GroupBoxTips.Height = 2 * labelTips.Location.Y + labelTips.Height
 
     End Sub
     Private Sub radioCreateSameSize_CheckedChanged(sender As Object, e As EventArgs) Handles radioCreateSameSize.CheckedChanged
@@ -620,7 +619,7 @@ Public Class VIPModulePreferences
     ''' Anchored modules may not rotate, so choosing rotation while Anchored is undone. Setting
     ''' radioFixed raises this handler again with radioMayRotate unchecked, which ends the cycle.
     ''' </summary>
-    Private Sub radioMayFlip_CheckedChanged(sender As Object, e As EventArgs) Handles radioMayRotate.CheckedChanged
+    Private Sub radioMayRotate_CheckedChanged(sender As Object, e As EventArgs) Handles radioMayRotate.CheckedChanged
         If FormLoading = True Then Return
 
         If radioAnchored.Checked = True Then
