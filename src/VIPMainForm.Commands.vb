@@ -450,7 +450,7 @@ FileSaveErrorExit:
 
     End Sub
 
-    Private Sub buttonModPad_Click_1(sender As Object, e As EventArgs)
+    Private Sub buttonModPad_Click(sender As Object, e As EventArgs)
         Dim msg As String
 
         If RadioButtonOutputMode.Checked = True Then

@@ -83,7 +83,7 @@ Partial Public Class VIPMainForm
         DrawModule()
 
     End Sub
-    Private Sub pictureBanner_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxBanner.Click
+    Private Sub PictureBoxBanner_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxBanner.Click
         Process.Start("IExplore", "www.layoutvendor.example")
     End Sub
     Sub LoadDataGridRow2(ByVal IRow As Integer)
@@ -220,7 +220,7 @@ Partial Public Class VIPMainForm
         Draw.SetMinMaxForPictureBox()
         DrawModule()
     End Sub
-    Private Sub TextTitle_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProjectTitleText.TextChanged
+    Private Sub ProjectTitleText_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProjectTitleText.TextChanged
     End Sub
     Private Sub mnuIdentify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim hnum As String, mone As String, strCreate As String
@@ -479,7 +479,7 @@ Partial Public Class VIPMainForm
             MsgBox(ex.Message)
         End Try
     End Sub
-    Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuImportModules_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         VIPImportModules.ShowDialog()
     End Sub
     Friend Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

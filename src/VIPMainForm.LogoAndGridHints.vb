@@ -1,7 +1,7 @@
 Partial Public Class VIPMainForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBoxVIPLogo.Click
+    Private Sub PictureBoxVIPLogo_Click(sender As Object, e As EventArgs) Handles PictureBoxVIPLogo.Click
         VIPSplitContainer.CloseAllExceptMainForm()
         VIPSplitContainer.ResetAllLabels()
 

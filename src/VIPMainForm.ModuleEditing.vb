@@ -149,7 +149,7 @@ Partial Public Class VIPMainForm
         End If
     End Sub
 
-    Private Sub TextTitle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProjectTitleText.Click
+    Private Sub ProjectTitleText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProjectTitleText.Click
         ' NoTitle marks the box as showing placeholder text. Only the first click clears it, so
         ' later clicks keep the user's title.
         If NoTitle Then
