@@ -408,14 +408,14 @@ FileSaveErrorExit:
 
         VIPSplitContainer.ResetAllLabels()
 
-        Dim Form9 = New VIPDiscreteAspectRatio
+        Dim frm = New VIPDiscreteAspectRatio
         ' A form must have TopLevel set to False before it can be given a panel as Parent;
         ' otherwise WinForms rejects it. The same order is kept wherever a form is embedded below.
-        Form9.TopLevel = False
-        Form9.Dock = DockStyle.Fill
-        Form9.Parent = VIPSplitContainer.SplitContainer1.Panel2
-        Form9.WindowState = FormWindowState.Maximized
-        Form9.Show()
+        frm.TopLevel = False
+        frm.Dock = DockStyle.Fill
+        frm.Parent = VIPSplitContainer.SplitContainer1.Panel2
+        frm.WindowState = FormWindowState.Maximized
+        frm.Show()
 
     End Sub
 
@@ -441,12 +441,12 @@ FileSaveErrorExit:
         VIPSplitContainer.LabelPDPoints.BackColor = Color.BlueViolet
         VIPSplitContainer.LabelPDPoints.ForeColor = Color.Yellow
 
-        Dim Form9 = New VIPModulesPD
-        Form9.TopLevel = False
-        Form9.Dock = DockStyle.Fill
-        Form9.Parent = VIPSplitContainer.SplitContainer1.Panel2
-        Form9.WindowState = FormWindowState.Maximized
-        Form9.Show()
+        Dim frm = New VIPModulesPD
+        frm.TopLevel = False
+        frm.Dock = DockStyle.Fill
+        frm.Parent = VIPSplitContainer.SplitContainer1.Panel2
+        frm.WindowState = FormWindowState.Maximized
+        frm.Show()
 
     End Sub
 
@@ -466,7 +466,7 @@ FileSaveErrorExit:
             Exit Sub
         End If
 
-        Dim form10 As VIPModulePadding
+        Dim frm As VIPModulePadding
         'number of modules that are eligible for padding
         NPaddable = 0
         For I = 1 To Nblocks
@@ -486,12 +486,12 @@ FileSaveErrorExit:
         VIPSplitContainer.LabelPadding.BackColor = Color.BlueViolet
         VIPSplitContainer.LabelPadding.ForeColor = Color.Yellow
 
-        form10 = New VIPModulePadding
-        form10.TopLevel = False
-        form10.Dock = DockStyle.Fill
-        form10.Parent = VIPSplitContainer.SplitContainer1.Panel2
-        form10.WindowState = FormWindowState.Maximized
-        form10.Show()
+        frm = New VIPModulePadding
+        frm.TopLevel = False
+        frm.Dock = DockStyle.Fill
+        frm.Parent = VIPSplitContainer.SplitContainer1.Panel2
+        frm.WindowState = FormWindowState.Maximized
+        frm.Show()
 
 
     End Sub
@@ -510,12 +510,12 @@ FileSaveErrorExit:
         VIPSplitContainer.LabelBoundaryConstraints.BackColor = Color.BlueViolet
         VIPSplitContainer.LabelBoundaryConstraints.ForeColor = Color.Yellow
 
-        Dim Form10 = New VIPBoundary
-        Form10.TopLevel = False
-        Form10.Dock = DockStyle.Fill
-        Form10.Parent = VIPSplitContainer.SplitContainer1.Panel2
-        Form10.WindowState = FormWindowState.Maximized
-        Form10.Show()
+        Dim frm = New VIPBoundary
+        frm.TopLevel = False
+        frm.Dock = DockStyle.Fill
+        frm.Parent = VIPSplitContainer.SplitContainer1.Panel2
+        frm.WindowState = FormWindowState.Maximized
+        frm.Show()
 
     End Sub
 
@@ -558,12 +558,12 @@ FileSaveErrorExit:
         VIPSplitContainer.LabelAnchor.BackColor = Color.BlueViolet
         VIPSplitContainer.LabelAnchor.ForeColor = Color.Yellow
 
-        Dim Form9 = New VIPAnchor
-        Form9.TopLevel = False
-        Form9.Dock = DockStyle.Fill
-        Form9.Parent = VIPSplitContainer.SplitContainer1.Panel2
-        Form9.WindowState = FormWindowState.Maximized
-        Form9.Show()
+        Dim frm = New VIPAnchor
+        frm.TopLevel = False
+        frm.Dock = DockStyle.Fill
+        frm.Parent = VIPSplitContainer.SplitContainer1.Panel2
+        frm.WindowState = FormWindowState.Maximized
+        frm.Show()
 
         ' Opening this editor marks the project unsaved, so a later New will ask to save it.
         ProjectSaved = False
@@ -583,12 +583,12 @@ FileSaveErrorExit:
         VIPSplitContainer.LabelEnclosureAspectRatios.BackColor = Color.BlueViolet
         VIPSplitContainer.LabelEnclosureAspectRatios.ForeColor = Color.Yellow
 
-        Dim Form7 = New VIPEnclosure
-        Form7.TopLevel = False
-        Form7.Dock = DockStyle.Fill
-        Form7.Parent = VIPSplitContainer.SplitContainer1.Panel2
-        Form7.WindowState = FormWindowState.Maximized
-        Form7.Show()
+        Dim frm = New VIPEnclosure
+        frm.TopLevel = False
+        frm.Dock = DockStyle.Fill
+        frm.Parent = VIPSplitContainer.SplitContainer1.Panel2
+        frm.WindowState = FormWindowState.Maximized
+        frm.Show()
 
         ProjectSaved = False
 

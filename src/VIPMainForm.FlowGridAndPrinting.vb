@@ -359,70 +359,70 @@ Partial Public Class VIPMainForm
             e1 = 40
             Dim f1 As Single = 30
             f = New Font("Arial", 10)
-            Dim brash As SolidBrush = New SolidBrush(Color.Black)
+            Dim brush As SolidBrush = New SolidBrush(Color.Black)
             ' Zero-based index of the last page. With 45 modules, (45 - 1) \ 22 = 2, so three
             ' pages are printed: modules 1-22, 23-44 and 45.
             numPage = (Nblocks - 1) \ perPage
             e.PageSettings.Margins.Left = e1
             e.PageSettings.Margins.Top = f1
-            e.Graphics.DrawString("VIP-RALBEVO 10 Project: " & Title & " (Module Data)", f, brash, a + 110, b)
+            e.Graphics.DrawString("VIP-RALBEVO 10 Project: " & Title & " (Module Data)", f, brush, a + 110, b)
 
             ' Each font and brush is disposed before the next replaces it.
-            f.Dispose() : brash.Dispose()
+            f.Dispose() : brush.Dispose()
             f = New Font("Arial", 10, FontStyle.Bold)
-            brash = New SolidBrush(Color.Black)
-            e.Graphics.DrawString("ID", f, brash, a, b + 30)
-            e.Graphics.DrawString("Type", f, brash, a + 40, b + 30)
-            e.Graphics.DrawString("Mobility", f, brash, a + 100, b + 30)
-            e.Graphics.DrawString("Orientation", f, brash, a + 175, b + 30)
-            e.Graphics.DrawString("Area", f, brash, a + 270, b + 30)
-            e.Graphics.DrawString("Length", f, brash, a + 320, b + 30)
-            e.Graphics.DrawString("Width", f, brash, a + 380, b + 30)
-            e.Graphics.DrawString("X-LLC", f, brash, a + 435, b + 30)
-            e.Graphics.DrawString("Y-LLC", f, brash, a + 490, b + 30)
-            e.Graphics.DrawString("AR-LB", f, brash, a + 550, b + 30)
-            e.Graphics.DrawString("AR-UB", f, brash, a + 610, b + 30)
-            e.Graphics.DrawString("AR-Set", f, brash, a + 670, b + 30)
+            brush = New SolidBrush(Color.Black)
+            e.Graphics.DrawString("ID", f, brush, a, b + 30)
+            e.Graphics.DrawString("Type", f, brush, a + 40, b + 30)
+            e.Graphics.DrawString("Mobility", f, brush, a + 100, b + 30)
+            e.Graphics.DrawString("Orientation", f, brush, a + 175, b + 30)
+            e.Graphics.DrawString("Area", f, brush, a + 270, b + 30)
+            e.Graphics.DrawString("Length", f, brush, a + 320, b + 30)
+            e.Graphics.DrawString("Width", f, brush, a + 380, b + 30)
+            e.Graphics.DrawString("X-LLC", f, brush, a + 435, b + 30)
+            e.Graphics.DrawString("Y-LLC", f, brush, a + 490, b + 30)
+            e.Graphics.DrawString("AR-LB", f, brush, a + 550, b + 30)
+            e.Graphics.DrawString("AR-UB", f, brush, a + 610, b + 30)
+            e.Graphics.DrawString("AR-Set", f, brush, a + 670, b + 30)
 
-            f.Dispose() : brash.Dispose()
+            f.Dispose() : brush.Dispose()
             f = New Font("Arial", 10)
-            brash = New SolidBrush(Color.Black)
+            brush = New SolidBrush(Color.Black)
             Dim II As Integer
             ' Module IDs are one-based. Page prCount covers IDs prCount*22+1 to (prCount+1)*22.
             For II = prCount * perPage + 1 To perPage * (prCount + 1)
 
                 ' Rows are 40 units apart. The first row of each page sits at 70 + 20 + 40 = 130,
                 ' below the header drawn at 100.
-                e.Graphics.DrawString(II, f, brash, a, b + 20 + 40 * (II - perPage * prCount))
+                e.Graphics.DrawString(II, f, brush, a, b + 20 + 40 * (II - perPage * prCount))
                 If BlocksDat(II, 16) = 0 Then
-                    e.Graphics.DrawString("Hard", f, brash, a + 42, b + 20 + 40 * (II - perPage * prCount))
+                    e.Graphics.DrawString("Hard", f, brush, a + 42, b + 20 + 40 * (II - perPage * prCount))
                 Else
-                    e.Graphics.DrawString("Soft", f, brash, a + 42, b + 20 + 40 * (II - perPage * prCount))
+                    e.Graphics.DrawString("Soft", f, brush, a + 42, b + 20 + 40 * (II - perPage * prCount))
                 End If
                 If BlocksDat(II, 17) = 0 Then
-                    e.Graphics.DrawString("Movable", f, brash, a + 100, b + 20 + 40 * (II - perPage * prCount))
+                    e.Graphics.DrawString("Movable", f, brush, a + 100, b + 20 + 40 * (II - perPage * prCount))
                 Else
-                    e.Graphics.DrawString("Anchored", f, brash, a + 100, b + 20 + 40 * (II - perPage * prCount))
+                    e.Graphics.DrawString("Anchored", f, brush, a + 100, b + 20 + 40 * (II - perPage * prCount))
                 End If
                 ' Unlike the grid row, a soft module prints as Fixed or Variable here, never N/A.
                 If BlocksDat(II, 13) = 0 Then
-                    e.Graphics.DrawString("Fixed", f, brash, a + 190, b + 20 + 40 * (II - perPage * prCount))
+                    e.Graphics.DrawString("Fixed", f, brush, a + 190, b + 20 + 40 * (II - perPage * prCount))
                 Else
-                    e.Graphics.DrawString("Variable", f, brash, a + 190, b + 20 + 40 * (II - perPage * prCount))
+                    e.Graphics.DrawString("Variable", f, brush, a + 190, b + 20 + 40 * (II - perPage * prCount))
                 End If
 
-                e.Graphics.DrawString(Math.Round(BlocksDat(II, 9), 3), f, brash, a + 270, b + 20 + 40 * (II - perPage * prCount))
-                e.Graphics.DrawString(Math.Round(BlocksDat(II, 3), 3), f, brash, a + 330, b + 20 + 40 * (II - perPage * prCount))
-                e.Graphics.DrawString(Math.Round(BlocksDat(II, 4), 3), f, brash, a + 385, b + 20 + 40 * (II - perPage * prCount))
-                e.Graphics.DrawString(Math.Round(BlocksDat(II, 1), 3), f, brash, a + 440, b + 20 + 40 * (II - perPage * prCount))
-                e.Graphics.DrawString(Math.Round(BlocksDat(II, 2), 3), f, brash, a + 495, b + 20 + 40 * (II - perPage * prCount))
-                e.Graphics.DrawString(Math.Round(BlocksDat(II, 10), 3), f, brash, a + 555, b + 20 + 40 * (II - perPage * prCount))
-                e.Graphics.DrawString(Math.Round(BlocksDat(II, 11), 3), f, brash, a + 630, b + 20 + 40 * (II - perPage * prCount))
-                e.Graphics.DrawString(Math.Round(BlocksDat(II, 12), 3), f, brash, a + 695, b + 20 + 40 * (II - perPage * prCount))
+                e.Graphics.DrawString(Math.Round(BlocksDat(II, 9), 3), f, brush, a + 270, b + 20 + 40 * (II - perPage * prCount))
+                e.Graphics.DrawString(Math.Round(BlocksDat(II, 3), 3), f, brush, a + 330, b + 20 + 40 * (II - perPage * prCount))
+                e.Graphics.DrawString(Math.Round(BlocksDat(II, 4), 3), f, brush, a + 385, b + 20 + 40 * (II - perPage * prCount))
+                e.Graphics.DrawString(Math.Round(BlocksDat(II, 1), 3), f, brush, a + 440, b + 20 + 40 * (II - perPage * prCount))
+                e.Graphics.DrawString(Math.Round(BlocksDat(II, 2), 3), f, brush, a + 495, b + 20 + 40 * (II - perPage * prCount))
+                e.Graphics.DrawString(Math.Round(BlocksDat(II, 10), 3), f, brush, a + 555, b + 20 + 40 * (II - perPage * prCount))
+                e.Graphics.DrawString(Math.Round(BlocksDat(II, 11), 3), f, brush, a + 630, b + 20 + 40 * (II - perPage * prCount))
+                e.Graphics.DrawString(Math.Round(BlocksDat(II, 12), 3), f, brush, a + 695, b + 20 + 40 * (II - perPage * prCount))
                 ' Stops after the last module, so the final page may hold fewer than 22 rows.
                 If Not (II < Nblocks) Then Exit For
             Next II
-            f.Dispose() : brash.Dispose()
+            f.Dispose() : brush.Dispose()
 
             prCount += 1
             If Nblocks > perPage Then
@@ -506,12 +506,12 @@ Partial Public Class VIPMainForm
         ' screens.
         VIPSplitContainer.ResetAllLabels()
 
-        Dim VIPEnableDisable As New VIPModulePreferences
-        VIPEnableDisable.TopLevel = False
-        VIPEnableDisable.Dock = Windows.Forms.DockStyle.Fill
-        VIPEnableDisable.Parent = VIPSplitContainer.SplitContainer1.Panel2
-        VIPEnableDisable.WindowState = FormWindowState.Maximized
-        VIPEnableDisable.Show()
+        Dim VIPModulePreferences As New VIPModulePreferences
+        VIPModulePreferences.TopLevel = False
+        VIPModulePreferences.Dock = Windows.Forms.DockStyle.Fill
+        VIPModulePreferences.Parent = VIPSplitContainer.SplitContainer1.Panel2
+        VIPModulePreferences.WindowState = FormWindowState.Maximized
+        VIPModulePreferences.Show()
 
     End Sub
 End Class

@@ -9,15 +9,15 @@ Partial Public Class VIPMainForm
         VIPSplitContainer.LabelCopyRight.ForeColor = Color.Yellow
 
 
-        Dim VBVIPAbout As VIPAbout
-        VBVIPAbout = New VIPAbout
+        Dim VIPAbout As VIPAbout
+        VIPAbout = New VIPAbout
         ' TopLevel must be False before Parent is set, because a top-level form cannot be placed
         ' inside another control and the assignment would throw.
-        VBVIPAbout.TopLevel = False
-        VBVIPAbout.Dock = DockStyle.Fill
-        VBVIPAbout.Parent = VIPSplitContainer.SplitContainer1.Panel2
-        VBVIPAbout.WindowState = FormWindowState.Maximized
-        VBVIPAbout.Show()
+        VIPAbout.TopLevel = False
+        VIPAbout.Dock = DockStyle.Fill
+        VIPAbout.Parent = VIPSplitContainer.SplitContainer1.Panel2
+        VIPAbout.WindowState = FormWindowState.Maximized
+        VIPAbout.Show()
     End Sub
     ''' <summary>
     ''' Any mouse movement over either grid hides the hint, and nothing here shows it again.
