@@ -570,7 +570,7 @@ Partial Public Class VIPMainForm
 
         LabelGrid.Visible = True
 
-        Dim width As Single
+        Dim tolerance As Single
 
         ' Module ids are 1-based, so id 0 gives -1 here and stops the handler.
         CurRow = idCurrentModuleMainForm - 1
@@ -603,25 +603,25 @@ Partial Public Class VIPMainForm
             labelToolTipPictureBox.Text = "To re-size, move mouse pointer to right/top edge."
             Timer1.Enabled = True
 
-            Dim ModuleWidth, ModuleLength As Single
-            ModuleWidth = Val(DataGridView1(4, CurRow).Value)
-            ModuleLength = Val(DataGridView1(5, CurRow).Value)
-            width = ModuleWidth / 20.0
-            If ModuleLength > ModuleWidth Then
-                width = ModuleLength / 20.0
+            Dim ModuleLength, ModuleWidth As Single
+            ModuleLength = Val(DataGridView1(4, CurRow).Value)
+            ModuleWidth = Val(DataGridView1(5, CurRow).Value)
+            tolerance = ModuleLength / 20.0
+            If ModuleWidth > ModuleLength Then
+                tolerance = ModuleWidth / 20.0
             End If
-            ' The grab tolerance is one twentieth of the larger side. For example, with width 40
-            ' and length 60 the tolerance is 3, so the east zone is x between 37 and 43 and y
+            ' The grab tolerance is one twentieth of the larger side. For example, with length 40
+            ' and width 60 the tolerance is 3, so the east zone is x between 37 and 43 and y
             ' between 3 and 63. The module is drawn from the origin, so its east edge is x =
-            ' ModuleWidth and its north edge is y = ModuleLength.
-            If (y < ModuleLength + width And y > width) And x < ModuleWidth + width And x > ModuleWidth - width Then
+            ' ModuleLength and its north edge is y = ModuleWidth.
+            If (y < ModuleWidth + tolerance And y > tolerance) And x < ModuleLength + tolerance And x > ModuleLength - tolerance Then
                 ' *** Cursor over EAST edge
                 PictureBox1.Cursor = Cursors.SizeWE
                 labelToolTipPictureBox.Text = "Click and drag to re-size."
                 Timer1.Enabled = True
             End If
 
-            If (x < ModuleWidth + width And x > width) And y < ModuleLength + width And y > ModuleLength - width Then
+            If (x < ModuleLength + tolerance And x > tolerance) And y < ModuleWidth + tolerance And y > ModuleWidth - tolerance Then
                 ' *** Cursor over NORTH edge
                 PictureBox1.Cursor = Cursors.SizeNS
                 labelToolTipPictureBox.Text = "Click and drag to re-size."
@@ -630,7 +630,7 @@ Partial Public Class VIPMainForm
 
             ' The corner zone overlaps both edge zones. Because this check runs last, its diagonal
             ' cursor overrides the edge cursors at the corner.
-            If (y < ModuleLength + width And y > ModuleLength - width) And x < ModuleWidth + width And x > ModuleWidth - width Then
+            If (y < ModuleWidth + tolerance And y > ModuleWidth - tolerance) And x < ModuleLength + tolerance And x > ModuleLength - tolerance Then
                 ' *** Cursor over NE edge
                 PictureBox1.Cursor = Cursors.SizeNESW
                 labelToolTipPictureBox.Text = "Click and drag to re-size."
