@@ -21,7 +21,7 @@ Partial Public Class VIPMainForm
         '   Save project data?  If so, do that first.
         If (Nblocks > 0 And (Not ProjectSaved)) Then
             msg = "Save previous project?" '   define message.
-            style = 3 ' 0 = ok only; vbYesNoCancel = 3  Defines Yes, No, Cancel buttons.
+            style = vbYesNoCancel ' Defines Yes, No, Cancel buttons.
             Response = MsgBox(msg, style)
             If Response = vbYes Then   ' User chose Yes.
                 menuSave()

@@ -294,7 +294,7 @@ Partial Public Class VIPMainForm
         End If
         If RadioButtonOutputMode.Checked Then
             For I = 0 To (Nblocks - 1)
-                LoadDataGridRowXYCENDIM((I))
+                LoadDataGridRowXYCENDIM(I)
 
             Next I
         End If

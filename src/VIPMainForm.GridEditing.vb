@@ -470,7 +470,7 @@ Partial Public Class VIPMainForm
         DC = DataGridView1.Item(ItemID, RowID)
         ' Setting Value raises CellValueChanged, so each call runs that handler's transfer and
         ' redraw unless one of its guards exits first.
-        DC.Value() = NewValue
+        DC.Value = NewValue
     End Sub
 
     Private Sub MainForm_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
