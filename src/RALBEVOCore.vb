@@ -190,9 +190,9 @@ Module RALBEVOCore
     Public ColorBPanelHeader As Color = Color.FromArgb(100, 137, 252)
     Public ColorFPanelHeader As Color = Color.DarkBlue
     Public ColorBNotSelectedLabel As Color = Color.FromArgb(150, 200, 252)
-    Public ColorFNotselectedLabel As Color = Color.Black
+    Public ColorFNotSelectedLabel As Color = Color.Black
     Public ColorBSelectedLabel As Color = Color.Blue
-    Public ColorFselectedLabel As Color = Color.White
+    Public ColorFSelectedLabel As Color = Color.White
     Public IBUS As Integer
     Public IOVR As Integer
     Public Disjoint As Integer
@@ -383,7 +383,7 @@ Module RALBEVOCore
     ''' Returns the lowest-numbered module overlapping IModule by more than TolForOverlap in both
     ''' axes, or 0 if none does. XYcen and XYdim must be current.
     ''' </summary>
-    Public Function OvelappingModuleID(ByVal IModule As Integer) As Integer
+    Public Function OverlappingModuleID(ByVal IModule As Integer) As Integer
         Dim OverlapModule As Integer = 0
         Dim XOVRLP As Single, YOVRLP As Single
         Dim J As Integer

@@ -479,7 +479,7 @@ Public Class VIPAnchor
         drawAnchor.penColor = Color.RosyBrown
         drawAnchor.DrawGrid()
         drawAnchor.penColor = Color.Black
-        drawAnchor.fillColor = Brushes.LightPink
+        drawAnchor.fillBrush = Brushes.LightPink
 
         DrawAnchoredLayoutView()
         pictureAnchor.Invalidate()
@@ -489,7 +489,7 @@ Public Class VIPAnchor
         drawAnchor.penColor = Color.RosyBrown
         drawAnchor.DrawGrid()
         drawAnchor.penColor = Color.Black
-        drawAnchor.fillColor = Brushes.CornflowerBlue
+        drawAnchor.fillBrush = Brushes.CornflowerBlue
 
         DrawAnchoredLayoutView()
         pictureAnchor.Invalidate()

@@ -102,7 +102,7 @@ Public Class VIPBoundary
         drawBoundary.Clear()
         drawBoundary.DrawGrid()
         If IsClosed Then
-            drawBoundary.fillColor = Brushes.LightGreen
+            drawBoundary.fillBrush = Brushes.LightGreen
             For k As Integer = 1 To NBlocksTmp
                 drawBoundary.RectangleFN(Blocks(k, 1), Blocks(k, 2), Blocks(k, 3), Blocks(k, 4))
             Next

@@ -215,7 +215,7 @@ FileSaveErrorExit:
 
     End Sub
 
-    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
+    Private Sub TimerSoftModule_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerSoftModule.Tick
         '
         Dim L, W, ar, LB, UB, A As Single
 
@@ -316,16 +316,16 @@ FileSaveErrorExit:
     End Sub
 
     Private Sub SoftModuleDisplay()
-        Timer2.Enabled = True
-        Timer2.Start()
+        TimerSoftModule.Enabled = True
+        TimerSoftModule.Start()
         ' KK can be reset after Start because WinForms timer ticks run on this UI thread, and only
         ' after this handler returns.
         KK = 0
     End Sub
 
     Private Sub ClearSoftModuleDisplay()
-        Timer2.Stop()
-        Timer2.Enabled = False
+        TimerSoftModule.Stop()
+        TimerSoftModule.Enabled = False
         KK = 0
     End Sub
 #End Region
@@ -569,7 +569,7 @@ FileSaveErrorExit:
         ProjectSaved = False
 
     End Sub
-    Friend Sub buttonDistances_Click(ByVal sender As System.Object, _
+    Friend Sub buttonConstraints_Click(ByVal sender As System.Object, _
     ByVal e As System.EventArgs)
 
         ' The constraints in this form relate modules to each other, so at least two are required.

@@ -57,16 +57,16 @@ Partial Public Class VIPMainForm
     Friend WithEvents labelToolTipPictureBox As System.Windows.Forms.Label
     Friend WithEvents DataGridView2 As System.Windows.Forms.DataGridView
     Friend WithEvents LabelNoDataToDisplay As System.Windows.Forms.Label
-    Friend WithEvents ButtonModuleZoomOut As System.Windows.Forms.Button
+    Friend WithEvents ButtonModuleZoomIn As System.Windows.Forms.Button
     Friend WithEvents ToolStrip As System.Windows.Forms.ToolStrip
     Friend WithEvents ToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
-    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents ButtonModuleZoomOut As System.Windows.Forms.Button
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents RadioButtonOutputMode As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButtonInputMode As System.Windows.Forms.RadioButton
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents LabelConSym As System.Windows.Forms.Label
     Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents PictureBoxVIPLogo As System.Windows.Forms.PictureBox
     Friend WithEvents GroupBoxModuleControl As System.Windows.Forms.GroupBox
@@ -81,7 +81,7 @@ Partial Public Class VIPMainForm
     Friend WithEvents PictureBoxGenerateARSet As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBoxStoreVIPPreference As System.Windows.Forms.PictureBox
     Friend WithEvents PanelModeSnapsizeEtc As System.Windows.Forms.Panel
-    Friend WithEvents LabelToolTipDatgridview2 As System.Windows.Forms.Label
+    Friend WithEvents LabelToolTipDataGridView2 As System.Windows.Forms.Label
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -97,8 +97,8 @@ Partial Public Class VIPMainForm
         Me.GroupBoxModuleControl = New System.Windows.Forms.GroupBox()
         Me.buttonNext = New System.Windows.Forms.Button()
         Me.buttonPrev = New System.Windows.Forms.Button()
+        Me.ButtonModuleZoomIn = New System.Windows.Forms.Button()
         Me.ButtonModuleZoomOut = New System.Windows.Forms.Button()
-        Me.Button3 = New System.Windows.Forms.Button()
         Me.buttonZoomAll = New System.Windows.Forms.Button()
         Me.buttonDelete = New System.Windows.Forms.Button()
         Me.ButtonCreate = New System.Windows.Forms.Button()
@@ -124,9 +124,9 @@ Partial Public Class VIPMainForm
         Me.textGridsize = New System.Windows.Forms.TextBox()
         Me.ButtonExpandDataGrid = New System.Windows.Forms.Button()
         Me.LabelYellowStatusBar = New System.Windows.Forms.Label()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.LabelConSym = New System.Windows.Forms.Label()
         Me.buttonDisplayFullMatrix = New System.Windows.Forms.Button()
-        Me.LabelToolTipDatgridview2 = New System.Windows.Forms.Label()
+        Me.LabelToolTipDataGridView2 = New System.Windows.Forms.Label()
         Me.pictureOptimized = New System.Windows.Forms.PictureBox()
         Me.DataGridView2 = New System.Windows.Forms.DataGridView()
         Me.DataGridView1 = New System.Windows.Forms.DataGridView()
@@ -145,7 +145,7 @@ Partial Public Class VIPMainForm
         Me.ToolStripProgressBar1 = New System.Windows.Forms.ToolStripProgressBar()
         Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
-        Me.Timer2 = New System.Windows.Forms.Timer(Me.components)
+        Me.TimerSoftModule = New System.Windows.Forms.Timer(Me.components)
         Me.toolTipMain = New System.Windows.Forms.ToolTip(Me.components)
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
@@ -184,8 +184,8 @@ Partial Public Class VIPMainForm
         '
         Me.GroupBoxModuleControl.Controls.Add(Me.buttonNext)
         Me.GroupBoxModuleControl.Controls.Add(Me.buttonPrev)
+        Me.GroupBoxModuleControl.Controls.Add(Me.ButtonModuleZoomIn)
         Me.GroupBoxModuleControl.Controls.Add(Me.ButtonModuleZoomOut)
-        Me.GroupBoxModuleControl.Controls.Add(Me.Button3)
         Me.GroupBoxModuleControl.Controls.Add(Me.buttonZoomAll)
         Me.GroupBoxModuleControl.Controls.Add(Me.buttonDelete)
         Me.GroupBoxModuleControl.Controls.Add(Me.ButtonCreate)
@@ -206,19 +206,19 @@ Partial Public Class VIPMainForm
         Me.buttonPrev.Size = New System.Drawing.Size(40, 23)
         Me.buttonPrev.Text = "<"
         '
+        'ButtonModuleZoomIn
+        '
+        Me.ButtonModuleZoomIn.Location = New System.Drawing.Point(5, 75)
+        Me.ButtonModuleZoomIn.Name = "ButtonModuleZoomIn"
+        Me.ButtonModuleZoomIn.Size = New System.Drawing.Size(40, 23)
+        Me.ButtonModuleZoomIn.Text = "Z+"
+        '
         'ButtonModuleZoomOut
         '
-        Me.ButtonModuleZoomOut.Location = New System.Drawing.Point(5, 75)
+        Me.ButtonModuleZoomOut.Location = New System.Drawing.Point(5, 105)
         Me.ButtonModuleZoomOut.Name = "ButtonModuleZoomOut"
         Me.ButtonModuleZoomOut.Size = New System.Drawing.Size(40, 23)
-        Me.ButtonModuleZoomOut.Text = "Z+"
-        '
-        'Button3
-        '
-        Me.Button3.Location = New System.Drawing.Point(5, 105)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(40, 23)
-        Me.Button3.Text = "Z-"
+        Me.ButtonModuleZoomOut.Text = "Z-"
         '
         'buttonZoomAll
         '
@@ -352,7 +352,7 @@ Partial Public Class VIPMainForm
         Me.PanelModeSnapsizeEtc.Controls.Add(Me.textGridsize)
         Me.PanelModeSnapsizeEtc.Controls.Add(Me.ButtonExpandDataGrid)
         Me.PanelModeSnapsizeEtc.Controls.Add(Me.LabelYellowStatusBar)
-        Me.PanelModeSnapsizeEtc.Controls.Add(Me.Label1)
+        Me.PanelModeSnapsizeEtc.Controls.Add(Me.LabelConSym)
         Me.PanelModeSnapsizeEtc.Name = "PanelModeSnapsizeEtc"
         Me.PanelModeSnapsizeEtc.Size = New System.Drawing.Size(200, 250)
         '
@@ -400,23 +400,23 @@ Partial Public Class VIPMainForm
         Me.LabelYellowStatusBar.Name = "LabelYellowStatusBar"
         Me.LabelYellowStatusBar.Size = New System.Drawing.Size(180, 40)
         '
-        'Label1
+        'LabelConSym
         '
-        Me.Label1.Location = New System.Drawing.Point(10, 185)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(40, 20)
-        Me.Label1.Visible = False
+        Me.LabelConSym.Location = New System.Drawing.Point(10, 185)
+        Me.LabelConSym.Name = "LabelConSym"
+        Me.LabelConSym.Size = New System.Drawing.Size(40, 20)
+        Me.LabelConSym.Visible = False
         '
         'buttonDisplayFullMatrix
         '
         Me.buttonDisplayFullMatrix.Name = "buttonDisplayFullMatrix"
         Me.buttonDisplayFullMatrix.Size = New System.Drawing.Size(23, 23)
         '
-        'LabelToolTipDatgridview2
+        'LabelToolTipDataGridView2
         '
-        Me.LabelToolTipDatgridview2.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.LabelToolTipDatgridview2.Name = "LabelToolTipDatgridview2"
-        Me.LabelToolTipDatgridview2.Text = "Cost/Flow Matrix Elements Input: To display full matrix click here .... "
+        Me.LabelToolTipDataGridView2.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.LabelToolTipDataGridView2.Name = "LabelToolTipDataGridView2"
+        Me.LabelToolTipDataGridView2.Text = "Cost/Flow Matrix Elements Input: To display full matrix click here .... "
         '
         'pictureOptimized
         '
@@ -523,7 +523,7 @@ Partial Public Class VIPMainForm
         Me.Controls.Add(Me.groupOptimizationDetails)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.buttonDisplayFullMatrix)
-        Me.Controls.Add(Me.LabelToolTipDatgridview2)
+        Me.Controls.Add(Me.LabelToolTipDataGridView2)
         Me.Controls.Add(Me.pictureOptimized)
         Me.Controls.Add(Me.DataGridView2)
         Me.Controls.Add(Me.PanelModeSnapsizeEtc)

@@ -64,7 +64,7 @@ Partial Public Class VIPMainForm
     ''' Bases the horizontal range on the larger of the current module's columns 3 and 4. If both
     ''' are zero, it uses twice BUSDefaults(1).
     ''' </summary>
-    Private Sub ButtonModuleZoomOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonModuleZoomOut.Click
+    Private Sub ButtonModuleZoomIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonModuleZoomIn.Click
 
         Dim A, B, C As Single
         A = BlocksDat(idCurrentModuleMainForm, 3)
@@ -140,27 +140,27 @@ Partial Public Class VIPMainForm
         If e.RowIndex < 0 Then
             Select Case e.ColumnIndex
                 Case 0
-                    LabelToolTipDatgridview2.Text = "This column shows the module ID from where the flow oroginates."
+                    LabelToolTipDataGridView2.Text = "This column shows the module ID from where the flow oroginates."
                 Case 1
-                    LabelToolTipDatgridview2.Text = "This column shows the module ID to where the flow ends."
+                    LabelToolTipDataGridView2.Text = "This column shows the module ID to where the flow ends."
                 Case 2
-                    LabelToolTipDatgridview2.Text = "This column shows the magnitude of flow."
+                    LabelToolTipDataGridView2.Text = "This column shows the magnitude of flow."
                 Case 3
-                    LabelToolTipDatgridview2.Text = "This column shows the unit cost of flow."
+                    LabelToolTipDataGridView2.Text = "This column shows the unit cost of flow."
                 Case 4
-                    LabelToolTipDatgridview2.Text = "This column shows the cost of flow C = F*U."
+                    LabelToolTipDataGridView2.Text = "This column shows the cost of flow C = F*U."
             End Select
         Else
             PictureBoxBanner.Image = My.Resources.BannerFlowCostMatrices
             If Nblocks = 0 Then Return
             ' Row i holds the pair from the current module to module i + 1. The diagonal row is
             ' the module paired with itself.
-            If e.ColumnIndex = 2 And e.RowIndex + 1 = idCurrentModuleMainForm Then LabelToolTipDatgridview2.Text = "Flow from  a module to itself is always zero."
-            If e.ColumnIndex = 3 And e.RowIndex + 1 = idCurrentModuleMainForm Then LabelToolTipDatgridview2.Text = "Unit cost from a module to itself is always set to 1."
-            If e.ColumnIndex = 2 And Not (e.RowIndex + 1 = idCurrentModuleMainForm) Then LabelToolTipDatgridview2.Text = "Double-click this cell to modify Flow F(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ")"
-            If e.ColumnIndex = 3 And Not (e.RowIndex + 1 = idCurrentModuleMainForm) Then LabelToolTipDatgridview2.Text = "Double-click this cell to modify Unit Cost U(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ")"
-            If e.ColumnIndex = 4 Then LabelToolTipDatgridview2.Text = "Cost of Flow C(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ") = F(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ")*U(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ")"
-            If e.ColumnIndex < 2 Then LabelToolTipDatgridview2.Text = "This row shows flow data from Module " & Str(idCurrentModuleMainForm) & "  to " & Str(e.RowIndex + 1)
+            If e.ColumnIndex = 2 And e.RowIndex + 1 = idCurrentModuleMainForm Then LabelToolTipDataGridView2.Text = "Flow from  a module to itself is always zero."
+            If e.ColumnIndex = 3 And e.RowIndex + 1 = idCurrentModuleMainForm Then LabelToolTipDataGridView2.Text = "Unit cost from a module to itself is always set to 1."
+            If e.ColumnIndex = 2 And Not (e.RowIndex + 1 = idCurrentModuleMainForm) Then LabelToolTipDataGridView2.Text = "Double-click this cell to modify Flow F(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ")"
+            If e.ColumnIndex = 3 And Not (e.RowIndex + 1 = idCurrentModuleMainForm) Then LabelToolTipDataGridView2.Text = "Double-click this cell to modify Unit Cost U(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ")"
+            If e.ColumnIndex = 4 Then LabelToolTipDataGridView2.Text = "Cost of Flow C(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ") = F(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ")*U(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ")"
+            If e.ColumnIndex < 2 Then LabelToolTipDataGridView2.Text = "This row shows flow data from Module " & Str(idCurrentModuleMainForm) & "  to " & Str(e.RowIndex + 1)
 
         End If
 
@@ -185,7 +185,7 @@ Partial Public Class VIPMainForm
         VIPAbout.Show()
 
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub buttonDistances_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Distance limits need at least two modules. Opening the screen marks the project as
         ' unsaved.
         If Nblocks <= 1 Then
@@ -206,7 +206,7 @@ Partial Public Class VIPMainForm
     ''' <summary>
     ''' Same as the 0.9 handler but scales by 1.1. For example, sizes 10 and 20 give xMax = 22.
     ''' </summary>
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub ButtonModuleZoomOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonModuleZoomOut.Click
         Dim A, B, C As Single
         A = BlocksDat(idCurrentModuleMainForm, 3)
         B = BlocksDat(idCurrentModuleMainForm, 4)
@@ -240,21 +240,21 @@ Partial Public Class VIPMainForm
 
     End Sub
     Private Sub DataGridView2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView2.MouseLeave
-        LabelToolTipDatgridview2.Text = "Cost/Flow Matrix Elements Input: To display full matrix click here .... "
+        LabelToolTipDataGridView2.Text = "Cost/Flow Matrix Elements Input: To display full matrix click here .... "
     End Sub
     Private Sub PictureBoxBanner_MouseMove(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBoxBanner.MouseMove
         PictureBoxBanner.Image = PictureBoxStoreVIPBanner.Image
 
     End Sub
-    Friend Sub LabelToolTipDatgridview2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelToolTipDatgridview2.Click
+    Friend Sub LabelToolTipDataGridView2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelToolTipDataGridView2.Click
         ' The label is hidden in output mode, so clicks are ignored there.
-        If Not (LabelToolTipDatgridview2.Visible) Then Exit Sub
+        If Not (LabelToolTipDataGridView2.Visible) Then Exit Sub
         ' The matrix screen needs at least two modules.
         If Nblocks < 2 Then
             MsgBox("You need at least 2 modules to display the matrix")
             Exit Sub
         End If
-        Label1.Text = ConSym
+        LabelConSym.Text = ConSym
         VIPSplitContainer.CloseAllExceptMainForm()
         VIPSplitContainer.ResetAllLabels()
         Dim VIPMatrix As New VIPMatrix
@@ -270,7 +270,7 @@ Partial Public Class VIPMainForm
     Private Sub PictureBoxBanner_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 
     End Sub
-    Private Sub Button2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub buttonDistances_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         PictureBoxBanner.Image = My.Resources.BannerDistance
     End Sub
     Private Sub buttonPlacement_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -304,14 +304,14 @@ Partial Public Class VIPMainForm
         PictureBox1.Visible = False
         DataGridView2.Visible = False
         labelToolTipPictureBox.Visible = False
-        LabelToolTipDatgridview2.Visible = False
+        LabelToolTipDataGridView2.Visible = False
 
 
         ' The grid and module drawing are hidden above, before the optimized layout is drawn into
         ' its own picture box.
         DrawOptimalLayoutFrame9(DrawOptimalDisplay)
         OptimalDisplayTextValues()
-        LabelToolTipDatgridview2.Text = "Optimized Layout"
+        LabelToolTipDataGridView2.Text = "Optimized Layout"
     End Sub
     Private Sub RadioButtonInputMode_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonInputMode.CheckedChanged
 
@@ -482,7 +482,7 @@ Partial Public Class VIPMainForm
     Private Sub mnuImportModules_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         VIPImportModules.ShowDialog()
     End Sub
-    Friend Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Friend Sub mnuDisplayLayoutData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         ' An empty FileInVIP means no project file, so there is no output file to open.
         If FileInVIP = "" Then
@@ -500,7 +500,7 @@ Partial Public Class VIPMainForm
         End If
 
     End Sub
-    Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub buttonPreferences_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         ' Unlike the About and matrix screens, this one opens without closing the other embedded
         ' screens.

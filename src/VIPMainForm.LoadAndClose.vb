@@ -309,9 +309,9 @@ Partial Public Class VIPMainForm
         buttonGap = CType(((GroupBoxModuleControl.Height - (7 * buttonNext.Height)) / 8), Integer)
         buttonNext.Top = buttonGap + 5
         buttonPrev.Top = buttonNext.Top + buttonNext.Height + buttonGap
-        ButtonModuleZoomOut.Top = buttonPrev.Top + buttonPrev.Height + buttonGap
-        Button3.Top = ButtonModuleZoomOut.Top + ButtonModuleZoomOut.Height + buttonGap
-        buttonZoomAll.Top = Button3.Top + Button3.Height + buttonGap
+        ButtonModuleZoomIn.Top = buttonPrev.Top + buttonPrev.Height + buttonGap
+        ButtonModuleZoomOut.Top = ButtonModuleZoomIn.Top + ButtonModuleZoomIn.Height + buttonGap
+        buttonZoomAll.Top = ButtonModuleZoomOut.Top + ButtonModuleZoomOut.Height + buttonGap
         buttonDelete.Top = buttonZoomAll.Top + buttonZoomAll.Height + buttonGap
         ButtonCreate.Top = buttonDelete.Top + buttonDelete.Height + buttonGap
 
@@ -346,9 +346,9 @@ Partial Public Class VIPMainForm
 
         p.X = DataGridView2.Location.X
         p.Y = labelToolTipPictureBox.Location.Y
-        LabelToolTipDatgridview2.Location = p
-        LabelToolTipDatgridview2.Width = DataGridView2.Width
-        LabelToolTipDatgridview2.Height = labelToolTipPictureBox.Height
+        LabelToolTipDataGridView2.Location = p
+        LabelToolTipDataGridView2.Width = DataGridView2.Width
+        LabelToolTipDataGridView2.Height = labelToolTipPictureBox.Height
 
         ' pictureOptimized takes the right column at the same size as the group, covering
         ' DataGridView2.
@@ -389,8 +389,8 @@ Partial Public Class VIPMainForm
 
         ButtonExpandDataGrid.Text = "Hide Banner"
         ' Places the button inside the right end of the DataGridView2 caption, 2 px from its edge.
-        p.X = LabelToolTipDatgridview2.Location.X + LabelToolTipDatgridview2.Width - 2 - buttonDisplayFullMatrix.Width
-        p.Y = LabelToolTipDatgridview2.Location.Y + 1
+        p.X = LabelToolTipDataGridView2.Location.X + LabelToolTipDataGridView2.Width - 2 - buttonDisplayFullMatrix.Width
+        p.Y = LabelToolTipDataGridView2.Location.Y + 1
         buttonDisplayFullMatrix.Location = p
 
 

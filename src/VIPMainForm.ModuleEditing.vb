@@ -208,7 +208,7 @@ Partial Public Class VIPMainForm
         PictureBox1.Visible = True
         DataGridView2.Visible = True
         labelToolTipPictureBox.Visible = True
-        LabelToolTipDatgridview2.Visible = True
+        LabelToolTipDataGridView2.Visible = True
 
         ' Val returns 0 for text that does not start with a number.
         SnapIncrement = Val(textGridsize.Text)
@@ -217,7 +217,7 @@ Partial Public Class VIPMainForm
 
 
         ' *** Assign value to text string in LabelToolTipDataGridView2
-        LabelToolTipDatgridview2.Text = "Cost/Flow Matrix Elements Input: To display full matrix click here .... "
+        LabelToolTipDataGridView2.Text = "Cost/Flow Matrix Elements Input: To display full matrix click here .... "
     End Sub
 
 
@@ -418,7 +418,7 @@ Partial Public Class VIPMainForm
 
     ' This code was in HModulePreferences_Form.vb
     Private Sub ButtonCreate_Click(sender As Object, e As EventArgs) Handles ButtonCreate.Click
-        Timer2.Enabled = False
+        TimerSoftModule.Enabled = False
         CreateModule()
         ' The new module is the last one and becomes the current module.
         idCurrentModuleMainForm = Nblocks

@@ -285,7 +285,7 @@ Partial Public Class VIPMainForm
         ' Column 16 equal to 0 draws a fixed rectangle. Any other value goes to the soft display,
         ' which needs both aspect ratio bounds (columns 10 and 11) to be at least 0.001.
         If BlocksDat(idCurrentModuleMainForm, 16) = 0 Then
-            Timer2.Enabled = False
+            TimerSoftModule.Enabled = False
             Draw.Clear()
             PictureBox1.Invalidate()
             Draw.penColor = Color.RosyBrown
@@ -325,7 +325,7 @@ Partial Public Class VIPMainForm
 			Exit Sub
 		End If
 		'-------------------
-		Label1.Text = ConSym ' (1 or 0) Since the message label may sometimes get changed in subroutine
+		LabelConSym.Text = ConSym ' (1 or 0) Since the message label may sometimes get changed in subroutine
 		VIPSplitContainer.CloseAllExceptMainForm()
 		VIPSplitContainer.ResetAllLabels()
 		Dim myMatrixForm As New VIPMatrix
@@ -414,10 +414,10 @@ Partial Public Class VIPMainForm
                 PictureBoxInstance.Style = System.Drawing.Drawing2D.DashStyle.Dot
                 PictureBoxInstance.Rectangle(ULCBOUPX, ULCBOUPY, BRCLOWX, BRCLOWY)
                 PictureBoxInstance.Style = System.Drawing.Drawing2D.DashStyle.Solid
-                PictureBoxInstance.fillColor = System.Drawing.Brushes.Gainsboro
+                PictureBoxInstance.fillBrush = System.Drawing.Brushes.Gainsboro
                 PictureBoxInstance.RectangleF(ULCKX, ULCKY, BRCKX, BRCKY)
             Else
-                PictureBoxInstance.fillColor = System.Drawing.Brushes.LightPink
+                PictureBoxInstance.fillBrush = System.Drawing.Brushes.LightPink
                 PictureBoxInstance.RectangleF(ULCKX, ULCKY, BRCKX, BRCKY)
             End If
             PictureBoxInstance.lineWidth = 1
@@ -476,7 +476,7 @@ Partial Public Class VIPMainForm
             RadioButtonOutputMode.Checked = True
         Else
             labelToolTipPictureBox.Visible = False
-            LabelToolTipDatgridview2.Visible = False
+            LabelToolTipDataGridView2.Visible = False
         End If
     End Sub
 

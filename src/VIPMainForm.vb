@@ -62,7 +62,7 @@ Partial Public Class VIPMainForm
     Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents labelUnderRALBEVOBanner As System.Windows.Forms.Label
-    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents TimerSoftModule As System.Windows.Forms.Timer
     Friend WithEvents toolTipMain As System.Windows.Forms.ToolTip
     Friend WithEvents groupOptimizationDetails As System.Windows.Forms.GroupBox
     Friend WithEvents PictureBoxBanner As System.Windows.Forms.PictureBox

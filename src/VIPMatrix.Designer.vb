@@ -45,7 +45,7 @@ Partial Class VIPMatrix
         Me.OptionImportElementByElement = New System.Windows.Forms.RadioButton()
         Me.OptionImportLowerTriangle = New System.Windows.Forms.RadioButton()
         Me.OptionImportUpperTriangle = New System.Windows.Forms.RadioButton()
-        Me.Option60 = New System.Windows.Forms.RadioButton()
+        Me.OptionImportFullMatrix = New System.Windows.Forms.RadioButton()
         Me.GroupBox1MatrixType = New System.Windows.Forms.GroupBox()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.GroupBox2InputOptions = New System.Windows.Forms.GroupBox()
@@ -281,7 +281,7 @@ Partial Class VIPMatrix
         Me.GroupBox3Import.Controls.Add(Me.OptionImportElementByElement)
         Me.GroupBox3Import.Controls.Add(Me.OptionImportLowerTriangle)
         Me.GroupBox3Import.Controls.Add(Me.OptionImportUpperTriangle)
-        Me.GroupBox3Import.Controls.Add(Me.Option60)
+        Me.GroupBox3Import.Controls.Add(Me.OptionImportFullMatrix)
         Me.GroupBox3Import.Location = New System.Drawing.Point(1479, 759)
         Me.GroupBox3Import.Margin = New System.Windows.Forms.Padding(6)
         Me.GroupBox3Import.Name = "GroupBox3Import"
@@ -337,17 +337,17 @@ Partial Class VIPMatrix
         Me.OptionImportUpperTriangle.Text = "Upper Triangle"
         Me.OptionImportUpperTriangle.UseVisualStyleBackColor = True
         '
-        'Option60
+        'OptionImportFullMatrix
         '
-        Me.Option60.AutoSize = True
-        Me.Option60.Location = New System.Drawing.Point(16, 80)
-        Me.Option60.Margin = New System.Windows.Forms.Padding(6)
-        Me.Option60.Name = "Option60"
-        Me.Option60.Size = New System.Drawing.Size(149, 29)
-        Me.Option60.TabIndex = 3
-        Me.Option60.TabStop = True
-        Me.Option60.Text = "Full Matrix "
-        Me.Option60.UseVisualStyleBackColor = True
+        Me.OptionImportFullMatrix.AutoSize = True
+        Me.OptionImportFullMatrix.Location = New System.Drawing.Point(16, 80)
+        Me.OptionImportFullMatrix.Margin = New System.Windows.Forms.Padding(6)
+        Me.OptionImportFullMatrix.Name = "OptionImportFullMatrix"
+        Me.OptionImportFullMatrix.Size = New System.Drawing.Size(149, 29)
+        Me.OptionImportFullMatrix.TabIndex = 3
+        Me.OptionImportFullMatrix.TabStop = True
+        Me.OptionImportFullMatrix.Text = "Full Matrix "
+        Me.OptionImportFullMatrix.UseVisualStyleBackColor = True
         '
         'GroupBox1MatrixType
         '
@@ -525,7 +525,7 @@ Partial Class VIPMatrix
     Friend WithEvents OptionImportElementByElement As System.Windows.Forms.RadioButton
     Friend WithEvents OptionImportLowerTriangle As System.Windows.Forms.RadioButton
     Friend WithEvents OptionImportUpperTriangle As System.Windows.Forms.RadioButton
-    Friend WithEvents Option60 As System.Windows.Forms.RadioButton
+    Friend WithEvents OptionImportFullMatrix As System.Windows.Forms.RadioButton
     Friend WithEvents GroupBox1MatrixType As System.Windows.Forms.GroupBox
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents GroupBox2InputOptions As System.Windows.Forms.GroupBox

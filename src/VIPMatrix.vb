@@ -281,7 +281,7 @@ Public Class VIPMatrix
     End Sub
 
 
-    Private Sub Option60_Click(sender As Object, e As EventArgs) Handles Option60.Click
+    Private Sub OptionImportFullMatrix_Click(sender As Object, e As EventArgs) Handles OptionImportFullMatrix.Click
         PictureBanner.Image = PictureFullMatrix.Image
 
     End Sub
@@ -664,7 +664,7 @@ Public Class VIPMatrix
             K = K + 1
             ' Row K gets one value per field. Fields beyond Nblocks are dropped by the bounds
             ' check in ConUpdate. The import stops after Nblocks rows.
-            If Option60.Checked Then
+            If OptionImportFullMatrix.Checked Then
                 For J = 1 To MaxColNumber
                     VV = Val(TempArray(J - 1))
                     If K = J Then VV = 0.0
@@ -798,7 +798,7 @@ Public Class VIPMatrix
     End Sub
 
     Private Sub GroupBox3Import_MouseMove(sender As Object, e As MouseEventArgs) Handles GroupBox3Import.MouseMove
-        If Option60.Checked = True Then PictureBanner.Image = PictureFullMatrix.Image
+        If OptionImportFullMatrix.Checked = True Then PictureBanner.Image = PictureFullMatrix.Image
         If OptionImportUpperTriangle.Checked = True Then PictureBanner.Image = PictureUpperTriangle.Image
         If OptionImportLowerTriangle.Checked = True Then PictureBanner.Image = PictureLowerTriangle.Image
         If OptionImportElementByElement.Checked = True Then PictureBanner.Image = PictureElementByElement.Image

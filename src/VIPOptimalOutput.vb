@@ -515,10 +515,10 @@ Public Class VIPOptimalOutput
                 DrawOptimalOutput.Style = Drawing2D.DashStyle.Dot
                 DrawOptimalOutput.Rectangle(XC1, YC1, XC2, YC2)
                 DrawOptimalOutput.Style = Drawing2D.DashStyle.Solid
-                DrawOptimalOutput.fillColor = Brushes.Gainsboro
+                DrawOptimalOutput.fillBrush = Brushes.Gainsboro
                 DrawOptimalOutput.RectangleF(xllM, yllM, xurM, yurM)
             Else 'fixed module
-                DrawOptimalOutput.fillColor = Brushes.LightPink
+                DrawOptimalOutput.fillBrush = Brushes.LightPink
                 DrawOptimalOutput.RectangleF(xllM, yllM, xurM, yurM)
             End If
             DrawOptimalOutput.lineWidth = 1
@@ -601,9 +601,9 @@ Public Class VIPOptimalOutput
                     DrawOptimalOutput.RectangleF(Xll, Yll, XurM, YurM)
                 Else
                     DrawOptimalOutput.penColor = Color.Black
-                    DrawOptimalOutput.fillColor = Brushes.Khaki
+                    DrawOptimalOutput.fillBrush = Brushes.Khaki
                     DrawOptimalOutput.RectangleF(Xll, Yll, XurM, YurM)
-                    DrawOptimalOutput.fillColor = Brushes.Gainsboro
+                    DrawOptimalOutput.fillBrush = Brushes.Gainsboro
                 End If
                 DrawOptimalOutput.penColor = Color.Black
                 DrawOptimalOutput.Rectangle(Xll, Yll, XurM, YurM)
@@ -816,7 +816,7 @@ Public Class VIPOptimalOutput
                     XYcen(IBUSOptDisplay, 1) = dx + XYcen(IBUSOptDisplay, 1)
                     XYcen(IBUSOptDisplay, 2) = dy + XYcen(IBUSOptDisplay, 2)
             End Select
-            NOverlapped = OvelappingModuleID(IBUSOptDisplay)
+            NOverlapped = OverlappingModuleID(IBUSOptDisplay)
             If NOverlapped = 0 Then
                 ReDisplayOptimalLayoutData()
                 ReScaleRequired = False
@@ -911,7 +911,7 @@ Public Class VIPOptimalOutput
         ' The step is read from TextBoxMove. An overlapping result is undone, so the module stays
         ' where it was.
         XYcen(IBUSOptDisplay, 1) = XYcen(IBUSOptDisplay, 1) - Val(TextBoxMove.Text)
-        If OvelappingModuleID(IBUSOptDisplay) = 0 Then
+        If OverlappingModuleID(IBUSOptDisplay) = 0 Then
             ReDisplayOptimalLayoutData()
         Else
             MsgBox("This move is not feasible. It will cause overlap of modules.")
@@ -934,8 +934,8 @@ Public Class VIPOptimalOutput
         cc = XYcen(IBUSOptDisplay, 2)
         ' Up increases y; the drawing uses y-up coordinates.
         XYcen(IBUSOptDisplay, 2) = XYcen(IBUSOptDisplay, 2) + Val(TextBoxMove.Text)
-        OvLap = OvelappingModuleID(IBUSOptDisplay)
-        If OvelappingModuleID(IBUSOptDisplay) = 0 Then
+        OvLap = OverlappingModuleID(IBUSOptDisplay)
+        If OverlappingModuleID(IBUSOptDisplay) = 0 Then
             ReDisplayOptimalLayoutData()
         Else
             MsgBox("This move is not feasible. It will cause overlap of modules.")
@@ -958,7 +958,7 @@ Public Class VIPOptimalOutput
         End If
         cc = XYcen(IBUSOptDisplay, 1)
         XYcen(IBUSOptDisplay, 1) = XYcen(IBUSOptDisplay, 1) + Val(TextBoxMove.Text)
-        If OvelappingModuleID(IBUSOptDisplay) = 0 Then
+        If OverlappingModuleID(IBUSOptDisplay) = 0 Then
             ReDisplayOptimalLayoutData()
         Else
             MsgBox("This move is not feasible. It will cause overlap of modules.")
@@ -981,7 +981,7 @@ Public Class VIPOptimalOutput
         End If
         cc = XYcen(IBUSOptDisplay, 2)
         XYcen(IBUSOptDisplay, 2) = XYcen(IBUSOptDisplay, 2) - Val(TextBoxMove.Text)
-        If OvelappingModuleID(IBUSOptDisplay) = 0 Then
+        If OverlappingModuleID(IBUSOptDisplay) = 0 Then
             ReDisplayOptimalLayoutData()
         Else
             MsgBox("This move is not feasible. It will cause overlap of modules.")
@@ -1063,7 +1063,7 @@ Public Class VIPOptimalOutput
             ' Both outputs are 0 when no overlap exists.
             I1 = I
             If BlocksDat(I1, 17) > 0 Then Continue For
-            I2 = OvelappingModuleID(I1)
+            I2 = OverlappingModuleID(I1)
             If I2 > 0 Then
                 Exit Sub
             End If

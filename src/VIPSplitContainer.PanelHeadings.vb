@@ -32,7 +32,7 @@ Partial Public Class VIPSplitContainer
         CloseAllExceptMainForm()
         ResetAllLabels()
         LabelDistanceBounds.BackColor = ColorBSelectedLabel
-        LabelDistanceBounds.ForeColor = ColorFselectedLabel
+        LabelDistanceBounds.ForeColor = ColorFSelectedLabel
         If Not (Nblocks > 1) Then
             MsgBox("Enter module properties for at least two modules before specifying the constraints.")
             ResetAllLabels()
@@ -187,7 +187,7 @@ PictureBoxDistanceNorm.MouseMove
         VIPMainForm.RadioButtonInputMode.Checked = True
     End Sub
 
-    Public Sub HideAllPannels()
+    Public Sub HideAllPanels()
         PanelConstraints.Hide()
         PanelOptimization.Hide()
         PanelHelp.Hide()
@@ -207,7 +207,7 @@ PictureBoxDistanceNorm.MouseMove
         If PanelAttributes.Visible Then
             PanelAttributes.Visible = False
         Else
-            HideAllPannels()
+            HideAllPanels()
             PanelAttributes.Visible = True
         End If
     End Sub
@@ -224,7 +224,7 @@ PictureBoxDistanceNorm.MouseMove
         If PanelConstraints.Visible Then
             PanelConstraints.Visible = False
         Else
-            HideAllPannels()
+            HideAllPanels()
             PanelConstraints.Visible = True
         End If
     End Sub
@@ -240,7 +240,7 @@ PictureBoxDistanceNorm.MouseMove
         If PanelOptimization.Visible Then
             PanelOptimization.Visible = False
         Else
-            HideAllPannels()
+            HideAllPanels()
             PanelOptimization.Visible = True
         End If
     End Sub
@@ -257,7 +257,7 @@ PictureBoxDistanceNorm.MouseMove
         If PanelFile.Visible Then
             PanelFile.Visible = False
         Else
-            HideAllPannels()
+            HideAllPanels()
             PanelFile.Visible = True
         End If
     End Sub
@@ -273,7 +273,7 @@ PictureBoxDistanceNorm.MouseMove
         If PanelHelp.Visible Then
             PanelHelp.Visible = False
         Else
-            HideAllPannels()
+            HideAllPanels()
             PanelHelp.Visible = True
         End If
     End Sub
@@ -289,7 +289,7 @@ PictureBoxDistanceNorm.MouseMove
         If PanelBenchmark.Visible Then
             PanelBenchmark.Visible = False
         Else
-            HideAllPannels()
+            HideAllPanels()
             PanelBenchmark.Visible = True
         End If
     End Sub
@@ -332,7 +332,7 @@ PictureBoxDistanceNorm.MouseMove
         CloseAllExceptMainForm()
         ResetAllLabels()
         LabelGenerateAR.BackColor = ColorBSelectedLabel
-        LabelGenerateAR.ForeColor = ColorFselectedLabel
+        LabelGenerateAR.ForeColor = ColorFSelectedLabel
         Dim frm As New VIPDiscreteAspectRatio
         LabelClicked = sender
         OpenDockedForm(frm)
@@ -354,7 +354,7 @@ PictureBoxDistanceNorm.MouseMove
         CloseAllExceptMainForm()
         ResetAllLabels()
         LabelImport.BackColor = ColorBSelectedLabel
-        LabelImport.ForeColor = ColorFselectedLabel
+        LabelImport.ForeColor = ColorFSelectedLabel
         Dim frm As New VIPImportModules
         LabelClicked = sender
         OpenDockedForm(frm)
@@ -373,7 +373,7 @@ PictureBoxDistanceNorm.MouseMove
             CloseAllExceptMainForm()
             ResetAllLabels()
             LabelPadding.BackColor = ColorBSelectedLabel
-            LabelPadding.ForeColor = ColorFselectedLabel
+            LabelPadding.ForeColor = ColorFSelectedLabel
             Dim frm As New VIPModulePadding
             LabelClicked = sender
             OpenDockedForm(frm)

@@ -37,7 +37,7 @@ Partial Public Class VIPSplitContainer
         Call CloseAllExceptMainForm()
         Call ResetAllLabels()
         LabelCopyRight.BackColor = ColorBSelectedLabel
-        LabelCopyRight.ForeColor = ColorFselectedLabel
+        LabelCopyRight.ForeColor = ColorFSelectedLabel
         AboutForm = New VIPAbout
         LabelClicked = sender
         Call OpenDockedForm(AboutForm)
@@ -49,7 +49,7 @@ Partial Public Class VIPSplitContainer
         Call CloseAllExceptMainForm()
         Call ResetAllLabels()
         LabelLicenseInfo.BackColor = ColorBSelectedLabel
-        LabelLicenseInfo.ForeColor = ColorFselectedLabel
+        LabelLicenseInfo.ForeColor = ColorFSelectedLabel
         LicenseForm = New VIPLicense
         ' An authorized licence always opens the licence form.
         If AuthorizationFlag = True Then
@@ -85,7 +85,7 @@ Partial Public Class VIPSplitContainer
         Call CloseAllExceptMainForm()
         Call ResetAllLabels()
         LabelPCIdentification.BackColor = ColorBSelectedLabel
-        LabelPCIdentification.ForeColor = ColorFselectedLabel
+        LabelPCIdentification.ForeColor = ColorFSelectedLabel
         ' The identifiers are read before the folder dialog opens, so they are gathered even if
         ' the user cancels.
         CPUID = GetCPUId()
@@ -118,7 +118,7 @@ Partial Public Class VIPSplitContainer
 
         Call CloseAllExceptMainForm()
         Call ResetAllLabels()
-        ' This label uses fixed colours instead of ColorBSelectedLabel and ColorFselectedLabel.
+        ' This label uses fixed colours instead of ColorBSelectedLabel and ColorFSelectedLabel.
         LabelAuthorize.BackColor = Color.FromArgb(100, 237, 252)
         LabelAuthorize.ForeColor = Color.Blue
         AuthorizeForm = New VIPAuthorize
@@ -131,31 +131,31 @@ Partial Public Class VIPSplitContainer
     ''' handlers call this first, then highlight their own label.
     ''' </summary>
     Sub ResetAllLabels()
-        LabelDistanceNorm.ForeColor = ColorFNotselectedLabel
-        LabelExport.ForeColor = ColorFNotselectedLabel
-        LabelPreference.ForeColor = ColorFNotselectedLabel
-        LabelGenerateAR.ForeColor = ColorFNotselectedLabel
-        LabelAnchor.ForeColor = ColorFNotselectedLabel
-        LabelPDPoints.ForeColor = ColorFNotselectedLabel
-        LabelPadding.ForeColor = ColorFNotselectedLabel
-        LabelMatrices.ForeColor = ColorFNotselectedLabel
-        LabelBoundaryConstraints.ForeColor = ColorFNotselectedLabel
-        LabelEnclosureAspectRatios.ForeColor = ColorFNotselectedLabel
-        LabelDistanceBounds.ForeColor = ColorFNotselectedLabel
-        LabelImport.ForeColor = ColorFNotselectedLabel
-        LabelCostType.ForeColor = ColorFNotselectedLabel
-        LabelDistanceNorm.ForeColor = ColorFNotselectedLabel
-        LabelAreaWeight.ForeColor = ColorFNotselectedLabel
-        LabelSeed.ForeColor = ColorFNotselectedLabel
-        LabelOptimize.ForeColor = ColorFNotselectedLabel
-        LabelAnalyze.ForeColor = ColorFNotselectedLabel
-        LabelPrintModuleProperties.ForeColor = ColorFNotselectedLabel
-        LabelPrintOutputData.ForeColor = ColorFNotselectedLabel
-        LabelPrintLayout.ForeColor = ColorFNotselectedLabel
-        LabelCopyRight.ForeColor = ColorFNotselectedLabel
-        LabelLicenseInfo.ForeColor = ColorFNotselectedLabel
-        LabelAuthorize.ForeColor = ColorFNotselectedLabel
-        LabelPCIdentification.ForeColor = ColorFNotselectedLabel
+        LabelDistanceNorm.ForeColor = ColorFNotSelectedLabel
+        LabelExport.ForeColor = ColorFNotSelectedLabel
+        LabelPreference.ForeColor = ColorFNotSelectedLabel
+        LabelGenerateAR.ForeColor = ColorFNotSelectedLabel
+        LabelAnchor.ForeColor = ColorFNotSelectedLabel
+        LabelPDPoints.ForeColor = ColorFNotSelectedLabel
+        LabelPadding.ForeColor = ColorFNotSelectedLabel
+        LabelMatrices.ForeColor = ColorFNotSelectedLabel
+        LabelBoundaryConstraints.ForeColor = ColorFNotSelectedLabel
+        LabelEnclosureAspectRatios.ForeColor = ColorFNotSelectedLabel
+        LabelDistanceBounds.ForeColor = ColorFNotSelectedLabel
+        LabelImport.ForeColor = ColorFNotSelectedLabel
+        LabelCostType.ForeColor = ColorFNotSelectedLabel
+        LabelDistanceNorm.ForeColor = ColorFNotSelectedLabel
+        LabelAreaWeight.ForeColor = ColorFNotSelectedLabel
+        LabelSeed.ForeColor = ColorFNotSelectedLabel
+        LabelOptimize.ForeColor = ColorFNotSelectedLabel
+        LabelAnalyze.ForeColor = ColorFNotSelectedLabel
+        LabelPrintModuleProperties.ForeColor = ColorFNotSelectedLabel
+        LabelPrintOutputData.ForeColor = ColorFNotSelectedLabel
+        LabelPrintLayout.ForeColor = ColorFNotSelectedLabel
+        LabelCopyRight.ForeColor = ColorFNotSelectedLabel
+        LabelLicenseInfo.ForeColor = ColorFNotSelectedLabel
+        LabelAuthorize.ForeColor = ColorFNotSelectedLabel
+        LabelPCIdentification.ForeColor = ColorFNotSelectedLabel
         ' Headings keep the header colour rather than the unselected label colour.
         LabelHeadingModuleAttributes.ForeColor = ColorFPanelHeader
         LabelHeadingConstraints.ForeColor = ColorFPanelHeader
@@ -163,7 +163,7 @@ Partial Public Class VIPSplitContainer
         LabelHeadingOutput.ForeColor = ColorFPanelHeader
         LabelHeadingLicense.ForeColor = ColorFPanelHeader
         LabelHeadingBenchmarks.ForeColor = ColorFPanelHeader
-        LabelHeadingHome.ForeColor = ColorFselectedLabel
+        LabelHeadingHome.ForeColor = ColorFSelectedLabel
 
         FlowLayoutPanel1.BackColor = ColorBNotSelectedLabel
         SplitContainer1.Panel1.BackColor = ColorBNotSelectedLabel
@@ -219,14 +219,14 @@ Partial Public Class VIPSplitContainer
         Call ResetAllLabels()
         Call CloseAllExceptMainForm()
         LabelHeadingHome.BackColor = ColorBSelectedLabel
-        LabelHeadingHome.ForeColor = ColorFselectedLabel
+        LabelHeadingHome.ForeColor = ColorFSelectedLabel
     End Sub
 
     Private Sub ToolStripButtonNew_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonNew.Click
         Call NewIconClicked()
         Call ResetAllLabels()
         LabelHeadingHome.BackColor = ColorBSelectedLabel
-        LabelHeadingHome.ForeColor = ColorFselectedLabel
+        LabelHeadingHome.ForeColor = ColorFSelectedLabel
     End Sub
 
     Private Sub ToolStripButtonOpen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonOpen.Click
@@ -530,7 +530,7 @@ Partial Public Class VIPSplitContainer
         Call CloseAllExceptMainForm()
         Call ResetAllLabels()
         LabelPreference.BackColor = ColorBSelectedLabel
-        LabelPreference.ForeColor = ColorFselectedLabel
+        LabelPreference.ForeColor = ColorFSelectedLabel
         ModulePreferencesForm = New VIPModulePreferences
         LabelClicked = sender
         Call OpenDockedForm(ModulePreferencesForm)

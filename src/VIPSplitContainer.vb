@@ -32,7 +32,7 @@ Partial Public Class VIPSplitContainer
         ResetAllLabels()
 
         LabelOptimize.BackColor = ColorBSelectedLabel
-        LabelOptimize.ForeColor = ColorFselectedLabel
+        LabelOptimize.ForeColor = ColorFSelectedLabel
 
         Dim TimerOptimizationClock As New System.Windows.Forms.Timer
         Dim TimeStart As Date = Nothing
@@ -454,7 +454,7 @@ Partial Public Class VIPSplitContainer
                 VIPMainForm.groupOptimizationDetails.Visible = True
                 VIPMainForm.pictureOptimized.Visible = True
                 VIPMainForm.labelToolTipPictureBox.Visible = False
-                VIPMainForm.LabelToolTipDatgridview2.Visible = False
+                VIPMainForm.LabelToolTipDataGridView2.Visible = False
 
                 VIPMainForm.DrawOptimalLayoutFrame9(VIPMainForm.DrawOptimalDisplay)
 
@@ -479,7 +479,7 @@ Partial Public Class VIPSplitContainer
                 MatrixHasBeenModified = False
 
                 LabelHeadingHome.BackColor = Color.Transparent
-                LabelHeadingHome.ForeColor = ColorFNotselectedLabel
+                LabelHeadingHome.ForeColor = ColorFNotSelectedLabel
 
         End Select
 
@@ -563,21 +563,21 @@ Partial Public Class VIPSplitContainer
     Private Sub LabelEnclosureAspectRatios_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelEnclosureAspectRatios.Click
         CloseAllExceptMainForm()
         LabelClicked = LabelEnclosureAspectRatios
-        VIPMainForm.buttonDistances_Click(sender, e)
+        VIPMainForm.buttonConstraints_Click(sender, e)
     End Sub
 
     Private Sub LabelExport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelExport.Click
         CloseAllExceptMainForm()
         ResetAllLabels()
         LabelExport.BackColor = ColorBSelectedLabel
-        LabelExport.ForeColor = ColorFselectedLabel
+        LabelExport.ForeColor = ColorFSelectedLabel
         LabelClicked = LabelExport
         OpenDockedForm(New VIPExport)
     End Sub
 
     Private Sub LabelPrintOutputData_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelPrintOutputData.Click
         ResetAllLabels()
-        VIPMainForm.MenuItem10_Click(sender, e)
+        VIPMainForm.mnuDisplayLayoutData_Click(sender, e)
     End Sub
 
     Private Sub LabelPrintModuleProperties_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelPrintModuleProperties.Click
@@ -586,7 +586,7 @@ Partial Public Class VIPSplitContainer
 
     Private Sub LabelMatrices_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelMatrices.Click
         LabelClicked = LabelMatrices
-        VIPMainForm.LabelToolTipDatgridview2_Click(sender, e)
+        VIPMainForm.LabelToolTipDataGridView2_Click(sender, e)
     End Sub
 
 End Class 'VIPSplitContainer

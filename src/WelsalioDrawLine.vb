@@ -29,7 +29,7 @@ Public Class WelsalioDrawLine
     Public penColor As Color = Color.Black
     Public Style As Drawing2D.DashStyle = Drawing2D.DashStyle.Solid
     Public lineWidth As Integer = 2
-    Public fillColor As Brush = Brushes.Black
+    Public fillBrush As Brush = Brushes.Black
     Public stringBrush As Brush = Brushes.Black
     Public drawPenR As Pen
 
@@ -187,7 +187,7 @@ Public Class WelsalioDrawLine
         rectF.Height = height
 
         ' Draw a rectangle on the image
-        graFix.FillRectangle(fillColor, rectF)
+        graFix.FillRectangle(fillBrush, rectF)
         drawPen.Dispose()
     End Sub
 

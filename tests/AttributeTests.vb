@@ -100,7 +100,7 @@ Public Class AttributeTests
         grid.EditingControl.Text = "2.5"
         grid.EndEdit()
         ClickOn(frm.OptionFlow)
-        ClickOn(frm.Option60)
+        ClickOn(frm.OptionImportFullMatrix)
         Dim csv = Path.Combine(Path.GetTempPath(), "vipflow.CSV")
         File.WriteAllText(csv, "0,4,2" & vbLf & "4,0,5" & vbLf & "2,5,0" & vbLf)
         Dim said = Answering(Sub() frm.ButtonImport.PerformClick(), Sub(f) TypeFileName(f, csv))

@@ -41,7 +41,7 @@ Public Class OptimizeTests
         Dim inp = File.ReadAllLines(inpFile)
         For k = 1 To 3
             Assert.Equal(BlocksDat(k, 3), XYdim(k, 1))
-            Assert.Equal(0, OvelappingModuleID(k))
+            Assert.Equal(0, OverlappingModuleID(k))
             Assert.StartsWith(k & ",", inp(5 + 2 * k))
         Next
     End Sub
@@ -80,7 +80,7 @@ Public Class OptimizeTests
             Assert.Equal(10.0!, XYcen(3, 1) - XYdim(3, 1) / 2)
             Assert.Equal(5.0!, XYcen(3, 2) - XYdim(3, 2) / 2)
             For k = 1 To 5
-                Assert.Equal(0, OvelappingModuleID(k))
+                Assert.Equal(0, OverlappingModuleID(k))
             Next
         Finally
             AuthorizationFlag = flag : ProductText(10) = limit

@@ -155,7 +155,7 @@ Public Class ShellTests
     End Sub
 
     <Fact> Public Sub Headings_ShowTheirPanelsAndHomeClosesScreens()
-        Main.HideAllPannels()
+        Main.HideAllPanels()
         ClickOn(Main.LabelHeadingConstraints)
         Assert.True(Main.PanelConstraints.Visible)
         ClickOn(Main.LabelHeadingOptimization)
