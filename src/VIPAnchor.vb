@@ -599,10 +599,10 @@ EndOfLoop:
                 ForbiddenAreaModules(I) = ForbiddenAreaModulesTmp(I)
                 ' ComingFromOtherForm is True only during these four cell writes.
                 ComingFromOtherForm = True
-                VIPMainForm.DataGridView1(6, I - 1).Value = BlocksDatTmp(I, 1)
-                VIPMainForm.DataGridView1(7, I - 1).Value = BlocksDatTmp(I, 2)
-                VIPMainForm.DataGridView1(4, I - 1).Value = BlocksDatTmp(I, 3)
-                VIPMainForm.DataGridView1(5, I - 1).Value = BlocksDatTmp(I, 4)
+                VIPMainForm.DataGridViewModules(6, I - 1).Value = BlocksDatTmp(I, 1)
+                VIPMainForm.DataGridViewModules(7, I - 1).Value = BlocksDatTmp(I, 2)
+                VIPMainForm.DataGridViewModules(4, I - 1).Value = BlocksDatTmp(I, 3)
+                VIPMainForm.DataGridViewModules(5, I - 1).Value = BlocksDatTmp(I, 4)
                 ComingFromOtherForm = False
             End If
         Next I

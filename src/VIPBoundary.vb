@@ -310,7 +310,7 @@ Public Class VIPBoundary
         Next
         BoundaryHasBeenModified = True
         ProjectSaved = False
-        If VIPMainForm.RadioButtonOutputMode.Checked Then VIPMainForm.DrawOptimalLayoutFrame9(VIPMainForm.DrawOptimalDisplay)
+        If VIPMainForm.RadioButtonOutputMode.Checked Then VIPMainForm.DrawOptimalLayout(VIPMainForm.DrawOptimalDisplay)
     End Sub
 
 End Class

@@ -47,7 +47,7 @@ Partial Public Class VIPMainForm
         FileInVIP = ""
         StartProject()
         '
-        PictureBox1.Cursor = Cursors.Arrow
+        PictureBoxModule.Cursor = Cursors.Arrow
         NColumnsExisting = 0
         NUsersColumn = 0
 
@@ -110,7 +110,7 @@ Partial Public Class VIPMainForm
         Title = "New Project "
         ProjectTitleText.Text = Title
         Draw.Clear()
-        PictureBox1.Invalidate()
+        PictureBoxModule.Invalidate()
 
     End Sub
 
@@ -162,7 +162,7 @@ Partial Public Class VIPMainForm
         LabelProjectFileDate.Text = "Saved: " & FileDateTime(FileInVIP)
         MsgBox("VIP-RALBEVO project data saved to:" & Chr(10) & FileInVIP)
 
-        PictureBox1.Cursor = Cursors.SizeAll
+        PictureBoxModule.Cursor = Cursors.SizeAll
         Me.Cursor = Cursors.Default
 
         Exit Sub
@@ -195,7 +195,7 @@ FileSaveErrorExit:
 
         DrawModule()
         'set the the corresponding row to idCurrentModuleMainForm to highlighted
-        DataGridView1.Rows(idCurrentModuleMainForm - 1).Selected = True
+        DataGridViewModules.Rows(idCurrentModuleMainForm - 1).Selected = True
 
     End Sub
 
@@ -211,7 +211,7 @@ FileSaveErrorExit:
 
         DrawModule()
         'set the the corresponding row to idCurrentModuleMainForm to highlighted
-        DataGridView1.Rows(idCurrentModuleMainForm - 1).Selected = True
+        DataGridViewModules.Rows(idCurrentModuleMainForm - 1).Selected = True
 
     End Sub
 
@@ -250,7 +250,7 @@ FileSaveErrorExit:
             W = A / L
 
             Draw.Clear()
-            PictureBox1.Invalidate()
+            PictureBoxModule.Invalidate()
             Draw.penColor = Color.RosyBrown
             Draw.lineWidth = 1
             Draw.DrawGrid()
@@ -259,7 +259,7 @@ FileSaveErrorExit:
             Draw.lineWidth = 3
             Draw.Rectangle(0.0, 0.0, L, W)
             Draw.Text(CStr(idCurrentModuleMainForm), L / 2, W / 2)
-            PictureBox1.Invalidate()
+            PictureBoxModule.Invalidate()
 
 
             'decide to go to next point or to end frame generation
@@ -295,7 +295,7 @@ FileSaveErrorExit:
             W = A / L
 
             Draw.Clear()
-            PictureBox1.Invalidate()
+            PictureBoxModule.Invalidate()
             Draw.penColor = Color.RosyBrown
             Draw.lineWidth = 1
             Draw.DrawGrid()
@@ -303,7 +303,7 @@ FileSaveErrorExit:
             Draw.lineWidth = 3
             Draw.Rectangle(0.0, 0.0, L, W)
             Draw.Text(CStr(idCurrentModuleMainForm), L / 2, W / 2)
-            PictureBox1.Invalidate()
+            PictureBoxModule.Invalidate()
 
             'decide to go to next point or to end frame generation
             KK = KK - 1
@@ -350,7 +350,7 @@ FileSaveErrorExit:
         If RadioButtonInputMode.Checked Then
             'clean the grid and redraw
             Draw.Clear()
-            PictureBox1.Invalidate()
+            PictureBoxModule.Invalidate()
 
             Draw.penColor = Color.RosyBrown
             'draw grid will redraw the grid base gridSpacing
@@ -367,7 +367,7 @@ FileSaveErrorExit:
             End If
 
             DrawOptimalDisplay.gridSpacing = Val(textGridsize.Text)
-            DrawOptimalLayoutFrame9(DrawOptimalDisplay)
+            DrawOptimalLayout(DrawOptimalDisplay)
 
             OptimalDisplayTextValues()
 

@@ -39,7 +39,7 @@ Partial Public Class VIPMainForm
     Friend WithEvents labelOptimizedCost As System.Windows.Forms.Label
     Friend WithEvents pictureOptimized As System.Windows.Forms.PictureBox
     Friend WithEvents ButtonCreate As System.Windows.Forms.Button
-    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewModules As System.Windows.Forms.DataGridView
     Friend WithEvents LabelToolTipDataGrid As System.Windows.Forms.Label
     Friend WithEvents LabelProjectFileName As System.Windows.Forms.Label
     Friend WithEvents LabelProjectFileDate As System.Windows.Forms.Label
@@ -53,9 +53,9 @@ Partial Public Class VIPMainForm
     Friend WithEvents buttonDelete As System.Windows.Forms.Button
     Friend WithEvents buttonDisplayFullMatrix As System.Windows.Forms.Button
     Friend WithEvents LabelGrid As System.Windows.Forms.Label
-    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxModule As System.Windows.Forms.PictureBox
     Friend WithEvents labelToolTipPictureBox As System.Windows.Forms.Label
-    Friend WithEvents DataGridView2 As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewFlows As System.Windows.Forms.DataGridView
     Friend WithEvents LabelNoDataToDisplay As System.Windows.Forms.Label
     Friend WithEvents ButtonModuleZoomIn As System.Windows.Forms.Button
     Friend WithEvents ToolStrip As System.Windows.Forms.ToolStrip
@@ -81,7 +81,7 @@ Partial Public Class VIPMainForm
     Friend WithEvents PictureBoxGenerateARSet As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBoxStoreVIPPreference As System.Windows.Forms.PictureBox
     Friend WithEvents PanelModeSnapsizeEtc As System.Windows.Forms.Panel
-    Friend WithEvents LabelToolTipDataGridView2 As System.Windows.Forms.Label
+    Friend WithEvents LabelToolTipDataGridViewFlows As System.Windows.Forms.Label
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -116,7 +116,7 @@ Partial Public Class VIPMainForm
         Me.textEnclosingWidth = New System.Windows.Forms.Label()
         Me.labelEnclosingAR = New System.Windows.Forms.Label()
         Me.textEnclosingAR = New System.Windows.Forms.Label()
-        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxModule = New System.Windows.Forms.PictureBox()
         Me.PanelModeSnapsizeEtc = New System.Windows.Forms.Panel()
         Me.RadioButtonInputMode = New System.Windows.Forms.RadioButton()
         Me.RadioButtonOutputMode = New System.Windows.Forms.RadioButton()
@@ -126,10 +126,10 @@ Partial Public Class VIPMainForm
         Me.LabelYellowStatusBar = New System.Windows.Forms.Label()
         Me.LabelConSym = New System.Windows.Forms.Label()
         Me.buttonDisplayFullMatrix = New System.Windows.Forms.Button()
-        Me.LabelToolTipDataGridView2 = New System.Windows.Forms.Label()
+        Me.LabelToolTipDataGridViewFlows = New System.Windows.Forms.Label()
         Me.pictureOptimized = New System.Windows.Forms.PictureBox()
-        Me.DataGridView2 = New System.Windows.Forms.DataGridView()
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.DataGridViewFlows = New System.Windows.Forms.DataGridView()
+        Me.DataGridViewModules = New System.Windows.Forms.DataGridView()
         Me.LabelToolTipDataGrid = New System.Windows.Forms.Label()
         Me.LabelProjectFileName = New System.Windows.Forms.Label()
         Me.LabelProjectFileDate = New System.Windows.Forms.Label()
@@ -153,11 +153,11 @@ Partial Public Class VIPMainForm
         Me.GroupBoxModuleControl.SuspendLayout()
         Me.groupOptimizationDetails.SuspendLayout()
         Me.PanelOptimizationDetails.SuspendLayout()
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxModule, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelModeSnapsizeEtc.SuspendLayout()
         CType(Me.pictureOptimized, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.DataGridView2, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataGridViewFlows, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataGridViewModules, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBoxVIPLogo, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBoxBanner, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBoxStoreVIPBanner, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -338,11 +338,11 @@ Partial Public Class VIPMainForm
         Me.textEnclosingAR.Name = "textEnclosingAR"
         Me.textEnclosingAR.Size = New System.Drawing.Size(120, 20)
         '
-        'PictureBox1
+        'PictureBoxModule
         '
-        Me.PictureBox1.BackColor = System.Drawing.Color.White
-        Me.PictureBox1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBoxModule.BackColor = System.Drawing.Color.White
+        Me.PictureBoxModule.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PictureBoxModule.Name = "PictureBoxModule"
         '
         'PanelModeSnapsizeEtc
         '
@@ -412,11 +412,11 @@ Partial Public Class VIPMainForm
         Me.buttonDisplayFullMatrix.Name = "buttonDisplayFullMatrix"
         Me.buttonDisplayFullMatrix.Size = New System.Drawing.Size(23, 23)
         '
-        'LabelToolTipDataGridView2
+        'LabelToolTipDataGridViewFlows
         '
-        Me.LabelToolTipDataGridView2.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.LabelToolTipDataGridView2.Name = "LabelToolTipDataGridView2"
-        Me.LabelToolTipDataGridView2.Text = "Cost/Flow Matrix Elements Input: To display full matrix click here .... "
+        Me.LabelToolTipDataGridViewFlows.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.LabelToolTipDataGridViewFlows.Name = "LabelToolTipDataGridViewFlows"
+        Me.LabelToolTipDataGridViewFlows.Text = "Cost/Flow Matrix Elements Input: To display full matrix click here .... "
         '
         'pictureOptimized
         '
@@ -424,17 +424,17 @@ Partial Public Class VIPMainForm
         Me.pictureOptimized.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.pictureOptimized.Name = "pictureOptimized"
         '
-        'DataGridView2
+        'DataGridViewFlows
         '
-        Me.DataGridView2.AllowUserToAddRows = False
-        Me.DataGridView2.AllowUserToDeleteRows = False
-        Me.DataGridView2.Name = "DataGridView2"
+        Me.DataGridViewFlows.AllowUserToAddRows = False
+        Me.DataGridViewFlows.AllowUserToDeleteRows = False
+        Me.DataGridViewFlows.Name = "DataGridViewFlows"
         '
-        'DataGridView1
+        'DataGridViewModules
         '
-        Me.DataGridView1.AllowUserToAddRows = False
-        Me.DataGridView1.AllowUserToDeleteRows = False
-        Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridViewModules.AllowUserToAddRows = False
+        Me.DataGridViewModules.AllowUserToDeleteRows = False
+        Me.DataGridViewModules.Name = "DataGridViewModules"
         '
         'LabelToolTipDataGrid
         '
@@ -521,17 +521,17 @@ Partial Public Class VIPMainForm
         Me.Controls.Add(Me.LabelGrid)
         Me.Controls.Add(Me.LabelNoDataToDisplay)
         Me.Controls.Add(Me.groupOptimizationDetails)
-        Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.PictureBoxModule)
         Me.Controls.Add(Me.buttonDisplayFullMatrix)
-        Me.Controls.Add(Me.LabelToolTipDataGridView2)
+        Me.Controls.Add(Me.LabelToolTipDataGridViewFlows)
         Me.Controls.Add(Me.pictureOptimized)
-        Me.Controls.Add(Me.DataGridView2)
+        Me.Controls.Add(Me.DataGridViewFlows)
         Me.Controls.Add(Me.PanelModeSnapsizeEtc)
         Me.Controls.Add(Me.labelToolTipPictureBox)
         Me.Controls.Add(Me.ProjectTitleText)
         Me.Controls.Add(Me.LabelProjectTitleCaption)
         Me.Controls.Add(Me.ToolStrip)
-        Me.Controls.Add(Me.DataGridView1)
+        Me.Controls.Add(Me.DataGridViewModules)
         Me.Controls.Add(Me.LabelToolTipDataGrid)
         Me.Controls.Add(Me.LabelProjectFileName)
         Me.Controls.Add(Me.LabelProjectFileDate)
@@ -547,12 +547,12 @@ Partial Public Class VIPMainForm
         Me.GroupBoxModuleControl.ResumeLayout(False)
         Me.groupOptimizationDetails.ResumeLayout(False)
         Me.PanelOptimizationDetails.ResumeLayout(False)
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxModule, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PanelModeSnapsizeEtc.ResumeLayout(False)
         Me.PanelModeSnapsizeEtc.PerformLayout()
         CType(Me.pictureOptimized, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.DataGridView2, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DataGridViewFlows, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DataGridViewModules, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBoxVIPLogo, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBoxBanner, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBoxStoreVIPBanner, System.ComponentModel.ISupportInitialize).EndInit()

@@ -6,17 +6,17 @@ Partial Public Class VIPMainForm
     ''' Runs only for a value the user typed into the flow (2) or unit cost (3) column. Rows loaded
     ''' by code set ReturnFromDataChange and are skipped.
     ''' </summary>
-    Private Sub DataGridView2_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles DataGridView2.CellValidating
+    Private Sub DataGridViewFlows_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles DataGridViewFlows.CellValidating
         If Me.ReturnFromDataChange Then
             Exit Sub
         End If
         If e.ColumnIndex <= 1 Or e.ColumnIndex > 3 Then Return
-        Dim c As DataGridViewCell = DataGridView2(e.ColumnIndex, e.RowIndex)
+        Dim c As DataGridViewCell = DataGridViewFlows(e.ColumnIndex, e.RowIndex)
         If c.IsInEditMode = False Then Exit Sub
         Dim c1 As DataGridViewCell, c2 As DataGridViewCell, c3 As Control
-        c1 = DataGridView2(0, e.RowIndex)
-        c2 = DataGridView2(1, e.RowIndex)
-        c3 = DataGridView2.EditingControl
+        c1 = DataGridViewFlows(0, e.RowIndex)
+        c2 = DataGridViewFlows(1, e.RowIndex)
+        c3 = DataGridViewFlows.EditingControl
         ' A non-numeric entry is not rejected. The editor text is put back to the stored matrix
         ' value for the (from, to) pair held in columns 0 and 1.
         If Not (ValidateNumeric(c3.Text)) Then
@@ -33,21 +33,21 @@ Partial Public Class VIPMainForm
     ''' Writes the edited value back into the module-pair matrices, so the grid and matrices stay in
     ''' step.
     ''' </summary>
-    Private Sub DataGridView2_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellValueChanged
+    Private Sub DataGridViewFlows_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewFlows.CellValueChanged
 
         If Me.ReturnFromDataChange Then
             Exit Sub
         End If
         ' Edits are ignored until the grid holds at least Nblocks rows. This keeps a partly filled
         ' grid from writing to the matrices.
-        If DataGridView2.RowCount < Nblocks Then Exit Sub
+        If DataGridViewFlows.RowCount < Nblocks Then Exit Sub
         Dim c1 As DataGridViewCell, c2 As DataGridViewCell, c3 As DataGridViewCell
-        c1 = DataGridView2(e.ColumnIndex, e.RowIndex)
-        c2 = DataGridView2(0, e.RowIndex)
-        c3 = DataGridView2(1, e.RowIndex)
+        c1 = DataGridViewFlows(e.ColumnIndex, e.RowIndex)
+        c2 = DataGridViewFlows(0, e.RowIndex)
+        c3 = DataGridViewFlows(1, e.RowIndex)
         ' Val reads only the leading number, so text that is not a number is stored as 0.
-        If e.ColumnIndex = 2 Then MatrixFlow(c2.Value, c3.Value) = Val(DataGridView2(e.ColumnIndex, e.RowIndex).Value)
-        If e.ColumnIndex = 3 Then MatrixUnit(c2.Value, c3.Value) = Val(DataGridView2(e.ColumnIndex, e.RowIndex).Value)
+        If e.ColumnIndex = 2 Then MatrixFlow(c2.Value, c3.Value) = Val(DataGridViewFlows(e.ColumnIndex, e.RowIndex).Value)
+        If e.ColumnIndex = 3 Then MatrixUnit(c2.Value, c3.Value) = Val(DataGridViewFlows(e.ColumnIndex, e.RowIndex).Value)
         ' Cost is rebuilt on every change from the stored flow and unit cost. For example, flow 4
         ' with unit cost 2.5 gives a cost of 10.
         MatrixCost(c2.Value, c3.Value) = MatrixFlow(c2.Value, c3.Value) * MatrixUnit(c2.Value, c3.Value)
@@ -133,34 +133,34 @@ Partial Public Class VIPMainForm
     End Sub
     Private Sub OptionCost0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
-    Private Sub DataGridView2_CellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView2.CellMouseMove
+    Private Sub DataGridViewFlows_CellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridViewFlows.CellMouseMove
 
         ' A negative row index is the column header. The text then describes the column, not a
         ' cell.
         If e.RowIndex < 0 Then
             Select Case e.ColumnIndex
                 Case 0
-                    LabelToolTipDataGridView2.Text = "This column shows the module ID from where the flow oroginates."
+                    LabelToolTipDataGridViewFlows.Text = "This column shows the module ID from where the flow oroginates."
                 Case 1
-                    LabelToolTipDataGridView2.Text = "This column shows the module ID to where the flow ends."
+                    LabelToolTipDataGridViewFlows.Text = "This column shows the module ID to where the flow ends."
                 Case 2
-                    LabelToolTipDataGridView2.Text = "This column shows the magnitude of flow."
+                    LabelToolTipDataGridViewFlows.Text = "This column shows the magnitude of flow."
                 Case 3
-                    LabelToolTipDataGridView2.Text = "This column shows the unit cost of flow."
+                    LabelToolTipDataGridViewFlows.Text = "This column shows the unit cost of flow."
                 Case 4
-                    LabelToolTipDataGridView2.Text = "This column shows the cost of flow C = F*U."
+                    LabelToolTipDataGridViewFlows.Text = "This column shows the cost of flow C = F*U."
             End Select
         Else
             PictureBoxBanner.Image = My.Resources.BannerFlowCostMatrices
             If Nblocks = 0 Then Return
             ' Row i holds the pair from the current module to module i + 1. The diagonal row is
             ' the module paired with itself.
-            If e.ColumnIndex = 2 And e.RowIndex + 1 = idCurrentModuleMainForm Then LabelToolTipDataGridView2.Text = "Flow from  a module to itself is always zero."
-            If e.ColumnIndex = 3 And e.RowIndex + 1 = idCurrentModuleMainForm Then LabelToolTipDataGridView2.Text = "Unit cost from a module to itself is always set to 1."
-            If e.ColumnIndex = 2 And Not (e.RowIndex + 1 = idCurrentModuleMainForm) Then LabelToolTipDataGridView2.Text = "Double-click this cell to modify Flow F(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ")"
-            If e.ColumnIndex = 3 And Not (e.RowIndex + 1 = idCurrentModuleMainForm) Then LabelToolTipDataGridView2.Text = "Double-click this cell to modify Unit Cost U(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ")"
-            If e.ColumnIndex = 4 Then LabelToolTipDataGridView2.Text = "Cost of Flow C(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ") = F(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ")*U(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ")"
-            If e.ColumnIndex < 2 Then LabelToolTipDataGridView2.Text = "This row shows flow data from Module " & Str(idCurrentModuleMainForm) & "  to " & Str(e.RowIndex + 1)
+            If e.ColumnIndex = 2 And e.RowIndex + 1 = idCurrentModuleMainForm Then LabelToolTipDataGridViewFlows.Text = "Flow from  a module to itself is always zero."
+            If e.ColumnIndex = 3 And e.RowIndex + 1 = idCurrentModuleMainForm Then LabelToolTipDataGridViewFlows.Text = "Unit cost from a module to itself is always set to 1."
+            If e.ColumnIndex = 2 And Not (e.RowIndex + 1 = idCurrentModuleMainForm) Then LabelToolTipDataGridViewFlows.Text = "Double-click this cell to modify Flow F(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ")"
+            If e.ColumnIndex = 3 And Not (e.RowIndex + 1 = idCurrentModuleMainForm) Then LabelToolTipDataGridViewFlows.Text = "Double-click this cell to modify Unit Cost U(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ")"
+            If e.ColumnIndex = 4 Then LabelToolTipDataGridViewFlows.Text = "Cost of Flow C(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ") = F(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ")*U(" & Str(idCurrentModuleMainForm) & "," & Str(e.RowIndex + 1) & ")"
+            If e.ColumnIndex < 2 Then LabelToolTipDataGridViewFlows.Text = "This row shows flow data from Module " & Str(idCurrentModuleMainForm) & "  to " & Str(e.RowIndex + 1)
 
         End If
 
@@ -236,19 +236,19 @@ Partial Public Class VIPMainForm
     End Sub
     Private Sub Label5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
-    Private Sub DataGridView2_CellMouseLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellMouseLeave
+    Private Sub DataGridViewFlows_CellMouseLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewFlows.CellMouseLeave
 
     End Sub
-    Private Sub DataGridView2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView2.MouseLeave
-        LabelToolTipDataGridView2.Text = "Cost/Flow Matrix Elements Input: To display full matrix click here .... "
+    Private Sub DataGridViewFlows_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridViewFlows.MouseLeave
+        LabelToolTipDataGridViewFlows.Text = "Cost/Flow Matrix Elements Input: To display full matrix click here .... "
     End Sub
     Private Sub PictureBoxBanner_MouseMove(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBoxBanner.MouseMove
         PictureBoxBanner.Image = PictureBoxStoreVIPBanner.Image
 
     End Sub
-    Friend Sub LabelToolTipDataGridView2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelToolTipDataGridView2.Click
+    Friend Sub LabelToolTipDataGridViewFlows_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelToolTipDataGridViewFlows.Click
         ' The label is hidden in output mode, so clicks are ignored there.
-        If Not (LabelToolTipDataGridView2.Visible) Then Exit Sub
+        If Not (LabelToolTipDataGridViewFlows.Visible) Then Exit Sub
         ' The matrix screen needs at least two modules.
         If Nblocks < 2 Then
             MsgBox("You need at least 2 modules to display the matrix")
@@ -265,7 +265,7 @@ Partial Public Class VIPMainForm
         VIPMatrix.Show()
         LoadFlowMatrixColumn()
     End Sub
-    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
+    Private Sub PictureBoxModule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxModule.Click
     End Sub
     Private Sub PictureBoxBanner_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 
@@ -298,20 +298,20 @@ Partial Public Class VIPMainForm
 
             Next I
         End If
-        DataGridView1.Rows(DataGridView1.CurrentRow.Index).Selected = False
+        DataGridViewModules.Rows(DataGridViewModules.CurrentRow.Index).Selected = False
         groupOptimizationDetails.Visible = True
         pictureOptimized.Visible = True
-        PictureBox1.Visible = False
-        DataGridView2.Visible = False
+        PictureBoxModule.Visible = False
+        DataGridViewFlows.Visible = False
         labelToolTipPictureBox.Visible = False
-        LabelToolTipDataGridView2.Visible = False
+        LabelToolTipDataGridViewFlows.Visible = False
 
 
         ' The grid and module drawing are hidden above, before the optimized layout is drawn into
         ' its own picture box.
-        DrawOptimalLayoutFrame9(DrawOptimalDisplay)
+        DrawOptimalLayout(DrawOptimalDisplay)
         OptimalDisplayTextValues()
-        LabelToolTipDataGridView2.Text = "Optimized Layout"
+        LabelToolTipDataGridViewFlows.Text = "Optimized Layout"
     End Sub
     Private Sub RadioButtonInputMode_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonInputMode.CheckedChanged
 
@@ -325,10 +325,10 @@ Partial Public Class VIPMainForm
         For I = 0 To (Nblocks - 1)
             LoadDataGridRow(I)
         Next I
-        DataGridView1.Enabled = True
+        DataGridViewModules.Enabled = True
         CloseOptimizedLayout()
         Draw.Clear()
-        PictureBox1.Invalidate()
+        PictureBoxModule.Invalidate()
         Draw.penColor = Color.RosyBrown
         Draw.gridSpacing = Val(textGridsize.Text)
         Draw.DrawGrid()

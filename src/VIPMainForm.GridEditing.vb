@@ -2,7 +2,7 @@ Partial Public Class VIPMainForm
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub DataGridView1_CellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseMove
+    Private Sub DataGridViewModules_CellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridViewModules.CellMouseMove
         ' With no modules, no help is shown.
         If Nblocks = 0 Then Exit Sub
         Dim Row, Col As Integer
@@ -12,7 +12,7 @@ Partial Public Class VIPMainForm
         ' Col - 1 is the one under the pointer, and column 0 holds Hard or Soft.
         Row = e.RowIndex + 1
         Col = e.ColumnIndex + 1
-        currentCell = DataGridView1.CurrentCell
+        currentCell = DataGridViewModules.CurrentCell
 
         If RadioButtonInputMode.Checked Then
             Select Case Col
@@ -34,7 +34,7 @@ Partial Public Class VIPMainForm
                     If Row = 0 Then
                         LabelToolTipDataGrid.Text = "Type: Click cells in this column to toggle between ""Hard"" and ""Soft""."
                     Else
-                        If DataGridView1.Item(0, Row - 1).Value = "Hard" Then
+                        If DataGridViewModules.Item(0, Row - 1).Value = "Hard" Then
                             LabelToolTipDataGrid.Text = "Module " & Row & " is Hard." & _
                                 " Click this cell to change it to a Soft module." & _
                                 " Note: Changing from Hard to Soft results in a module of the same area with variable dimensions."
@@ -48,8 +48,8 @@ Partial Public Class VIPMainForm
                     If Row = 0 Then
                         LabelToolTipDataGrid.Text = "Mobility: Click cells in this column to toggle between ""Movable"" and ""Anchored"". Anchored modules remain at user-specified locations during optimization."
                     Else
-                        If DataGridView1.Item(1, Row - 1).Value = "Movable" Then
-                            If DataGridView1.Item(0, Row - 1).Value = "Hard" Then
+                        If DataGridViewModules.Item(1, Row - 1).Value = "Movable" Then
+                            If DataGridViewModules.Item(0, Row - 1).Value = "Hard" Then
                                 LabelToolTipDataGrid.Text = "Module " & Row & " is Movable." & _
                                     " Click this cell to convert it to an ""Anchored"" module."
                             Else
@@ -67,9 +67,9 @@ Partial Public Class VIPMainForm
                         LabelToolTipDataGrid.Text = "Orientation: Click cells in this column to toggle the Orientaion of" & _
                             " Hard modules between ""Fixed"" and ""Variable"". "
                     Else
-                        If DataGridView1.Item(1, Row - 1).Value = "Movable" And _
-                        DataGridView1.Item(0, Row - 1).Value = "Hard" Then
-                            If DataGridView1.Item(2, Row - 1).Value = "Fixed" Then
+                        If DataGridViewModules.Item(1, Row - 1).Value = "Movable" And _
+                        DataGridViewModules.Item(0, Row - 1).Value = "Hard" Then
+                            If DataGridViewModules.Item(2, Row - 1).Value = "Fixed" Then
                                 LabelToolTipDataGrid.Text = "Module " & Row & " is of ""Fixed"" orientation." & _
                                 " Click this cell to convert its orientation to ""Variable"" to allow it to rotate by 90 degrees during optimization."
                             Else
@@ -87,7 +87,7 @@ Partial Public Class VIPMainForm
                         LabelToolTipDataGrid.Text = "Area: Click cells in this column to edit areas of Soft modules." & _
                             " Areas of Hard modules are based on user-specified Length and Width of modules."
                     Else
-                        If DataGridView1.Item(0, Row - 1).Value = "Hard" Then
+                        If DataGridViewModules.Item(0, Row - 1).Value = "Hard" Then
                             LabelToolTipDataGrid.Text = "Area of a hard module is based on user-specified Length and Width of" & _
                                 " the module. It cannot be modified by the user."
                         Else
@@ -99,7 +99,7 @@ Partial Public Class VIPMainForm
                     If Row = 0 Then
                         LabelToolTipDataGrid.Text = "Length: Length of a Hard module may be modified by the user. Length of a Soft module is based on the optimal aspect ratio determiend by RALBEVO."
                     Else
-                        If DataGridView1.Item(0, Row - 1).Value = "Soft" Then
+                        If DataGridViewModules.Item(0, Row - 1).Value = "Soft" Then
                             LabelToolTipDataGrid.Text = "Length of a Soft module is based on the optimal aspect ratio determiend by RALBEVO and cannot be specified by the user."
                         Else
                             LabelToolTipDataGrid.Text = "Click this cell to specify the desired Length of Module " & Row & "."
@@ -110,7 +110,7 @@ Partial Public Class VIPMainForm
                     If Row = 0 Then
                         LabelToolTipDataGrid.Text = "Width: Width of a Hard module may be modified by the user. Width of a Soft module is based on the optimal aspect ratio determiend by RALBEVO."
                     Else
-                        If DataGridView1.Item(0, Row - 1).Value = "Soft" Then
+                        If DataGridViewModules.Item(0, Row - 1).Value = "Soft" Then
                             LabelToolTipDataGrid.Text = "Width of a Soft module is based on the optimal aspect ratio determiend by RALBEVO and cannot be specified by the user."
                         Else
                             LabelToolTipDataGrid.Text = "Click this cell to specify the desired Width of Module " & Row & "."
@@ -121,7 +121,7 @@ Partial Public Class VIPMainForm
                     If Row = 0 Then
                         LabelToolTipDataGrid.Text = "X-LLC: X-coordinate of the LLC (Lower Left Corner) of Anchored modules are to be specified by the user."
                     Else
-                        If DataGridView1.Item(1, Row - 1).Value = "Anchored" Then
+                        If DataGridViewModules.Item(1, Row - 1).Value = "Anchored" Then
                             LabelToolTipDataGrid.Text = "Click this cell to type in the X-coordinate of the LLC" & _
                                                     " of Module " & Row & "."
                         Else
@@ -134,7 +134,7 @@ Partial Public Class VIPMainForm
                     If Row = 0 Then
                         LabelToolTipDataGrid.Text = "Y-LLC: Y-coordinate of the LLC (Lower Left Corner) of Anchored modules are to be specified by the user."
                     Else
-                        If DataGridView1.Item(1, Row - 1).Value = "Anchored" Then
+                        If DataGridViewModules.Item(1, Row - 1).Value = "Anchored" Then
                             LabelToolTipDataGrid.Text = "Click this cell to type in the Y-coordinate of the LLC" & _
                                                 " of Module " & Row & "."
                         Else
@@ -147,7 +147,7 @@ Partial Public Class VIPMainForm
                     If Row = 0 Then
                         LabelToolTipDataGrid.Text = "AR-LB: Lower Bound on the aspect ratios of Soft modules are to be specified by the user."
                     Else
-                        If DataGridView1.Item(0, Row - 1).Value = "Soft" Then
+                        If DataGridViewModules.Item(0, Row - 1).Value = "Soft" Then
                             LabelToolTipDataGrid.Text = "Click this cell to type in the desired value" & _
                                 " of the lower bound on the aspect ratio of Module " & Row & "."
                         Else
@@ -159,7 +159,7 @@ Partial Public Class VIPMainForm
                     If Row = 0 Then
                         LabelToolTipDataGrid.Text = "AR-UB: Upper Bound on the aspect ratios of Soft modules are to be specified by the user."
                     Else
-                        If DataGridView1.Item(0, Row - 1).Value = "Soft" Then
+                        If DataGridViewModules.Item(0, Row - 1).Value = "Soft" Then
                             LabelToolTipDataGrid.Text = "Click this cell to type in the desired value" & _
                             " of the upper bound on the aspect ratio of Module " & Row & "."
                         Else
@@ -172,7 +172,7 @@ Partial Public Class VIPMainForm
                     If Row = 0 Then
                         LabelToolTipDataGrid.Text = "AR-Set: The user may specify a set of discrete aspect ratios for Soft modules. ID = 0, means the module has no Discrete Aspect Ratio Set."
                     Else
-                        If DataGridView1.Item(0, Row - 1).Value = "Soft" Then
+                        If DataGridViewModules.Item(0, Row - 1).Value = "Soft" Then
                             LabelToolTipDataGrid.Text = "Left-click or right-click this cell to specify " & _
                             "the Discrete Aspect Ratio set ID for Module " & Row & "."
                         Else
@@ -215,14 +215,14 @@ Partial Public Class VIPMainForm
         End If
     End Sub
 
-    Private Sub DataGridView1_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles DataGridView1.CellValidating
+    Private Sub DataGridViewModules_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles DataGridViewModules.CellValidating
         ' This is skipped while ReturnFromDataChange is True, so code can write cells without
         ' these checks.
         If ReturnFromDataChange Then Exit Sub
         Dim MC As DataGridViewCell
         Dim EC As System.Windows.Forms.Control
-        MC = DataGridView1.Item(e.ColumnIndex, e.RowIndex)
-        EC = DataGridView1.EditingControl
+        MC = DataGridViewModules.Item(e.ColumnIndex, e.RowIndex)
+        EC = DataGridViewModules.EditingControl
 
         ' Columns below 4 hold toggled values and the area, and they are not checked here.
         If e.ColumnIndex < 4 Then Exit Sub
@@ -231,18 +231,18 @@ Partial Public Class VIPMainForm
             ' held in BlocksDat for module e.RowIndex + 1.
             If ValidateNumeric(EC.Text) = False Then
                 e.Cancel = True
-                DataGridView1.CancelEdit()
+                DataGridViewModules.CancelEdit()
             End If
         End If
     End Sub
 
-    Private Sub DataGridView1_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellValueChanged
+    Private Sub DataGridViewModules_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewModules.CellValueChanged
         If RadioButtonOutputMode.Checked Then Exit Sub
         ' Values written while coming from another form are not copied back into BlocksDat.
         If ComingFromOtherForm Then Exit Sub
         If ReturnFromDataChange Then Exit Sub
-        ' Edits are ignored until DataGridView2 has a row for every module.
-        If DataGridView2.RowCount < Nblocks Then Exit Sub
+        ' Edits are ignored until DataGridViewFlows has a row for every module.
+        If DataGridViewFlows.RowCount < Nblocks Then Exit Sub
         If Nblocks = 0 Then Exit Sub
         Dim xxx As Single
         Dim yyy As Single
@@ -254,11 +254,11 @@ Partial Public Class VIPMainForm
         ' positive numbers; Val reads it back unchanged. Writing column 3 raises this handler
         ' again. Column 3 is neither 4 nor 5, so the nested call only transfers and redraws, and
         ' the recursion stops there.
-        If DataGridView1.Item(0, e.RowIndex).Value = "Hard" Then
+        If DataGridViewModules.Item(0, e.RowIndex).Value = "Hard" Then
             If e.RowIndex >= 0 Then
                 If e.ColumnIndex = 4 Or e.ColumnIndex = 5 Then
-                    xxx = Val(DataGridView1.Item(4, e.RowIndex).Value)
-                    yyy = Val(DataGridView1.Item(5, e.RowIndex).Value)
+                    xxx = Val(DataGridViewModules.Item(4, e.RowIndex).Value)
+                    yyy = Val(DataGridViewModules.Item(5, e.RowIndex).Value)
                     aaa = xxx * yyy
                     ModifyCell(3, CurRow, Str(Math.Round(aaa, 3)))
                 End If
@@ -307,7 +307,7 @@ Partial Public Class VIPMainForm
         For K = 3 To 4
             ' Grid row I - 1 holds module I. Columns 4 and 5 go to fields 3 and 4, and text that
             ' is not numeric is stored as 0.
-            Val2 = DataGridView1.Item(K + 1, I - 1).Value
+            Val2 = DataGridViewModules.Item(K + 1, I - 1).Value
             If IsNumeric(Val2) = True Then
                 BlocksDat(I, K) = Val(Val2)
             Else
@@ -317,7 +317,7 @@ Partial Public Class VIPMainForm
         Next
         ' Columns 6 and 7 (X and Y of the lower left corner) go to fields 1 and 2.
         For K = 1 To 2
-            Val2 = DataGridView1.Item(K + 5, I - 1).Value
+            Val2 = DataGridViewModules.Item(K + 5, I - 1).Value
             If IsNumeric(Val2) = True Then
                 BlocksDat(I, K) = Val(Val2)
             Else
@@ -326,28 +326,28 @@ Partial Public Class VIPMainForm
         Next
 
         ' Val gives 0 for text with no leading number, such as "abc", and 1.5 for "1.5x".
-        BlocksDat(I, 10) = Val(DataGridView1.Item(8, I - 1).Value) 'ARLB
-        BlocksDat(I, 11) = Val(DataGridView1.Item(9, I - 1).Value) 'ARUB
-        BlocksDat(I, 12) = Val(DataGridView1.Item(10, I - 1).Value) 'ARSet
-        If DataGridView1.Item(2, I - 1).Value = "Variable" Then
+        BlocksDat(I, 10) = Val(DataGridViewModules.Item(8, I - 1).Value) 'ARLB
+        BlocksDat(I, 11) = Val(DataGridViewModules.Item(9, I - 1).Value) 'ARUB
+        BlocksDat(I, 12) = Val(DataGridViewModules.Item(10, I - 1).Value) 'ARSet
+        If DataGridViewModules.Item(2, I - 1).Value = "Variable" Then
             BlocksDat(I, 13) = 1
         Else
             BlocksDat(I, 13) = 0
         End If
 
-        If DataGridView1.Item(0, I - 1).Value = "Hard" Then
+        If DataGridViewModules.Item(0, I - 1).Value = "Hard" Then
             BlocksDat(I, 16) = 0
             BlocksDat(I, 9) = BlocksDat(I, 3) * BlocksDat(I, 4)
         Else
             BlocksDat(I, 16) = 1
-            BlocksDat(I, 9) = Val(DataGridView1.Item(3, I - 1).Value)
+            BlocksDat(I, 9) = Val(DataGridViewModules.Item(3, I - 1).Value)
             ' A Soft module is stored as a square of its given area. For example, area 16 gives
             ' length 4 and width 4.
             BlocksDat(I, 3) = Math.Sqrt(BlocksDat(I, 9))
             BlocksDat(I, 4) = Math.Sqrt(BlocksDat(I, 9))
         End If
 
-        If DataGridView1.Item(1, I - 1).Value = "Movable" Then
+        If DataGridViewModules.Item(1, I - 1).Value = "Movable" Then
             BlocksDat(I, 17) = 0
         Else
             ' An Anchored module keeps any existing value of 1 or more, and only a value below 1
@@ -369,13 +369,13 @@ Partial Public Class VIPMainForm
 
     End Sub
 
-    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
+    Private Sub PictureBoxModule_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxModule.MouseDown
         If Nblocks <= 0 Then Exit Sub
         ' idCurrentModuleMainForm is 1-based, so a value of 0 or less leaves nothing to resize.
         CurRow = idCurrentModuleMainForm - 1
         If CurRow < 0 Then Exit Sub
         ' Only Hard modules can be resized, because a Soft module's dimensions come from its area.
-        If DataGridView1.Item(0, CurRow).Value = "Soft" Then Exit Sub
+        If DataGridViewModules.Item(0, CurRow).Value = "Soft" Then Exit Sub
 
         ' PmouseDown is cleared on MouseUp. A release that was not preceded by this press on a
         ' Hard module changes nothing.
@@ -386,21 +386,21 @@ Partial Public Class VIPMainForm
         Y2 = y
 
         ' These are the length and width at the start of the drag.
-        XMd = Val(DataGridView1.Item(4, CurRow).Value)
-        YMd = Val(DataGridView1.Item(5, CurRow).Value)
+        XMd = Val(DataGridViewModules.Item(4, CurRow).Value)
+        YMd = Val(DataGridViewModules.Item(5, CurRow).Value)
 
     End Sub
 
-    Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
+    Private Sub PictureBoxModule_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxModule.MouseUp
         'Notice e.Row winds up in a zero-based array. In BlocksDat we have
         'the modules running 1 to Nblocks
         CurRow = idCurrentModuleMainForm - 1
         If Nblocks <= 0 Or CurRow < 0 Then Exit Sub
 
-        CurCol = DataGridView1.CurrentCell.ColumnIndex
-        Dim CurrentCell As DataGridViewCell = DataGridView1.CurrentCell
+        CurCol = DataGridViewModules.CurrentCell.ColumnIndex
+        Dim CurrentCell As DataGridViewCell = DataGridViewModules.CurrentCell
 
-        If DataGridView1.Item(0, CurRow).Value = "Soft" Then Exit Sub
+        If DataGridViewModules.Item(0, CurRow).Value = "Soft" Then Exit Sub
 
         If PmouseDown = False Then Exit Sub
 
@@ -409,7 +409,7 @@ Partial Public Class VIPMainForm
         Dim xxa As Single
         Dim yya As Single
 
-        With PictureBox1
+        With PictureBoxModule
             ' The cursor shape set during the drag decides which dimension changed. SizeNS changes
             ' the width (column 5), SizeWE changes the length (column 4), and SizeNESW changes
             ' both. Any other cursor leaves both unchanged, but area and aspect ratio are still
@@ -442,8 +442,8 @@ Partial Public Class VIPMainForm
         ' These are re-read from the grid so they match what was just written. For example, length
         ' 6 and width 4 give area 24 and AR-LB = AR-UB = 1.5. A Hard module keeps equal lower and
         ' upper bounds.
-        xxa = Val(DataGridView1.Item(4, CurRow).Value)
-        yya = Val(DataGridView1.Item(5, CurRow).Value)
+        xxa = Val(DataGridViewModules.Item(4, CurRow).Value)
+        yya = Val(DataGridViewModules.Item(5, CurRow).Value)
 
         ModifyCell(3, CurRow, Str(Math.Round(xxa * yya, 3)))
         ModifyCell(8, CurRow, Str(Math.Round(xxa / yya, 3)))
@@ -458,7 +458,7 @@ Partial Public Class VIPMainForm
 
         NoDraw = True
 
-        PictureBox1.Cursor = System.Windows.Forms.Cursors.Cross
+        PictureBoxModule.Cursor = System.Windows.Forms.Cursors.Cross
         ' The project status is reset only when a stored field moved by more than TolForOverlap.
         If DataRowModified = True Then ProjectStatusReset()
     End Sub
@@ -467,7 +467,7 @@ Partial Public Class VIPMainForm
     ByVal NewValue As String)
 
         Dim DC As DataGridViewCell
-        DC = DataGridView1.Item(ItemID, RowID)
+        DC = DataGridViewModules.Item(ItemID, RowID)
         ' Setting Value raises CellValueChanged, so each call runs that handler's transfer and
         ' redraw unless one of its guards exits first.
         DC.Value = NewValue

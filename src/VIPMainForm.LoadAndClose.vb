@@ -44,10 +44,10 @@ Partial Public Class VIPMainForm
         Call DefaultGlobalValues()
         Call Initialization()
         TableSqueezed = False
-        ' PictureBox1 gets its final size here, so Draw is created after this call, over the sized
+        ' PictureBoxModule gets its final size here, so Draw is created after this call, over the sized
         ' control.
         Call SetControlPosition()
-        Draw = New WelsalioDrawLine(PictureBox1)
+        Draw = New WelsalioDrawLine(PictureBoxModule)
         Call TableModulesLoad()
         Call DrawModule()
         VIPModulePreferences.radioCreateHardAsSpec.Checked = True
@@ -273,7 +273,7 @@ Partial Public Class VIPMainForm
         ' it is 85, and at a width of 750 it drops to 0.
         columnGap = CInt(5 + (mNewFormWidth - 800) / 10)
 
-        ' Width of each outer column: PictureBox1 and DataGridView2 share what is left after the
+        ' Width of each outer column: PictureBoxModule and DataGridViewFlows share what is left after the
         ' two gaps and the middle panel. With 1600, gap 85 and a panel 200 wide, this is 614.
         controlWidth = CInt(((mNewFormWidth - (2 * columnGap) - PanelModeSnapsizeEtc.Width) / 2) - 1)
 
@@ -284,23 +284,23 @@ Partial Public Class VIPMainForm
 
         p.X = labelToolTipPictureBox.Location.X
         p.Y = labelToolTipPictureBox.Location.Y + labelToolTipPictureBox.Height + 5
-        PictureBox1.Location = p
+        PictureBoxModule.Location = p
 
-        PictureBox1.Width = controlWidth
+        PictureBoxModule.Width = controlWidth
         ' LabelToolTipDataGrid must already be placed, because the middle row is a third of its Y
         ' position.
-        PictureBox1.Height = CType(Math.Round(LabelToolTipDataGrid.Location.Y / 3, 0), Integer)
+        PictureBoxModule.Height = CType(Math.Round(LabelToolTipDataGrid.Location.Y / 3, 0), Integer)
 
-        PanelModeSnapsizeEtc.Height = PictureBox1.Height
+        PanelModeSnapsizeEtc.Height = PictureBoxModule.Height
 
-        DataGridView2.Width = controlWidth
-        DataGridView2.Height = PictureBox1.Height
+        DataGridViewFlows.Width = controlWidth
+        DataGridViewFlows.Height = PictureBoxModule.Height
 
         buttonGap = GroupBoxModuleControl.Height
-        GroupBoxModuleControl.Height = PictureBox1.Height + 5
-        ' The group sits flush with PictureBox1's right edge, inside the drawing area.
-        p.X = PictureBox1.Location.X + PictureBox1.Width - GroupBoxModuleControl.Width
-        p.Y = PictureBox1.Location.Y - 5
+        GroupBoxModuleControl.Height = PictureBoxModule.Height + 5
+        ' The group sits flush with PictureBoxModule's right edge, inside the drawing area.
+        p.X = PictureBoxModule.Location.X + PictureBoxModule.Width - GroupBoxModuleControl.Width
+        p.Y = PictureBoxModule.Location.Y - 5
         GroupBoxModuleControl.Location = p
 
         ' Spreads seven buttons, each assumed as tall as buttonNext, with eight equal gaps.
@@ -315,44 +315,44 @@ Partial Public Class VIPMainForm
         buttonDelete.Top = buttonZoomAll.Top + buttonZoomAll.Height + buttonGap
         ButtonCreate.Top = buttonDelete.Top + buttonDelete.Height + buttonGap
 
-        p.X = PictureBox1.Location.X + PictureBox1.Width + columnGap
-        p.Y = PictureBox1.Location.Y
+        p.X = PictureBoxModule.Location.X + PictureBoxModule.Width + columnGap
+        p.Y = PictureBoxModule.Location.Y
         PanelModeSnapsizeEtc.Location = p
 
 
-        p.X = CInt(PictureBox1.Location.X + (PictureBox1.Width / 2) - (LabelGrid.Width / 2))
-        p.Y = CType((PictureBox1.Location.Y + PictureBox1.Height) - (1.5 * LabelGrid.Height), Integer)
+        p.X = CInt(PictureBoxModule.Location.X + (PictureBoxModule.Width / 2) - (LabelGrid.Width / 2))
+        p.Y = CType((PictureBoxModule.Location.Y + PictureBoxModule.Height) - (1.5 * LabelGrid.Height), Integer)
         LabelGrid.Location = p
         LabelGrid.Text = "x,y"
 
         p.X = PanelModeSnapsizeEtc.Location.X + PanelModeSnapsizeEtc.Width + columnGap
-        p.Y = PictureBox1.Location.Y
-        DataGridView2.Location = p
+        p.Y = PictureBoxModule.Location.Y
+        DataGridViewFlows.Location = p
 
 
         p.X = labelToolTipPictureBox.Location.X
         p.Y = labelToolTipPictureBox.Location.Y - 7
         groupOptimizationDetails.Location = p
-        groupOptimizationDetails.Width = PictureBox1.Width
-        groupOptimizationDetails.Height = PictureBox1.Height
-        ' This final Location replaces the one set a few lines up, so the group covers PictureBox1
+        groupOptimizationDetails.Width = PictureBoxModule.Width
+        groupOptimizationDetails.Height = PictureBoxModule.Height
+        ' This final Location replaces the one set a few lines up, so the group covers PictureBoxModule
         ' exactly.
-        groupOptimizationDetails.Location = PictureBox1.Location
+        groupOptimizationDetails.Location = PictureBoxModule.Location
 
         ' Centres the details panel inside the group.
         PanelOptimizationDetails.Top = CType(groupOptimizationDetails.Height / 2 - PanelOptimizationDetails.Height / 2, Integer)
         PanelOptimizationDetails.Left = CType(groupOptimizationDetails.Width / 2 - PanelOptimizationDetails.Width / 2, Integer)
 
 
-        p.X = DataGridView2.Location.X
+        p.X = DataGridViewFlows.Location.X
         p.Y = labelToolTipPictureBox.Location.Y
-        LabelToolTipDataGridView2.Location = p
-        LabelToolTipDataGridView2.Width = DataGridView2.Width
-        LabelToolTipDataGridView2.Height = labelToolTipPictureBox.Height
+        LabelToolTipDataGridViewFlows.Location = p
+        LabelToolTipDataGridViewFlows.Width = DataGridViewFlows.Width
+        LabelToolTipDataGridViewFlows.Height = labelToolTipPictureBox.Height
 
         ' pictureOptimized takes the right column at the same size as the group, covering
-        ' DataGridView2.
-        p.X = DataGridView2.Location.X
+        ' DataGridViewFlows.
+        p.X = DataGridViewFlows.Location.X
         p.Y = groupOptimizationDetails.Location.Y
         pictureOptimized.Location = p
 
@@ -360,37 +360,37 @@ Partial Public Class VIPMainForm
         pictureOptimized.Height = groupOptimizationDetails.Height
 
         ' Uses ProjectTitleText's earlier width, so it must run before the next line widens the
-        ' title box to end at DataGridView2's right edge.
-        ToolStrip.Width = DataGridView2.Location.X + DataGridView2.Width + 5 - ProjectTitleText.Width - 5
-        ProjectTitleText.Width = (DataGridView2.Location.X + DataGridView2.Width) - ProjectTitleText.Location.X
+        ' title box to end at DataGridViewFlows's right edge.
+        ToolStrip.Width = DataGridViewFlows.Location.X + DataGridViewFlows.Width + 5 - ProjectTitleText.Width - 5
+        ProjectTitleText.Width = (DataGridViewFlows.Location.X + DataGridViewFlows.Width) - ProjectTitleText.Location.X
 
-        LabelNoDataToDisplay.Width = (PictureBox1.Width - GroupBoxModuleControl.Width) - 5
+        LabelNoDataToDisplay.Width = (PictureBoxModule.Width - GroupBoxModuleControl.Width) - 5
         LabelNoDataToDisplay.Visible = True
-        ' Centres the label within the part of PictureBox1 left of GroupBoxModuleControl.
-        p.X = CType(PictureBox1.Location.X + ((PictureBox1.Width - GroupBoxModuleControl.Width) / 2) - (LabelNoDataToDisplay.Width / 2), Integer)
-        p.Y = CType(PictureBox1.Location.Y + (PictureBox1.Height / 2), Integer)
+        ' Centres the label within the part of PictureBoxModule left of GroupBoxModuleControl.
+        p.X = CType(PictureBoxModule.Location.X + ((PictureBoxModule.Width - GroupBoxModuleControl.Width) / 2) - (LabelNoDataToDisplay.Width / 2), Integer)
+        p.Y = CType(PictureBoxModule.Location.Y + (PictureBoxModule.Height / 2), Integer)
 
         LabelNoDataToDisplay.Location = p
         LabelNoDataToDisplay.Text = "No module exists. Click "" + "" button to create a module."
 
         buttonDisplayFullMatrix.Text = "!"
 
-        DataGridView1.Width = labelUnderRALBEVOBanner.Width
+        DataGridViewModules.Width = labelUnderRALBEVOBanner.Width
         p.X = labelUnderRALBEVOBanner.Location.X
 
-        p.Y = PictureBox1.Location.Y + PictureBox1.Height + ScrollBarSpace
-        DataGridView1.Location = p
-        ' DataGridView1 fills the space from below the middle row down to 5 px above
+        p.Y = PictureBoxModule.Location.Y + PictureBoxModule.Height + ScrollBarSpace
+        DataGridViewModules.Location = p
+        ' DataGridViewModules fills the space from below the middle row down to 5 px above
         ' LabelToolTipDataGrid.
-        DataGridView1.Height = LabelToolTipDataGrid.Location.Y - DataGridView1.Location.Y - 5
+        DataGridViewModules.Height = LabelToolTipDataGrid.Location.Y - DataGridViewModules.Location.Y - 5
 
         ' Created only after pictureOptimized has its final size and location.
         DrawOptimalDisplay = New WelsalioDrawLine(pictureOptimized)
 
         ButtonExpandDataGrid.Text = "Hide Banner"
-        ' Places the button inside the right end of the DataGridView2 caption, 2 px from its edge.
-        p.X = LabelToolTipDataGridView2.Location.X + LabelToolTipDataGridView2.Width - 2 - buttonDisplayFullMatrix.Width
-        p.Y = LabelToolTipDataGridView2.Location.Y + 1
+        ' Places the button inside the right end of the DataGridViewFlows caption, 2 px from its edge.
+        p.X = LabelToolTipDataGridViewFlows.Location.X + LabelToolTipDataGridViewFlows.Width - 2 - buttonDisplayFullMatrix.Width
+        p.Y = LabelToolTipDataGridViewFlows.Location.Y + 1
         buttonDisplayFullMatrix.Location = p
 
 

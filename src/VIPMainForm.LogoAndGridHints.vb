@@ -22,10 +22,10 @@ Partial Public Class VIPMainForm
     ''' <summary>
     ''' Any mouse movement over either grid hides the hint, and nothing here shows it again.
     ''' </summary>
-    Private Sub DataGridView1_MouseMove(sender As Object, e As MouseEventArgs) Handles DataGridView1.MouseMove
+    Private Sub DataGridViewModules_MouseMove(sender As Object, e As MouseEventArgs) Handles DataGridViewModules.MouseMove
         Me.LabelGrid.Visible = False
     End Sub
-    Private Sub DataGridView2_MouseMove(sender As Object, e As MouseEventArgs) Handles DataGridView2.MouseMove
+    Private Sub DataGridViewFlows_MouseMove(sender As Object, e As MouseEventArgs) Handles DataGridViewFlows.MouseMove
         LabelGrid.Visible = False
 
     End Sub

@@ -11,7 +11,7 @@ Partial Public Class VIPMainForm
     ' BUS Project File
     ' Script Window Variables
 
-    ' Module Size DataGridView (PictureBox1) Variables
+    ' Module Size DataGridView (PictureBoxModule) Variables
 
     ' Picture Box and Paint Variables
     ' MsgBox variables
@@ -110,13 +110,13 @@ Partial Public Class VIPMainForm
             End If
 
             ' *** Remove module row from table
-            DataGridView1.Rows.RemoveAt(Nblocks)
-            DataGridView2.Rows.RemoveAt(Nblocks)
+            DataGridViewModules.Rows.RemoveAt(Nblocks)
+            DataGridViewFlows.Rows.RemoveAt(Nblocks)
 
             ' *** If number of modules is 0, clear display area
             If Nblocks <= 0 Then
                 Draw.Clear()
-                PictureBox1.Invalidate()
+                PictureBoxModule.Invalidate()
             Else
                 ' *** Correct module row numbering after row deleted
                 For I = idCurrentModuleMainForm To Nblocks
@@ -133,8 +133,8 @@ Partial Public Class VIPMainForm
 
                     ' *******************
                     DrawModule()
-                    ' *** Highlight deleted module's row in DataGridView1
-                    DataGridView1.Rows(idCurrentModuleMainForm - 1).Selected = True
+                    ' *** Highlight deleted module's row in DataGridViewModules
+                    DataGridViewModules.Rows(idCurrentModuleMainForm - 1).Selected = True
                     ' *******************
                 End If
             End If
@@ -203,12 +203,12 @@ Partial Public Class VIPMainForm
 
         groupOptimizationDetails.Visible = False
         pictureOptimized.Visible = False
-        DataGridView2.Visible = True
+        DataGridViewFlows.Visible = True
 
-        PictureBox1.Visible = True
-        DataGridView2.Visible = True
+        PictureBoxModule.Visible = True
+        DataGridViewFlows.Visible = True
         labelToolTipPictureBox.Visible = True
-        LabelToolTipDataGridView2.Visible = True
+        LabelToolTipDataGridViewFlows.Visible = True
 
         ' Val returns 0 for text that does not start with a number.
         SnapIncrement = Val(textGridsize.Text)
@@ -216,8 +216,8 @@ Partial Public Class VIPMainForm
         RadioButtonInputMode.Checked = True
 
 
-        ' *** Assign value to text string in LabelToolTipDataGridView2
-        LabelToolTipDataGridView2.Text = "Cost/Flow Matrix Elements Input: To display full matrix click here .... "
+        ' *** Assign value to text string in LabelToolTipDataGridViewFlows
+        LabelToolTipDataGridViewFlows.Text = "Cost/Flow Matrix Elements Input: To display full matrix click here .... "
     End Sub
 
 
@@ -343,19 +343,19 @@ Partial Public Class VIPMainForm
 
 
     ' This code came from NEWLINE.form
-    Private Sub DataGridView1_KeyUp(sender As Object, e As KeyEventArgs) Handles DataGridView1.KeyUp
+    Private Sub DataGridViewModules_KeyUp(sender As Object, e As KeyEventArgs) Handles DataGridViewModules.KeyUp
 
         ' With no modules the grid has no current cell to read.
         If Nblocks = 0 Then
             Exit Sub
         End If
         ' *** Get the current row being displayed 
-        If DataGridView1.CurrentCell.RowIndex <> CurRow Then
-            CurRow = DataGridView1.CurrentCell.RowIndex
+        If DataGridViewModules.CurrentCell.RowIndex <> CurRow Then
+            CurRow = DataGridViewModules.CurrentCell.RowIndex
         End If
-        CurCol = DataGridView1.CurrentCell.ColumnIndex
+        CurCol = DataGridViewModules.CurrentCell.ColumnIndex
 
-        Dim CurrentCell As DataGridViewCell = DataGridView1.CurrentCell
+        Dim CurrentCell As DataGridViewCell = DataGridViewModules.CurrentCell
 
         ' *** Assign the currently selected module's row number 
         idCurrentModuleMainForm = CurRow + 1
@@ -365,7 +365,7 @@ Partial Public Class VIPMainForm
         DrawModule()
     End Sub
 
-    Private Sub DataGridView1_MouseLeave(sender As Object, e As EventArgs) Handles DataGridView1.MouseLeave
+    Private Sub DataGridViewModules_MouseLeave(sender As Object, e As EventArgs) Handles DataGridViewModules.MouseLeave
         ' *** Inform user so/he can change the data if needed.
         If RadioButtonInputMode.Checked Then
             LabelToolTipDataGrid.Text = "Edit the properties of modules in this table. " + _
@@ -424,7 +424,7 @@ Partial Public Class VIPMainForm
         idCurrentModuleMainForm = Nblocks
 
         CreateModulesGridRow() ' Creates and calls LoadDataGridRow
-        ' *** Highlight module in DataGridView1 being created
+        ' *** Highlight module in DataGridViewModules being created
         LoadDataGridRow(Nblocks - 1)
         DrawModule()
         ' The distance norm is set back to its first entry on every creation.
@@ -477,31 +477,31 @@ Partial Public Class VIPMainForm
     End Sub
 
     ' Currently, this code comes from HelpFloorplanDisplayDialogueBox_DoNotDelete.vb
-    ' Resize DataGridView1 to expand the display area of the modules
+    ' Resize DataGridViewModules to expand the display area of the modules
     Private Sub ButtonExpandDataGrid_Click(sender As Object, e As EventArgs) Handles ButtonExpandDataGrid.Click
         ' *** Enlarges the viewing window of the Modules DataGridView
-        ' *** Adjust DataGridView1 and the labels below it
+        ' *** Adjust DataGridViewModules and the labels below it
         ' *** Hide Banner PictureBox
 
         If ButtonExpandDataGrid.Text = "Hide Banner" Then
-            ' *** Resize DataGridView1 so it expands 
-            ' *** Re-layout DataGridView1, PictureBoxBanner & its related parts
+            ' *** Resize DataGridViewModules so it expands 
+            ' *** Re-layout DataGridViewModules, PictureBoxBanner & its related parts
 
             ' *** Set a Flag to indicate that table is enlarged
             TableSqueezed = True
 
-            MySize.Width = DataGridView1.Width
-            ' *** Add banner picture box height and underline height to DataGridView1
-            DataGridView1.Height = DataGridView1.Height + _
+            MySize.Width = DataGridViewModules.Width
+            ' *** Add banner picture box height and underline height to DataGridViewModules
+            DataGridViewModules.Height = DataGridViewModules.Height + _
                                    PictureBoxBanner.Height + 5 + _
                                    labelUnderRALBEVOBanner.Height + 5
 
-            ' *** Relocate the labels under DataGridView1
-            P.X = DataGridView1.Location.X
+            ' *** Relocate the labels under DataGridViewModules
+            P.X = DataGridViewModules.Location.X
             ' The labels are stacked 5 pixels under the grid, each from the previous label's new
             ' position, so the grid must be resized first. For example, a grid at Y = 10 with
             ' height 300 puts the tooltip label at Y = 315.
-            P.Y = DataGridView1.Location.Y + DataGridView1.Height + 5
+            P.Y = DataGridViewModules.Location.Y + DataGridViewModules.Height + 5
             LabelToolTipDataGrid.Location = P
             P.X = LabelToolTipDataGrid.Location.X
             P.Y = LabelToolTipDataGrid.Location.Y + LabelToolTipDataGrid.Height + 5
@@ -517,7 +517,7 @@ Partial Public Class VIPMainForm
             ButtonExpandDataGrid.Text = "Show Banner"
 
         Else
-            ' *** Restore DataGridView1 size and location
+            ' *** Restore DataGridViewModules size and location
             ' *** if it was earlier expanded
 
             TableSqueezed = False
@@ -525,19 +525,19 @@ Partial Public Class VIPMainForm
             PictureBoxBanner.Visible = True
             PictureBoxVIPLogo.Visible = True
 
-            MySize.Width = DataGridView1.Width
-            ' *** Subtract banner picture box height and underline height from DataGridView1, as
+            MySize.Width = DataGridViewModules.Width
+            ' *** Subtract banner picture box height and underline height from DataGridViewModules, as
             ' *** added when the banner was hidden
-            MySize.Height = DataGridView1.Height - _
+            MySize.Height = DataGridViewModules.Height - _
                                    (PictureBoxBanner.Height + 5 + _
                                    labelUnderRALBEVOBanner.Height + 5)
 
-            DataGridView1.Size = MySize
+            DataGridViewModules.Size = MySize
 
-            ' *** Relocate the labels under DataGridView1
-            P.X = DataGridView1.Location.X
-            P.Y = DataGridView1.Location.Y + _
-                  DataGridView1.Height + 5
+            ' *** Relocate the labels under DataGridViewModules
+            P.X = DataGridViewModules.Location.X
+            P.Y = DataGridViewModules.Location.Y + _
+                  DataGridViewModules.Height + 5
 
             LabelToolTipDataGrid.Location = P
             P.X = LabelToolTipDataGrid.Location.X
@@ -552,7 +552,7 @@ Partial Public Class VIPMainForm
     End Sub
 
     ' This code was in HelpModulePreferencesDialogueBox
-    Private Sub PictureBox1_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox1.MouseMove
+    Private Sub PictureBoxModule_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBoxModule.MouseMove
         ' *** See picturebox1 mousedown and MouseUp events on which this code
         ' *** functions.
 
@@ -574,23 +574,23 @@ Partial Public Class VIPMainForm
 
         ' Module ids are 1-based, so id 0 gives -1 here and stops the handler.
         CurRow = idCurrentModuleMainForm - 1
-        ' *** To prevent error, If DataGridView1 is empty and module not created by module list
+        ' *** To prevent error, If DataGridViewModules is empty and module not created by module list
         ' *** Don't execute the remaining codes in this Subroutine
         If CurRow < 0 Then Exit Sub
 
         Dim Ty As String
-        ' Reading a row that does not exist in DataGridView1 throws, so the handler leaves quietly
+        ' Reading a row that does not exist in DataGridViewModules throws, so the handler leaves quietly
         ' in that case.
         Try
-            Ty = DataGridView1(0, CurRow).Value
+            Ty = DataGridViewModules(0, CurRow).Value
         Catch
             Exit Sub
         End Try
 
         ' Column 0 holds the module type. Soft modules are never resized with the mouse.
-        If DataGridView1(0, CurRow).Value = "Soft" Then
+        If DataGridViewModules(0, CurRow).Value = "Soft" Then
             ' *** Disable clicks on soft modules
-            PictureBox1.Cursor = Cursors.Default
+            PictureBoxModule.Cursor = Cursors.Default
             labelToolTipPictureBox.Text = "Soft module: only area can be specified. Aspect ratio is variable."
             Timer1.Enabled = True
             Exit Sub
@@ -599,13 +599,13 @@ Partial Public Class VIPMainForm
         If PmouseDown = False Then
             ' *** Change cursors to double arrows when mouse is near
             ' *** module's edges, to re-size the module.
-            PictureBox1.Cursor = Cursors.Cross
+            PictureBoxModule.Cursor = Cursors.Cross
             labelToolTipPictureBox.Text = "To re-size, move mouse pointer to right/top edge."
             Timer1.Enabled = True
 
             Dim ModuleLength, ModuleWidth As Single
-            ModuleLength = Val(DataGridView1(4, CurRow).Value)
-            ModuleWidth = Val(DataGridView1(5, CurRow).Value)
+            ModuleLength = Val(DataGridViewModules(4, CurRow).Value)
+            ModuleWidth = Val(DataGridViewModules(5, CurRow).Value)
             tolerance = ModuleLength / 20.0
             If ModuleWidth > ModuleLength Then
                 tolerance = ModuleWidth / 20.0
@@ -616,14 +616,14 @@ Partial Public Class VIPMainForm
             ' ModuleLength and its north edge is y = ModuleWidth.
             If (y < ModuleWidth + tolerance And y > tolerance) And x < ModuleLength + tolerance And x > ModuleLength - tolerance Then
                 ' *** Cursor over EAST edge
-                PictureBox1.Cursor = Cursors.SizeWE
+                PictureBoxModule.Cursor = Cursors.SizeWE
                 labelToolTipPictureBox.Text = "Click and drag to re-size."
                 Timer1.Enabled = True
             End If
 
             If (x < ModuleLength + tolerance And x > tolerance) And y < ModuleWidth + tolerance And y > ModuleWidth - tolerance Then
                 ' *** Cursor over NORTH edge
-                PictureBox1.Cursor = Cursors.SizeNS
+                PictureBoxModule.Cursor = Cursors.SizeNS
                 labelToolTipPictureBox.Text = "Click and drag to re-size."
                 Timer1.Enabled = True
             End If
@@ -632,7 +632,7 @@ Partial Public Class VIPMainForm
             ' cursor overrides the edge cursors at the corner.
             If (y < ModuleWidth + tolerance And y > ModuleWidth - tolerance) And x < ModuleLength + tolerance And x > ModuleLength - tolerance Then
                 ' *** Cursor over NE edge
-                PictureBox1.Cursor = Cursors.SizeNESW
+                PictureBoxModule.Cursor = Cursors.SizeNESW
                 labelToolTipPictureBox.Text = "Click and drag to re-size."
                 Timer1.Enabled = True
             End If
@@ -644,12 +644,12 @@ Partial Public Class VIPMainForm
             Draw.DrawGrid()
 
             ' *** Draw a rectangle to represent the new size of the module
-            Select Case PictureBox1.Cursor
+            Select Case PictureBoxModule.Cursor
                 Case Cursors.Cross
                     Exit Sub
 
                 Case Cursors.SizeNS   'NORTH edge module sizing
-                    ' *** Re-size DataGridView1, NORTH Edge
+                    ' *** Re-size DataGridViewModules, NORTH Edge
                     Dim dy As Single
                     ' X2 and Y2 hold the previous pointer position, so each move adds only the
                     ' increment. For example, with Y2 = 50 and y = 52, YMd grows by 2.
@@ -657,13 +657,13 @@ Partial Public Class VIPMainForm
 
                     ' *** Erase the original module 
                     Draw.lineWidth = 3
-                    Draw.penColor = PictureBox1.BackColor
+                    Draw.penColor = PictureBoxModule.BackColor
                     Draw.Rectangle(0, 0, XMd, YMd)
 
                     ' *** Re-draw the re-sized module
                     YMd = YMd + dy
                     Draw.lineWidth = 3
-                    Draw.penColor = PictureBox1.ForeColor
+                    Draw.penColor = PictureBoxModule.ForeColor
                     Draw.Rectangle(0, 0, XMd, YMd)
                     X2 = x
                     Y2 = y
@@ -675,13 +675,13 @@ Partial Public Class VIPMainForm
 
                     ' *** Erase the original module
                     Draw.lineWidth = 3
-                    Draw.penColor = PictureBox1.BackColor
+                    Draw.penColor = PictureBoxModule.BackColor
                     Draw.Rectangle(0, 0, XMd, YMd)
 
                     ' *** Re-draw the re-sized module
                     XMd = XMd + dx
                     Draw.lineWidth = 3
-                    Draw.penColor = PictureBox1.ForeColor
+                    Draw.penColor = PictureBoxModule.ForeColor
                     Draw.Rectangle(0, 0, XMd, YMd)
                     X2 = x
                     Y2 = y
@@ -695,14 +695,14 @@ Partial Public Class VIPMainForm
 
                     ' *** Erase the original module
                     Draw.lineWidth = 3
-                    Draw.penColor = PictureBox1.BackColor
+                    Draw.penColor = PictureBoxModule.BackColor
                     Draw.Rectangle(0, 0, XMd, YMd)
 
                     ' *** Re-draw the re-sized module
                     XMd = XMd + dx
                     YMd = YMd + dy
                     Draw.lineWidth = 3
-                    Draw.penColor = PictureBox1.ForeColor
+                    Draw.penColor = PictureBoxModule.ForeColor
                     Draw.Rectangle(0, 0, XMd, YMd)
 
                     X2 = x
@@ -712,7 +712,7 @@ Partial Public Class VIPMainForm
     End Sub
 
     ' This code came from INPUTLINE.FORM
-    Private Sub DataGridView2_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView2.CellMouseDown
+    Private Sub DataGridViewFlows_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridViewFlows.CellMouseDown
 
         '
         ' *** GET ROW INDEX AND COLUMN INDEX FOR data in the m.DatagridView1
@@ -724,18 +724,18 @@ Partial Public Class VIPMainForm
             Exit Sub
         End If
 
-        ' *** Set the mode of the DataGridView2 Editable cells
+        ' *** Set the mode of the DataGridViewFlows Editable cells
         ' *** Columns hockey sticking to diagonal entries, flow(2) & cost(3) needs to be checked
         ' *** to prevent changing the flow or cost values of diagonal entries in matrix.
         ' IF IT'S CELL ON DIAGONAL AND COLUMNS ARE COST OR FLOW, DISABLE EDITING
         ' *** (Column -1 - because column 0 is sequence number)
         ' *** (Row R0w -1 -  because header is row 0 
-        Dim currentCell As DataGridViewCell = DataGridView2(0, e.RowIndex)
+        Dim currentCell As DataGridViewCell = DataGridViewFlows(0, e.RowIndex)
 
         ' *** Rows (second entery of RowHeader) need to be checked
         '     to make sure it does not match the same row number
         '     to prevent changing the flow or cost values of diagonal entries in matrix
-        Dim currentCellHead As DataGridViewCell = DataGridView2(1, e.RowIndex)
+        Dim currentCellHead As DataGridViewCell = DataGridViewFlows(1, e.RowIndex)
 
         ' Columns 0 and 1 hold the row/column pair of a matrix element. When they are equal the
         ' element is on the diagonal, and its cost and flow columns (2 and 3) are locked.
@@ -744,7 +744,7 @@ Partial Public Class VIPMainForm
 
             ' *** Disable editing mode
             ' VIP DatagridView2 editing
-            DataGridView2.EditMode = DataGridViewEditMode.EditProgrammatically
+            DataGridViewFlows.EditMode = DataGridViewEditMode.EditProgrammatically
         Else
             ' *** Enable editing mode if column -1 is 2 or 3, flow or cost column
             ' See m.DatagridView1
@@ -755,11 +755,11 @@ Partial Public Class VIPMainForm
             '        6,7    = Flip Code  
             If e.ColumnIndex = 2 Or e.ColumnIndex = 3 Then
                 ' *** Start editing cell programatically
-                DataGridView2.BeginEdit(True)
+                DataGridViewFlows.BeginEdit(True)
             Else
                 ' *** Disable editing cell programmatically for other columns
                 If e.ColumnIndex < 2 Then
-                    DataGridView2.EditMode = DataGridViewEditMode.EditProgrammatically
+                    DataGridViewFlows.EditMode = DataGridViewEditMode.EditProgrammatically
                 End If
             End If
         End If

@@ -3,62 +3,62 @@ Partial Public Class VIPMainForm
 
     Private Sub TableModulesLoad()
 
-        Me.DataGridView1.TopLeftHeaderCell.Value = "Module ID"
-        Me.DataGridView1.TopLeftHeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
+        Me.DataGridViewModules.TopLeftHeaderCell.Value = "Module ID"
+        Me.DataGridViewModules.TopLeftHeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
 
-        DataGridView1.RowHeadersWidth = 65
+        DataGridViewModules.RowHeadersWidth = 65
 
-        Me.DataGridView1.Columns.Add(0, "Type")
-        Me.DataGridView1.Columns.Add(1, "Moblity")
-        Me.DataGridView1.Columns.Add(2, "Orientation")
-        Me.DataGridView1.Columns.Add(3, "Area")
-        Me.DataGridView1.Columns.Add(4, "Length")
-        Me.DataGridView1.Columns.Add(5, "Width")
+        Me.DataGridViewModules.Columns.Add(0, "Type")
+        Me.DataGridViewModules.Columns.Add(1, "Moblity")
+        Me.DataGridViewModules.Columns.Add(2, "Orientation")
+        Me.DataGridViewModules.Columns.Add(3, "Area")
+        Me.DataGridViewModules.Columns.Add(4, "Length")
+        Me.DataGridViewModules.Columns.Add(5, "Width")
         ' Cells are reached by position, not by the name passed here, so X(LLC) is column 6,
-        ' Y(LLC) 7, AR-LB 8, AR-UB 9 and AR-Set 10. Every DataGridView1(col, row) and Select Case
+        ' Y(LLC) 7, AR-LB 8, AR-UB 9 and AR-Set 10. Every DataGridViewModules(col, row) and Select Case
         ' below relies on that order.
-        Me.DataGridView1.Columns.Add(7, "X(LLC)")
-        Me.DataGridView1.Columns.Add(8, "Y(LLC)")
-        Me.DataGridView1.Columns.Add(9, "AR-LB")
-        Me.DataGridView1.Columns.Add(10, "AR-UB")
-        Me.DataGridView1.Columns.Add(11, "AR-Set")
+        Me.DataGridViewModules.Columns.Add(7, "X(LLC)")
+        Me.DataGridViewModules.Columns.Add(8, "Y(LLC)")
+        Me.DataGridViewModules.Columns.Add(9, "AR-LB")
+        Me.DataGridViewModules.Columns.Add(10, "AR-UB")
+        Me.DataGridViewModules.Columns.Add(11, "AR-Set")
 
         Dim I As Integer
         Dim CoW As Integer
         ' Each column gets an equal share of the width left after the row header and 25 more
         ' pixels. Example: 800 wide, header 65, 11 columns gives 64.5, stored as 64.
-        CoW = (DataGridView1.Width - DataGridView1.RowHeadersWidth - 25) / Me.DataGridView1.ColumnCount
-        For I = 1 To Me.DataGridView1.ColumnCount
-            Me.DataGridView1.Columns(I - 1).SortMode = DataGridViewColumnSortMode.NotSortable
-            Me.DataGridView1.Columns(I - 1).Width = CoW
-            Me.DataGridView1.Columns(I - 1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-            Me.DataGridView1.Columns(I - 1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
+        CoW = (DataGridViewModules.Width - DataGridViewModules.RowHeadersWidth - 25) / Me.DataGridViewModules.ColumnCount
+        For I = 1 To Me.DataGridViewModules.ColumnCount
+            Me.DataGridViewModules.Columns(I - 1).SortMode = DataGridViewColumnSortMode.NotSortable
+            Me.DataGridViewModules.Columns(I - 1).Width = CoW
+            Me.DataGridViewModules.Columns(I - 1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+            Me.DataGridViewModules.Columns(I - 1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             ' Type, mobility and orientation are toggled by clicks and never typed.
-            Me.DataGridView1.Columns(I - 1).ReadOnly = I <= 3
+            Me.DataGridViewModules.Columns(I - 1).ReadOnly = I <= 3
         Next
 
         For I = 1 To Nblocks
-            DataGridView1.Rows.Add()
+            DataGridViewModules.Rows.Add()
             ' Row headers show the 1-based module ID. Str puts a leading space before positive
             ' numbers.
-            DataGridView1.Rows(I - 1).HeaderCell.Value = Str(I)
-            DataGridView1.Rows(I - 1).Height = 21
+            DataGridViewModules.Rows(I - 1).HeaderCell.Value = Str(I)
+            DataGridViewModules.Rows(I - 1).Height = 21
         Next
 
         Dim CoW2 As Integer
-        CoW2 = (Me.DataGridView2.Width - 25) / 5
-        DataGridView2.Columns.Add(0, "From")
-        DataGridView2.Columns.Add(1, "To")
-        DataGridView2.Columns.Add(2, "Flow")
-        DataGridView2.Columns.Add(3, "Unit Cost")
-        DataGridView2.Columns.Add(4, "Cost of Flow")
-        Me.DataGridView2.Columns(0).Width = CoW2
-        Me.DataGridView2.Columns(1).Width = CoW2
-        Me.DataGridView2.Columns(2).Width = CoW2
-        Me.DataGridView2.Columns(3).Width = CoW2
-        Me.DataGridView2.Columns(4).Width = CoW2
+        CoW2 = (Me.DataGridViewFlows.Width - 25) / 5
+        DataGridViewFlows.Columns.Add(0, "From")
+        DataGridViewFlows.Columns.Add(1, "To")
+        DataGridViewFlows.Columns.Add(2, "Flow")
+        DataGridViewFlows.Columns.Add(3, "Unit Cost")
+        DataGridViewFlows.Columns.Add(4, "Cost of Flow")
+        Me.DataGridViewFlows.Columns(0).Width = CoW2
+        Me.DataGridViewFlows.Columns(1).Width = CoW2
+        Me.DataGridViewFlows.Columns(2).Width = CoW2
+        Me.DataGridViewFlows.Columns(3).Width = CoW2
+        Me.DataGridViewFlows.Columns(4).Width = CoW2
         For I = 0 To 4
-            Me.DataGridView2.Columns(I).SortMode = DataGridViewColumnSortMode.NotSortable
+            Me.DataGridViewFlows.Columns(I).SortMode = DataGridViewColumnSortMode.NotSortable
         Next
     End Sub
 
@@ -119,10 +119,10 @@ Partial Public Class VIPMainForm
     End Sub
 
     Public Sub CreateModulesGridRow()
-        DataGridView1.Rows.Add()
-        DataGridView2.Rows.Add()
+        DataGridViewModules.Rows.Add()
+        DataGridViewFlows.Rows.Add()
         ' Selects the last row, index Nblocks - 1, which is the module just added.
-        If Nblocks > 1 Then DataGridView1.Rows.Item(Nblocks - 1).Selected = True
+        If Nblocks > 1 Then DataGridViewModules.Rows.Item(Nblocks - 1).Selected = True
         ProjectStatusReset()
     End Sub
 
@@ -148,10 +148,10 @@ Partial Public Class VIPMainForm
         idCurrentModuleMainForm = 1
         Dim I As Integer
         For I = 0 To Nblocks - 1
-            DataGridView1.Rows.Add()
-            ' DataGridView2 needs one row per module, because LoadFlowMatrixColumn writes rows 0
+            DataGridViewModules.Rows.Add()
+            ' DataGridViewFlows needs one row per module, because LoadFlowMatrixColumn writes rows 0
             ' to Nblocks - 1 without checking.
-            DataGridView2.Rows.Add()
+            DataGridViewFlows.Rows.Add()
         Next
     End Sub
 
@@ -162,19 +162,19 @@ Partial Public Class VIPMainForm
         If PlotFileOK = False Then Exit Sub
         Dim X, Y, Len, wid As Single
         Dim CC As DataGridViewCell
-        CC = DataGridView1(4, IRow)
+        CC = DataGridViewModules(4, IRow)
         CC.Value = Str(XYdim(IRow + 1, 1))
-        CC = DataGridView1(5, IRow)
+        CC = DataGridViewModules(5, IRow)
         CC.Value = Str(XYdim(IRow + 1, 2))
 
         LLURXYCenDim(IRow + 1, X, Y, Len, wid)
 
-        CC = DataGridView1(6, IRow)
+        CC = DataGridViewModules(6, IRow)
         CC.Value = Str(Math.Round(X, 3))
         ' The rounded corner is written back to BlocksDat so the stored data matches what the grid
         ' shows.
         BlocksDat(IRow + 1, 1) = Math.Round(X, 3)
-        CC = DataGridView1(7, IRow)
+        CC = DataGridViewModules(7, IRow)
         CC.Value = Str(Math.Round(Y, 3))
         BlocksDat(IRow + 1, 2) = Math.Round(Y, 3)
         ReturnFromDataChange = False
@@ -184,16 +184,16 @@ Partial Public Class VIPMainForm
         ReturnFromDataChange = True
         Dim CC As DataGridViewCell
         Dim I As Integer
-        DataGridView1.Rows.Item(IRow).HeaderCell.Value = Str(IRow + 1)
-        CC = DataGridView1(0, IRow)
+        DataGridViewModules.Rows.Item(IRow).HeaderCell.Value = Str(IRow + 1)
+        CC = DataGridViewModules(0, IRow)
         ' BlocksDat fields read here: 16 type (0 hard, else soft), 17 mobility (0 movable, 1
         ' anchored without a position, above 1 anchored with one), 13 orientation (0 fixed), 3
         ' length, 4 width, 9 area, 10 and 11 aspect ratio bounds, 12 ratio set, 1 and 2 the lower
         ' left corner. Grid row IRow holds module IRow + 1.
         If BlocksDat(IRow + 1, 16) = 0 Then CC.Value = "Hard" Else CC.Value = "Soft"
-        CC = DataGridView1(1, IRow)
+        CC = DataGridViewModules(1, IRow)
         If BlocksDat(IRow + 1, 17) = 0 Then CC.Value = "Movable" Else CC.Value = "Anchored"
-        CC = DataGridView1(2, IRow)
+        CC = DataGridViewModules(2, IRow)
         If BlocksDat(IRow + 1, 13) = 0 Then
             If BlocksDat(IRow + 1, 16) > 0 Then
                 CC.Value = "N/A"
@@ -203,24 +203,24 @@ Partial Public Class VIPMainForm
         Else
             CC.Value = "Variable"
         End If
-        CC = DataGridView1(3, IRow)
+        CC = DataGridViewModules(3, IRow)
         ' For hard modules, area and both ratio bounds are derived again from length and width on
         ' every load, and the ratio set is forced to 0. Soft modules keep their stored values.
         ' Example: length 10, width 5 gives area 50 and bounds 0.5.
         If BlocksDat(IRow + 1, 16) = 0 Then BlocksDat(IRow + 1, 9) = BlocksDat(IRow + 1, 3) * BlocksDat(IRow + 1, 4)
         CC.Value = Str(BlocksDat(IRow + 1, 9))
-        CC = DataGridView1(4, IRow)
+        CC = DataGridViewModules(4, IRow)
         If BlocksDat(IRow + 1, 16) = 0 Then CC.Value = Str(BlocksDat(IRow + 1, 3)) Else CC.Value = "N/A"
-        CC = DataGridView1(5, IRow)
+        CC = DataGridViewModules(5, IRow)
         If BlocksDat(IRow + 1, 16) = 0 Then CC.Value = Str(BlocksDat(IRow + 1, 4)) Else CC.Value = "N/A"
-        CC = DataGridView1(6, IRow)
+        CC = DataGridViewModules(6, IRow)
         I = BlocksDat(IRow + 1, 17)
         If BlocksDat(IRow + 1, 17) = 0 Then CC.Value = "Not optimized"
         If BlocksDat(IRow + 1, 17) = 1 Then CC.Value = "Not specified"
         ' The three tests run in turn and the last match wins. Once a plot exists, even a movable
         ' module shows its stored corner instead of "Not optimized".
         If BlocksDat(IRow + 1, 17) > 1 Or PlotFileOK Then CC.Value = Str(BlocksDat(IRow + 1, 1))
-        CC = DataGridView1(7, IRow)
+        CC = DataGridViewModules(7, IRow)
         If BlocksDat(IRow + 1, 17) = 0 Then CC.Value = "Not optimized"
         If BlocksDat(IRow + 1, 17) = 1 Then CC.Value = "Not specified"
         If BlocksDat(IRow + 1, 17) > 1 Or PlotFileOK Then CC.Value = Str(BlocksDat(IRow + 1, 2))
@@ -228,12 +228,12 @@ Partial Public Class VIPMainForm
             BlocksDat(IRow + 1, 10) = BlocksDat(IRow + 1, 4) / BlocksDat(IRow + 1, 3)
             BlocksDat(IRow + 1, 11) = BlocksDat(IRow + 1, 10)
         End If
-        CC = DataGridView1(8, IRow)
+        CC = DataGridViewModules(8, IRow)
         CC.Value = Str(BlocksDat(IRow + 1, 10))
-        CC = DataGridView1(9, IRow)
+        CC = DataGridViewModules(9, IRow)
         CC.Value = Str(BlocksDat(IRow + 1, 11))
         If BlocksDat(IRow + 1, 16) = 0 Then BlocksDat(IRow + 1, 12) = 0
-        CC = DataGridView1(10, IRow)
+        CC = DataGridViewModules(10, IRow)
         CC.Value = Str(BlocksDat(IRow + 1, 12))
 
         LoadFlowMatrixColumn()
@@ -252,15 +252,15 @@ Partial Public Class VIPMainForm
         ' Shows row idCurrentModuleMainForm of the flow, unit cost and cost matrices, with one
         ' grid row per destination module.
         For I = 1 To Nblocks
-            CC = DataGridView2(0, I - 1)
+            CC = DataGridViewFlows(0, I - 1)
             CC.Value = idCurrentModuleMainForm
-            CC = DataGridView2(1, I - 1)
+            CC = DataGridViewFlows(1, I - 1)
             CC.Value = I
-            CC = DataGridView2(2, I - 1)
+            CC = DataGridViewFlows(2, I - 1)
             CC.Value = MatrixFlow(idCurrentModuleMainForm, I)
-            CC = DataGridView2(3, I - 1)
+            CC = DataGridViewFlows(3, I - 1)
             CC.Value = MatrixUnit(idCurrentModuleMainForm, I)
-            CC = DataGridView2(4, I - 1)
+            CC = DataGridViewFlows(4, I - 1)
             CC.Value = MatrixCost(idCurrentModuleMainForm, I)
         Next
         ReturnFromDataChange = False
@@ -268,21 +268,21 @@ Partial Public Class VIPMainForm
 
     Public Sub ClearDataGrid()
         Dim A As Short
-        Dim NR As Short = DataGridView1.RowCount
+        Dim NR As Short = DataGridViewModules.RowCount
         ' Removes rows from the last one down so the indices still to be removed do not shift.
         For A = NR - 1 To 0 Step -1
-            DataGridView1.Rows.RemoveAt(A)
+            DataGridViewModules.Rows.RemoveAt(A)
         Next
-        NR = DataGridView2.RowCount
+        NR = DataGridViewFlows.RowCount
         For A = NR - 1 To 0 Step -1
-            DataGridView2.Rows.RemoveAt(A)
+            DataGridViewFlows.Rows.RemoveAt(A)
         Next
 
     End Sub
     ' Datagridview1 contain module information and datagridvew2 contains net list data
 
-    Private Sub DataGridView1_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) _
-        Handles DataGridView1.CellMouseClick
+    Private Sub DataGridViewModules_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) _
+        Handles DataGridViewModules.CellMouseClick
 
         If Nblocks = 0 Then Exit Sub                      ' if no row -  do nothing
 
@@ -303,20 +303,20 @@ Partial Public Class VIPMainForm
             Exit Sub
         End If
 
-        If DataGridView1.CurrentCell.RowIndex <> CurRow Then
-            CurRow = DataGridView1.CurrentCell.RowIndex
+        If DataGridViewModules.CurrentCell.RowIndex <> CurRow Then
+            CurRow = DataGridViewModules.CurrentCell.RowIndex
         End If
 
-        Dim CC As DataGridViewCell = DataGridView1.CurrentCell
+        Dim CC As DataGridViewCell = DataGridViewModules.CurrentCell
         CurCol = e.ColumnIndex
-        DataGridView1.CurrentCell.Selected = True
+        DataGridViewModules.CurrentCell.Selected = True
         Dim CCC As DataGridViewCell
 
         Select Case CurCol
             Case 0              ' type: hard or soft
                 ' Toggle columns switch to programmatic edit so a click changes the value without
                 ' opening a text editor.
-                DataGridView1.EditMode = DataGridViewEditMode.EditProgrammatically
+                DataGridViewModules.EditMode = DataGridViewEditMode.EditProgrammatically
                 If CC.Value = "Soft" Then
                     VIPHardDimensionsCancelled = False
                     VIPHardDimensions.ShowDialog()
@@ -324,13 +324,13 @@ Partial Public Class VIPMainForm
                     ' redraw below.
                     If VIPHardDimensionsCancelled = True Then Exit Sub
                     CC.Value = "Hard"
-                    CCC = DataGridView1(2, CurRow)
+                    CCC = DataGridViewModules(2, CurRow)
                     CCC.Value = "Fixed"
-                    CCC = DataGridView1(4, CurRow)
+                    CCC = DataGridViewModules(4, CurRow)
                     CCC.Value = Str(HardLength)
-                    CCC = DataGridView1(5, CurRow)
+                    CCC = DataGridViewModules(5, CurRow)
                     CCC.Value = Str(HardWidth)
-                    CCC = DataGridView1(10, CurRow)
+                    CCC = DataGridViewModules(10, CurRow)
                     CCC.Value = 0
                 Else
                     msg = "Change module type from ""Hard"" to  ""Soft""? "   ' Define message.
@@ -338,90 +338,90 @@ Partial Public Class VIPMainForm
                     response = MsgBox(msg, style)   ' Display message.
                     If response = vbNo Then Exit Sub
                     CC.Value = "Soft"
-                    CCC = DataGridView1(2, CurRow)   ' Orientation
+                    CCC = DataGridViewModules(2, CurRow)   ' Orientation
                     CCC.Value = "Variable"
-                    CCC = DataGridView1(8, CurRow)
+                    CCC = DataGridViewModules(8, CurRow)
                     ' A module turned soft takes its ratio bounds from BUSDefaults(4) and (5), the
                     ' same source CreateModule uses for new soft modules.
                     CCC.Value = Str(BUSDefaults(4))
-                    CCC = DataGridView1(9, CurRow)
+                    CCC = DataGridViewModules(9, CurRow)
                     CCC.Value = Str(BUSDefaults(5))
-                    CCC = DataGridView1(10, CurRow)
+                    CCC = DataGridViewModules(10, CurRow)
                     CCC.Value = "0"
                 End If
             Case 1              ' mobility: moveable or anchored
-                DataGridView1.EditMode = DataGridViewEditMode.EditProgrammatically
+                DataGridViewModules.EditMode = DataGridViewEditMode.EditProgrammatically
                 ' A soft module is always movable, so clicking its mobility cell only resets it to
                 ' "Movable".
-                If DataGridView1(0, e.RowIndex).Value = "Soft" Then
+                If DataGridViewModules(0, e.RowIndex).Value = "Soft" Then
                     CC.Value = "Movable"
-                    CCC = DataGridView1(2, CurRow)
+                    CCC = DataGridViewModules(2, CurRow)
                     CCC.Value = "N/A"
-                    CCC = DataGridView1(6, CurRow)
+                    CCC = DataGridViewModules(6, CurRow)
                     CCC.Value = "Not optimized"
-                    CCC = DataGridView1(7, CurRow)
+                    CCC = DataGridViewModules(7, CurRow)
                     CCC.Value = "Not optimized"
-                ElseIf DataGridView1(1, e.RowIndex).Value = "Movable" Then
+                ElseIf DataGridViewModules(1, e.RowIndex).Value = "Movable" Then
                     CC.Value = "Anchored"
-                    CCC = DataGridView1(2, CurRow)
+                    CCC = DataGridViewModules(2, CurRow)
                     CCC.Value = "Fixed"
-                    CCC = DataGridView1(6, CurRow)
+                    CCC = DataGridViewModules(6, CurRow)
                     CCC.Value = "Not specified"
-                    CCC = DataGridView1(7, CurRow)
+                    CCC = DataGridViewModules(7, CurRow)
                     CCC.Value = "Not specified"
                 Else
                     CC.Value = "Movable"
-                    CCC = DataGridView1(6, CurRow)
+                    CCC = DataGridViewModules(6, CurRow)
                     CCC.Value = "Not optimized"
-                    CCC = DataGridView1(7, CurRow)
+                    CCC = DataGridViewModules(7, CurRow)
                     CCC.Value = "Not optimized"
                 End If
 
             Case 2               ' orientation
-                DataGridView1.EditMode = DataGridViewEditMode.EditProgrammatically
-                If DataGridView1(0, e.RowIndex).Value = "Soft" Then
+                DataGridViewModules.EditMode = DataGridViewEditMode.EditProgrammatically
+                If DataGridViewModules(0, e.RowIndex).Value = "Soft" Then
                     LabelToolTipDataGrid.Text = "A soft module may not rotate like a hard module."
                     Exit Sub
                 End If
-                If DataGridView1(1, e.RowIndex).Value = "Anchored" Then
+                If DataGridViewModules(1, e.RowIndex).Value = "Anchored" Then
                     LabelToolTipDataGrid.Text = "Orientation of an anchored modules is fixed."
                     Exit Sub
                 End If
-                If DataGridView1(2, e.RowIndex).Value = "Fixed" Then
+                If DataGridViewModules(2, e.RowIndex).Value = "Fixed" Then
                     CC.Value = "Variable"
                 Else
                     CC.Value = "Fixed"
                 End If
             Case 3               ' area
-                If DataGridView1(0, e.RowIndex).Value = "Soft" Then
-                    DataGridView1.BeginEdit(True)
+                If DataGridViewModules(0, e.RowIndex).Value = "Soft" Then
+                    DataGridViewModules.BeginEdit(True)
                 Else
 
-                    DataGridView1.EditMode = DataGridViewEditMode.EditProgrammatically
+                    DataGridViewModules.EditMode = DataGridViewEditMode.EditProgrammatically
                     LabelToolTipDataGrid.Text = _
                         "User may not modify Area of Hard modules. Modify its width and length."
                 End If
             Case 4                   ' length
-                If DataGridView1(0, e.RowIndex).Value = "Soft" Then
-                    DataGridView1.EditMode = DataGridViewEditMode.EditProgrammatically
+                If DataGridViewModules(0, e.RowIndex).Value = "Soft" Then
+                    DataGridViewModules.EditMode = DataGridViewEditMode.EditProgrammatically
                     LabelToolTipDataGrid.Text = _
                         "Length of a soft module will be optimized by VIP-RALBEVO." & _
                         "It cannot be changed by the user."
                 Else
-                    DataGridView1.BeginEdit(True)
+                    DataGridViewModules.BeginEdit(True)
                 End If
             Case 5                    ' width
-                If DataGridView1(0, e.RowIndex).Value = "Soft" Then
-                    DataGridView1.EditMode = DataGridViewEditMode.EditProgrammatically
+                If DataGridViewModules(0, e.RowIndex).Value = "Soft" Then
+                    DataGridViewModules.EditMode = DataGridViewEditMode.EditProgrammatically
                     LabelToolTipDataGrid.Text = _
                         "Width of a soft module will be optimized by VIP-RALBEVO." & _
                         "It cannot be changed by the user."
                 Else
-                    DataGridView1.BeginEdit(True)
+                    DataGridViewModules.BeginEdit(True)
                 End If
             Case 6               ' XLLC
-                DataGridView1.EditMode = DataGridViewEditMode.EditProgrammatically
-                If DataGridView1(1, e.RowIndex).Value = "Movable" Then
+                DataGridViewModules.EditMode = DataGridViewEditMode.EditProgrammatically
+                If DataGridViewModules(1, e.RowIndex).Value = "Movable" Then
                     LabelToolTipDataGrid.Text = "LLC of  a movable module is optimized by VIP-RALBEVO." & _
                                                 "It cannot be changed by the user."
                 Else
@@ -430,33 +430,33 @@ Partial Public Class VIPMainForm
                     VIPSplitContainer.LabelAnchor_Click(VIPSplitContainer.LabelAnchor, Nothing)
                 End If
             Case 7                ' YLLC
-                DataGridView1.EditMode = DataGridViewEditMode.EditProgrammatically
-                If DataGridView1(1, e.RowIndex).Value = "Movable" Then
+                DataGridViewModules.EditMode = DataGridViewEditMode.EditProgrammatically
+                If DataGridViewModules(1, e.RowIndex).Value = "Movable" Then
                     LabelToolTipDataGrid.Text = "LLC of  a movable module is optimized by VIP-RALBEVO." & _
                                                 "It cannot be changed by the user."
                 Else
                     VIPSplitContainer.LabelAnchor_Click(VIPSplitContainer.LabelAnchor, Nothing)
                 End If
             Case 8            ' eiglb
-                DataGridView1.EditMode = DataGridViewEditMode.EditProgrammatically
-                If DataGridView1(0, e.RowIndex).Value = "Hard" Then
-                    DataGridView1.EditMode = DataGridViewEditMode.EditProgrammatically
+                DataGridViewModules.EditMode = DataGridViewEditMode.EditProgrammatically
+                If DataGridViewModules(0, e.RowIndex).Value = "Hard" Then
+                    DataGridViewModules.EditMode = DataGridViewEditMode.EditProgrammatically
                     LabelToolTipDataGrid.Text = _
                         "Aspect ratio of a hard module is fixed. It is calculated from the user-specified diemnsions of the module."
                 Else
-                    DataGridView1.BeginEdit(True)
+                    DataGridViewModules.BeginEdit(True)
                 End If
             Case 9
-                DataGridView1.EditMode = DataGridViewEditMode.EditProgrammatically
-                If DataGridView1(0, e.RowIndex).Value = "Hard" Then
+                DataGridViewModules.EditMode = DataGridViewEditMode.EditProgrammatically
+                If DataGridViewModules(0, e.RowIndex).Value = "Hard" Then
                     LabelToolTipDataGrid.Text = _
                         "Aspect ratio of a hard module is fixed. It is calculated from the user-specified diemnsions of the module."
                 Else
-                    DataGridView1.BeginEdit(True)
+                    DataGridViewModules.BeginEdit(True)
                 End If
             Case 10                   ' aspect ratio set
-                If DataGridView1(0, e.RowIndex).Value = "Hard" Then
-                    DataGridView1.EditMode = DataGridViewEditMode.EditProgrammatically
+                If DataGridViewModules(0, e.RowIndex).Value = "Hard" Then
+                    DataGridViewModules.EditMode = DataGridViewEditMode.EditProgrammatically
                     LabelToolTipDataGrid.Text = "Aspect ratio sets can be specified for Soft modules only."
                 Else
                     ' Left click raises the ratio set count by one and right click lowers it. The
@@ -476,14 +476,14 @@ Partial Public Class VIPMainForm
         ' Hard rows derive area and both ratio bounds from the length and width cells, rounded to
         ' 3 places; 10 by 5 gives 50 and 0.5. Soft rows are forced back to movable, with length,
         ' width and orientation shown as N/A.
-        If DataGridView1(0, e.RowIndex).Value = "Hard" Then
-            len = Val(DataGridView1(4, e.RowIndex).Value)
-            wid = Val(DataGridView1(5, e.RowIndex).Value)
+        If DataGridViewModules(0, e.RowIndex).Value = "Hard" Then
+            len = Val(DataGridViewModules(4, e.RowIndex).Value)
+            wid = Val(DataGridViewModules(5, e.RowIndex).Value)
             ModifyCell(3, CurRow, Str(Math.Round(len * wid, 3)))
             ModifyCell(8, CurRow, Str(Math.Round(wid / len, 3)))
             ModifyCell(9, CurRow, Str(Math.Round(wid / len, 3)))
         Else
-            len = Val(DataGridView1(3, e.RowIndex).Value)
+            len = Val(DataGridViewModules(3, e.RowIndex).Value)
             wid = Math.Sqrt(len)
             ModifyCell(1, CurRow, "Movable")
             ModifyCell(2, CurRow, "N/A")

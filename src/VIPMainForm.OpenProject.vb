@@ -34,7 +34,7 @@ Partial Public Class VIPMainForm
         StartProject()
         ToolStripProgressBar1.Value += 2
 
-        PictureBox1.Cursor = Cursors.WaitCursor
+        PictureBoxModule.Cursor = Cursors.WaitCursor
         Me.Cursor = Cursors.WaitCursor
 
         'Read the Project Data File
@@ -152,7 +152,7 @@ Partial Public Class VIPMainForm
                 FileClose(1)
                 reader.Close()
 
-                PictureBox1.Cursor = Cursors.SizeAll
+                PictureBoxModule.Cursor = Cursors.SizeAll
                 Me.Cursor = Cursors.Default
                 ProjectSaved = False
 
@@ -256,7 +256,7 @@ Partial Public Class VIPMainForm
         FileOpenError = False
 
 
-        PictureBox1.Cursor = Cursors.SizeAll
+        PictureBoxModule.Cursor = Cursors.SizeAll
         Me.Cursor = Cursors.Default
 
 
@@ -405,7 +405,7 @@ Partial Public Class VIPMainForm
         FileClose(1)
         reader.Close()
 
-        PictureBox1.Cursor = Cursors.SizeAll
+        PictureBoxModule.Cursor = Cursors.SizeAll
         Me.Cursor = Cursors.Default
         ProjectSaved = False
     End Sub

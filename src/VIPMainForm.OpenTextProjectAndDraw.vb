@@ -26,7 +26,7 @@ Partial Public Class VIPMainForm
 		StartProject()
 		ToolStripProgressBar1.Value += 2
 
-        PictureBox1.Cursor = Cursors.WaitCursor
+        PictureBoxModule.Cursor = Cursors.WaitCursor
         Me.Cursor = Cursors.WaitCursor
 
 		' FileClose with no arguments closes every file opened with FileOpen, so file number 1 is
@@ -159,7 +159,7 @@ Partial Public Class VIPMainForm
 		Input(1, RalbeVoPointY)
 
 		FileOpenError = False
-        PictureBox1.Cursor = Cursors.SizeAll 'Restore cursor status
+        PictureBoxModule.Cursor = Cursors.SizeAll 'Restore cursor status
         Me.Cursor = Cursors.Default
 
 
@@ -287,7 +287,7 @@ Partial Public Class VIPMainForm
         If BlocksDat(idCurrentModuleMainForm, 16) = 0 Then
             TimerSoftModule.Enabled = False
             Draw.Clear()
-            PictureBox1.Invalidate()
+            PictureBoxModule.Invalidate()
             Draw.penColor = Color.RosyBrown
             Draw.gridSpacing = RALBEVOCore.SnapIncrement
             Draw.DrawGrid()
@@ -341,7 +341,7 @@ Partial Public Class VIPMainForm
 	End Sub
 
 #Region "OPTIMAL DRAW LAYOUT SUB"
-	Public Sub DrawOptimalLayoutFrame9(ByVal PictureBoxInstance As WelsalioDrawLine)
+	Public Sub DrawOptimalLayout(ByVal PictureBoxInstance As WelsalioDrawLine)
 
         Dim ULCBOUPX, ULCBOUPY, BRCLOWX, BRCLOWY As Single
 
@@ -476,7 +476,7 @@ Partial Public Class VIPMainForm
             RadioButtonOutputMode.Checked = True
         Else
             labelToolTipPictureBox.Visible = False
-            LabelToolTipDataGridView2.Visible = False
+            LabelToolTipDataGridViewFlows.Visible = False
         End If
     End Sub
 

@@ -49,7 +49,7 @@ Partial Public Class VIPSplitContainer
                 MsgBox("No data exists. Enter data or open an existing *.VIP data file.")
             End If
 
-            VIPMainForm.PictureBox1.Cursor = Cursors.SizeAll
+            VIPMainForm.PictureBoxModule.Cursor = Cursors.SizeAll
             Me.Cursor = Cursors.Default
 
             Exit Sub
@@ -175,7 +175,7 @@ Partial Public Class VIPSplitContainer
                 LabelHeadingHome.ForeColor = Color.Blue
                 MsgBox("Optimization not possible." & vbLf & "Position of anchored module " & Str(k) & " not specified.")
 
-                VIPMainForm.PictureBox1.Cursor = Cursors.SizeAll
+                VIPMainForm.PictureBoxModule.Cursor = Cursors.SizeAll
                 Me.Cursor = Cursors.Default
 
                 Exit Sub
@@ -250,7 +250,7 @@ Partial Public Class VIPSplitContainer
 
             End If
 
-            VIPMainForm.PictureBox1.Cursor = Cursors.SizeAll
+            VIPMainForm.PictureBoxModule.Cursor = Cursors.SizeAll
             Me.Cursor = Cursors.Default
             ResetAllLabels()
             Exit Sub
@@ -320,7 +320,7 @@ Partial Public Class VIPSplitContainer
         VIPMainForm.labelUnderRALBEVOBanner.Text = TempString
 
         Me.Cursor = Cursors.WaitCursor
-        VIPMainForm.PictureBox1.Cursor = Cursors.WaitCursor
+        VIPMainForm.PictureBoxModule.Cursor = Cursors.WaitCursor
 
 
         TimerOptimizationClock.Start()
@@ -340,7 +340,7 @@ Partial Public Class VIPSplitContainer
             MsgBox(ex.ToString)
             VIPMainForm.ToolStripProgressBar1.Value = 0
             Me.Cursor = Cursors.Default
-            VIPMainForm.PictureBox1.Cursor = Cursors.SizeAll
+            VIPMainForm.PictureBoxModule.Cursor = Cursors.SizeAll
             TimerOptimizationClock.Stop()
             TimerOptimizationClock.Dispose()
             VIPMainForm.labelUnderRALBEVOBanner.Text = "Optimization failed due to an error in the RALBEVO engine."
@@ -381,7 +381,7 @@ Partial Public Class VIPSplitContainer
         VIPMainForm.ToolStripProgressBar1.Value = 0
 
         Me.Cursor = Cursors.Default
-        VIPMainForm.PictureBox1.Cursor = Cursors.SizeAll
+        VIPMainForm.PictureBoxModule.Cursor = Cursors.SizeAll
 
         TimerOptimizationClock.Stop()
 
@@ -454,9 +454,9 @@ Partial Public Class VIPSplitContainer
                 VIPMainForm.groupOptimizationDetails.Visible = True
                 VIPMainForm.pictureOptimized.Visible = True
                 VIPMainForm.labelToolTipPictureBox.Visible = False
-                VIPMainForm.LabelToolTipDataGridView2.Visible = False
+                VIPMainForm.LabelToolTipDataGridViewFlows.Visible = False
 
-                VIPMainForm.DrawOptimalLayoutFrame9(VIPMainForm.DrawOptimalDisplay)
+                VIPMainForm.DrawOptimalLayout(VIPMainForm.DrawOptimalDisplay)
 
                 VIPMainForm.OptimalDisplayTextValues()
 
@@ -586,7 +586,7 @@ Partial Public Class VIPSplitContainer
 
     Private Sub LabelMatrices_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelMatrices.Click
         LabelClicked = LabelMatrices
-        VIPMainForm.LabelToolTipDataGridView2_Click(sender, e)
+        VIPMainForm.LabelToolTipDataGridViewFlows_Click(sender, e)
     End Sub
 
 End Class 'VIPSplitContainer

@@ -31,7 +31,7 @@ Public Class AttributeTests
         Assert.Null(Embedded(Of VIPModulePreferences)())
         Assert.Equal({2.0!, 60.0!, 0.8!, 1.6!}, {BUSDefaults(6), BUSDefaults(3), BUSDefaults(4), BUSDefaults(5)})
         MF.ButtonCreate.PerformClick()
-        Assert.Equal("Soft", MF.DataGridView1(0, 1).Value)
+        Assert.Equal("Soft", MF.DataGridViewModules(0, 1).Value)
         Assert.Equal(60.0!, BlocksDat(2, 9))
         ' Hard mode with a stored May Rotate: an untouched form closes without asking.
         BUSDefaults(6) = 1 : BUSDefaults(8) = 2

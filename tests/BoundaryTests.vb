@@ -48,7 +48,7 @@ Public Class BoundaryTests
     <Fact> Public Sub Anchor_ModulePlacedByClickKeepsItsPlaceAfterYes()
         NewProject()
         AddModule(8, 8) : AddModule(4, 12)
-        ClickCell(MF.DataGridView1, 1, 0)
+        ClickCell(MF.DataGridViewModules, 1, 0)
         Assert.Equal(1.0!, BlocksDat(1, 17))
         Dim f = Open(Of VIPAnchor)(Main.LabelAnchor)
         ClickAt(f, f.pictureAnchor, "drawAnchor", 3.2, 2.9)
@@ -56,13 +56,13 @@ Public Class BoundaryTests
         Assert.Equal(3.0!, BlocksDat(1, 1))
         Assert.Equal(3.0!, BlocksDat(1, 2))
         Assert.True(BlocksDat(1, 17) >= 2)
-        Assert.Equal(3.0, Val(MF.DataGridView1(7, 0).Value))
+        Assert.Equal(3.0, Val(MF.DataGridViewModules(7, 0).Value))
     End Sub
 
     <Fact> Public Sub Anchor_ThreeTouchingModulesAreOneContiguousGroup()
         NewProject()
         AddModule(4, 4) : AddModule(4, 4) : AddModule(4, 4)
-        ClickCell(MF.DataGridView1, 1, 2)
+        ClickCell(MF.DataGridViewModules, 1, 2)
         For k = 1 To 2
             BlocksDat(k, 17) = 2 : BlocksDat(k, 1) = 4 * k - 4 : BlocksDat(k, 2) = 0
             MF.LoadDataGridRow(k - 1)
@@ -79,7 +79,7 @@ Public Class BoundaryTests
     Private Function OpenTwoAnchored() As VIPAnchor
         NewProject()
         AddModule(8, 8) : AddModule(4, 12)
-        ClickCell(MF.DataGridView1, 1, 0) : ClickCell(MF.DataGridView1, 1, 1)
+        ClickCell(MF.DataGridViewModules, 1, 0) : ClickCell(MF.DataGridViewModules, 1, 1)
         Return Open(Of VIPAnchor)(Main.LabelAnchor)
     End Function
 
@@ -136,7 +136,7 @@ Public Class BoundaryTests
     <Fact> Public Sub Anchor_EmptyClickMovesNoModuleWhileAnUnanchoredOneIsSelected()
         NewProject()
         AddModule(8, 8) : AddModule(4, 12)
-        ClickCell(MF.DataGridView1, 1, 0)
+        ClickCell(MF.DataGridViewModules, 1, 0)
         MF.buttonNext.PerformClick()
         Dim f = Open(Of VIPAnchor)(Main.LabelAnchor)
         ClickAt(f, f.pictureAnchor, "drawAnchor", 3, 3)

@@ -53,8 +53,8 @@ Public Class ImportModulesTests
             Next
         Next
         Assert.Equal(12.0!, MatrixCost(1, 3))
-        Assert.Equal("Soft", Forms.VIPMainForm.DataGridView1(0, 2).Value)
-        Assert.Equal(5.0!, Forms.VIPMainForm.DataGridView2(2, 1).Value)
+        Assert.Equal("Soft", Forms.VIPMainForm.DataGridViewModules(0, 2).Value)
+        Assert.Equal(5.0!, Forms.VIPMainForm.DataGridViewFlows(2, 1).Value)
         Assert.True(ModuleHasBeenModified And Not ProjectSaved)
         main.CloseAllExceptMainForm()
     End Sub

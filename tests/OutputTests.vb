@@ -12,7 +12,7 @@ Public Class OutputTests
         NewProject()
         Forms.VIPMainForm.ProjectTitleText.Text = "Plant three"
         AddModule(8, 8) : AddModule(4, 12) : AddModule(12, 4)
-        Dim flows = Forms.VIPMainForm.DataGridView2 ' module 3's flow, unit cost to modules 1, 2, 3
+        Dim flows = Forms.VIPMainForm.DataGridViewFlows ' module 3's flow, unit cost to modules 1, 2, 3
         flows(2, 0).Value = 5 : flows(3, 0).Value = 2 : flows(2, 1).Value = 7
         Directory.CreateDirectory(Folder)
         For Each f In Directory.GetFiles(Folder) : File.Delete(f) : Next

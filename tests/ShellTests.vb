@@ -20,21 +20,21 @@ Public Class ShellTests
         AddModule(4, 12)
         AddModule(0, 0, 50)
         Assert.Equal(3, Nblocks)
-        Assert.Equal("Soft", MF.DataGridView1(0, 2).Value)
-        ClickCell(MF.DataGridView1, 4, 0)
-        MF.DataGridView1.EditingControl.Text = "10"
-        MF.DataGridView1.EndEdit()
+        Assert.Equal("Soft", MF.DataGridViewModules(0, 2).Value)
+        ClickCell(MF.DataGridViewModules, 4, 0)
+        MF.DataGridViewModules.EditingControl.Text = "10"
+        MF.DataGridViewModules.EndEdit()
         Assert.Equal(10.0!, BlocksDat(1, 3))
         Assert.Equal(80.0!, BlocksDat(1, 9))
-        ClickCell(MF.DataGridView1, 4, 0)
-        MF.DataGridView1.EditingControl.Text = "abc"
-        MF.DataGridView1.EndEdit()
-        Assert.Equal(10.0, Val(MF.DataGridView1(4, 0).Value))
+        ClickCell(MF.DataGridViewModules, 4, 0)
+        MF.DataGridViewModules.EditingControl.Text = "abc"
+        MF.DataGridViewModules.EndEdit()
+        Assert.Equal(10.0, Val(MF.DataGridViewModules(4, 0).Value))
         Assert.Equal(80.0!, BlocksDat(1, 9))
-        MF.DataGridView2(2, 1).Value = "5"
+        MF.DataGridViewFlows(2, 1).Value = "5"
         Assert.Equal(5.0!, MatrixFlow(1, 2))
         Assert.Equal(5.0!, MatrixCost(2, 1))
-        Answering(Sub() ClickCell(MF.DataGridView1, 0, 2),
+        Answering(Sub() ClickCell(MF.DataGridViewModules, 0, 2),
                   Sub(f)
                       Dim hd = CType(f, VIPHardDimensions)
                       hd.textHardModuleLength.Text = "6" : hd.textHardModuleWidth.Text = "5"
@@ -70,7 +70,7 @@ Public Class ShellTests
         NewProject()
         AddModule(8, 8)
         AddModule(4, 12)
-        ClickCell(MF.DataGridView1, 1, 1)
+        ClickCell(MF.DataGridViewModules, 1, 1)
         FileInVIP = Path.Combine(dir, "A.VIP")
         Dim said = Answering(Sub() Main.SaveIconClicked())
         Assert.Contains(said, Function(t) t.Contains("saved to"))
