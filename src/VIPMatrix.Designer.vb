@@ -23,7 +23,7 @@ Partial Class VIPMatrix
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(VIPMatrix))
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.DataGridViewMatrix = New System.Windows.Forms.DataGridView()
         Me.CheckSymmetry = New System.Windows.Forms.CheckBox()
         Me.ConnIncr = New System.Windows.Forms.TextBox()
         Me.CheckAutoIncrement = New System.Windows.Forms.CheckBox()
@@ -56,7 +56,7 @@ Partial Class VIPMatrix
         Me.LabelIncrement = New System.Windows.Forms.Label()
         Me.LabelIncrementTip = New System.Windows.Forms.Label()
         Me.GroupBoxGrid = New System.Windows.Forms.GroupBox()
-        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataGridViewMatrix, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBoxBanner.SuspendLayout()
         CType(Me.PictureBanner, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureElementByElement, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -74,12 +74,12 @@ Partial Class VIPMatrix
         Me.GroupBoxGrid.SuspendLayout()
         Me.SuspendLayout()
         '
-        'DataGridView1
+        'DataGridViewMatrix
         '
-        Me.DataGridView1.AllowUserToAddRows = False
-        Me.DataGridView1.AllowUserToDeleteRows = False
-        Me.DataGridView1.BackgroundColor = System.Drawing.SystemColors.ControlLightLight
-        Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DataGridViewMatrix.AllowUserToAddRows = False
+        Me.DataGridViewMatrix.AllowUserToDeleteRows = False
+        Me.DataGridViewMatrix.BackgroundColor = System.Drawing.SystemColors.ControlLightLight
+        Me.DataGridViewMatrix.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle1.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle1.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.875!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -87,20 +87,20 @@ Partial Class VIPMatrix
         DataGridViewCellStyle1.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle1.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.DataGridView1.DefaultCellStyle = DataGridViewCellStyle1
-        Me.DataGridView1.EnableHeadersVisualStyles = False
-        Me.DataGridView1.Location = New System.Drawing.Point(9, 33)
-        Me.DataGridView1.Margin = New System.Windows.Forms.Padding(6)
-        Me.DataGridView1.Name = "DataGridView1"
-        Me.DataGridView1.RowHeadersWidth = 65
+        Me.DataGridViewMatrix.DefaultCellStyle = DataGridViewCellStyle1
+        Me.DataGridViewMatrix.EnableHeadersVisualStyles = False
+        Me.DataGridViewMatrix.Location = New System.Drawing.Point(9, 33)
+        Me.DataGridViewMatrix.Margin = New System.Windows.Forms.Padding(6)
+        Me.DataGridViewMatrix.Name = "DataGridViewMatrix"
+        Me.DataGridViewMatrix.RowHeadersWidth = 65
         DataGridViewCellStyle2.ForeColor = System.Drawing.Color.Black
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.DataGridView1.RowsDefaultCellStyle = DataGridViewCellStyle2
-        Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
-        Me.DataGridView1.ShowCellErrors = False
-        Me.DataGridView1.ShowRowErrors = False
-        Me.DataGridView1.Size = New System.Drawing.Size(1422, 865)
-        Me.DataGridView1.TabIndex = 8
+        Me.DataGridViewMatrix.RowsDefaultCellStyle = DataGridViewCellStyle2
+        Me.DataGridViewMatrix.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
+        Me.DataGridViewMatrix.ShowCellErrors = False
+        Me.DataGridViewMatrix.ShowRowErrors = False
+        Me.DataGridViewMatrix.Size = New System.Drawing.Size(1422, 865)
+        Me.DataGridViewMatrix.TabIndex = 8
         '
         'CheckSymmetry
         '
@@ -452,7 +452,7 @@ Partial Class VIPMatrix
         '
         'GroupBoxGrid
         '
-        Me.GroupBoxGrid.Controls.Add(Me.DataGridView1)
+        Me.GroupBoxGrid.Controls.Add(Me.DataGridViewMatrix)
         Me.GroupBoxGrid.Controls.Add(Me.LabelIncrementTip)
         Me.GroupBoxGrid.Location = New System.Drawing.Point(16, 16)
         Me.GroupBoxGrid.Name = "GroupBoxGrid"
@@ -480,7 +480,7 @@ Partial Class VIPMatrix
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "VIP-RALBEVO Matrices Input and Import"
-        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DataGridViewMatrix, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBoxBanner.ResumeLayout(False)
         CType(Me.PictureBanner, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureElementByElement, System.ComponentModel.ISupportInitialize).EndInit()
@@ -518,7 +518,7 @@ Partial Class VIPMatrix
     Friend WithEvents PictureCostMatrix As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBanner As System.Windows.Forms.PictureBox
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewMatrix As System.Windows.Forms.DataGridView
     Friend WithEvents CheckSymmetry As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox3Import As System.Windows.Forms.GroupBox
     Friend WithEvents ButtonImport As System.Windows.Forms.Button

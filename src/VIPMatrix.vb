@@ -169,13 +169,13 @@ Public Class VIPMatrix
 
         XY.X = 2
         XY.Y = 2
-        DataGridView1.Location = XY
+        DataGridViewMatrix.Location = XY
 
-        DataGridView1.Width = GroupBoxGrid.Width - 4
-        DataGridView1.Height = GroupBoxGrid.Height - LabelIncrementTip.Height - 10
+        DataGridViewMatrix.Width = GroupBoxGrid.Width - 4
+        DataGridViewMatrix.Height = GroupBoxGrid.Height - LabelIncrementTip.Height - 10
 
-        LabelIncrementTip.Width = DataGridView1.Width
-        LabelIncrementTip.Left = DataGridView1.Left
+        LabelIncrementTip.Width = DataGridViewMatrix.Width
+        LabelIncrementTip.Left = DataGridViewMatrix.Left
         LabelIncrementTip.Top = GroupBoxGrid.Top + GroupBoxGrid.Height - LabelIncrementTip.Height - 1
         LabelIncrementTip.Text = "Left-click a matrix cell to inecrement it and right-click to decrement it. To enter a value manually, turn ""Cell Auto Increment"" off"
 
@@ -204,7 +204,7 @@ Public Class VIPMatrix
         For I = 0 To Nblocks - 1
             For J = 0 To Nblocks - 1
                 If I = J Then
-                    Dim cell As DataGridViewCell = DataGridView1.Rows(I).Cells(J)
+                    Dim cell As DataGridViewCell = DataGridViewMatrix.Rows(I).Cells(J)
                     cell.Style.BackColor = Color.LightGray
                 End If
             Next
@@ -219,23 +219,23 @@ Public Class VIPMatrix
 
 
         For i As Int16 = 1 To Nblocks
-            DataGridView1.Columns.Add(Str(i), Str(i).Trim)
+            DataGridViewMatrix.Columns.Add(Str(i), Str(i).Trim)
         Next
 
         For i As Int16 = 1 To Nblocks
-            DataGridView1.Rows.Add(Str(i), Str(i).Trim)
+            DataGridViewMatrix.Rows.Add(Str(i), Str(i).Trim)
         Next
 
 
         For i As Int16 = 0 To Nblocks - 1
             ' Sorting would move rows away from their matrix index.
-            DataGridView1.Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
+            DataGridViewMatrix.Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
         Next
 
         For i As Int16 = 1 To Nblocks
-            DataGridView1.Rows(i - 1).HeaderCell.Value = Str(i).Trim
-            DataGridView1.Columns(i - 1).Width = 28
-            DataGridView1.Rows(i - 1).Height = 21
+            DataGridViewMatrix.Rows(i - 1).HeaderCell.Value = Str(i).Trim
+            DataGridViewMatrix.Columns(i - 1).Width = 28
+            DataGridViewMatrix.Rows(i - 1).Height = 21
         Next
 
     End Sub
@@ -372,24 +372,24 @@ Public Class VIPMatrix
     ''' The names are swapped: row holds the column index and Col the row index. Item(Col, row) is
     ''' therefore the mirror cell (j,i) of the edited cell (i,j).
     ''' </summary>
-    Private Sub DataGridView1_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellEndEdit
+    Private Sub DataGridViewMatrix_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridViewMatrix.CellEndEdit
 
-        Dim row As Integer = DataGridView1.CurrentCell.ColumnIndex
-        Dim Col As Integer = DataGridView1.CurrentCell.RowIndex
-        Dim v As Single = Val(DataGridView1.CurrentCell.Value)
+        Dim row As Integer = DataGridViewMatrix.CurrentCell.ColumnIndex
+        Dim Col As Integer = DataGridViewMatrix.CurrentCell.RowIndex
+        Dim v As Single = Val(DataGridViewMatrix.CurrentCell.Value)
 
-        Dim cellS As DataGridViewCell = DataGridView1.CurrentCell
+        Dim cellS As DataGridViewCell = DataGridViewMatrix.CurrentCell
 
         If CheckSymmetry.Checked = True Then
-            cellS = DataGridView1.Item(Col, row)
+            cellS = DataGridViewMatrix.Item(Col, row)
             cellS.Value = Str(v)
         End If
 
-        DataGridView1.InvalidateCell(cellS)
+        DataGridViewMatrix.InvalidateCell(cellS)
     End Sub
 
 
-    Private Sub DataGridView1_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseDown
+    Private Sub DataGridViewMatrix_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridViewMatrix.CellMouseDown
         Dim I, J As Integer
 
         I = e.RowIndex
@@ -401,12 +401,12 @@ Public Class VIPMatrix
 
         ' With EditProgrammatically, a click never opens the cell editor by itself. Editing starts
         ' only through BeginEdit in CellMouseUp or KeyUp.
-        DataGridView1.EditMode = DataGridViewEditMode.EditProgrammatically
+        DataGridViewMatrix.EditMode = DataGridViewEditMode.EditProgrammatically
 
-        Dim cell As DataGridViewCell = DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex)
+        Dim cell As DataGridViewCell = DataGridViewMatrix.Rows(e.RowIndex).Cells(e.ColumnIndex)
         cell.Style.BackColor = Color.LightSkyBlue
         If ConSym = True Then
-            Dim celP As DataGridViewCell = DataGridView1.Rows(J).Cells(I)
+            Dim celP As DataGridViewCell = DataGridViewMatrix.Rows(J).Cells(I)
             celP.Style.BackColor = Color.LightSkyBlue
         End If
     End Sub
@@ -415,7 +415,7 @@ Public Class VIPMatrix
     ''' This restores the highlight set on mouse-down only once, after which it waits for the next
     ''' mouse-down.
     ''' </summary>
-    Private Sub DataGridView1_CellMouseLeave(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellMouseLeave
+    Private Sub DataGridViewMatrix_CellMouseLeave(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridViewMatrix.CellMouseLeave
         If FormLoading Then Exit Sub
 
         If MouseDownOK = False Then Exit Sub
@@ -425,20 +425,20 @@ Public Class VIPMatrix
         J = e.ColumnIndex
 
         If I < 0 Or J < 0 Then Exit Sub
-        Dim cell As DataGridViewCell = DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex)
-        cell.Style.BackColor = DataGridView1.BackgroundColor
+        Dim cell As DataGridViewCell = DataGridViewMatrix.Rows(e.RowIndex).Cells(e.ColumnIndex)
+        cell.Style.BackColor = DataGridViewMatrix.BackgroundColor
         cell.Selected = False
 
         If ConSym = True Then
-            Dim celP As DataGridViewCell = DataGridView1.Rows(J).Cells(I)
-            celP.Style.BackColor = DataGridView1.BackgroundColor
+            Dim celP As DataGridViewCell = DataGridViewMatrix.Rows(J).Cells(I)
+            celP.Style.BackColor = DataGridViewMatrix.BackgroundColor
         End If
 
         MouseDownOK = False
 
     End Sub
 
-    Private Sub DataGridView1_CellMouseMove(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseMove
+    Private Sub DataGridViewMatrix_CellMouseMove(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridViewMatrix.CellMouseMove
         Dim I, J As Integer
         I = e.RowIndex
         J = e.ColumnIndex
@@ -457,7 +457,7 @@ Public Class VIPMatrix
 
     End Sub
 
-    Private Sub DataGridView1_CellMouseUp(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseUp
+    Private Sub DataGridViewMatrix_CellMouseUp(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridViewMatrix.CellMouseUp
 
         Dim I, J As Integer
 
@@ -466,7 +466,7 @@ Public Class VIPMatrix
 
         If I < 0 Or J < 0 Then Exit Sub
 
-        Dim cell As DataGridViewCell = DataGridView1.CurrentCell
+        Dim cell As DataGridViewCell = DataGridViewMatrix.CurrentCell
 
         ' Both flags start False, so the first mouse-up on a cell after the form opens already
         ' changes the value.
@@ -475,8 +475,8 @@ Public Class VIPMatrix
             ColumnHeaderClicked = False
         Else
 
-            Dim Row As Integer = DataGridView1.CurrentCell.ColumnIndex
-            Dim Col As Integer = DataGridView1.CurrentCell.RowIndex
+            Dim Row As Integer = DataGridViewMatrix.CurrentCell.ColumnIndex
+            Dim Col As Integer = DataGridViewMatrix.CurrentCell.RowIndex
 
 
             If e.ColumnIndex = e.RowIndex Then
@@ -499,12 +499,12 @@ Public Class VIPMatrix
                                 If Val(cell.Value) <= 0 Then cell.Value = 1
                             End If
                         End If
-                        Dim v As Single = Val(DataGridView1.CurrentCell.Value)
+                        Dim v As Single = Val(DataGridViewMatrix.CurrentCell.Value)
 
-                        Dim cellS As DataGridViewCell = DataGridView1.CurrentCell
+                        Dim cellS As DataGridViewCell = DataGridViewMatrix.CurrentCell
 
                         If CheckSymmetry.Checked = True Then
-                            cellS = DataGridView1.Item(Col, Row)
+                            cellS = DataGridViewMatrix.Item(Col, Row)
                             cellS.Value = Str(v)
                         End If
 
@@ -512,12 +512,12 @@ Public Class VIPMatrix
 
                         ' In manual mode, editing starts only here, because CellMouseDown switched
                         ' the grid to programmatic editing.
-                        DataGridView1.BeginEdit(True)
+                        DataGridViewMatrix.BeginEdit(True)
 
                     End If  ' end of if CheckAutoIncrement.Checked Then
                 End If ' end of  If Col <> Row Then
 
-                DataGridView1.Refresh()
+                DataGridViewMatrix.Refresh()
             End If 'Msgbox
 
         End If  'the rowheader or  the columnheader is clicked
@@ -528,31 +528,31 @@ Public Class VIPMatrix
     ''' </summary>
     Private Sub PictureBoxZoomIn_Click(sender As Object, e As EventArgs) Handles PictureBoxZoomIn.Click, LabelZoomIn.Click
         Dim M, N As Integer
-        M = DataGridView1.Rows.Count
+        M = DataGridViewMatrix.Rows.Count
         For I = 1 To M
-            DataGridView1.Rows(I - 1).Height = DataGridView1.Rows(I - 1).Height + 1
+            DataGridViewMatrix.Rows(I - 1).Height = DataGridViewMatrix.Rows(I - 1).Height + 1
         Next
-        N = DataGridView1.Columns.Count
+        N = DataGridViewMatrix.Columns.Count
         For I = 1 To N
-            DataGridView1.Columns(I - 1).Width = DataGridView1.Columns(I - 1).Width + 1
+            DataGridViewMatrix.Columns(I - 1).Width = DataGridViewMatrix.Columns(I - 1).Width + 1
         Next
     End Sub
 
 
     Private Sub PictureBoxZoomOut_Click(sender As Object, e As EventArgs) Handles PictureBoxZoomOut.Click, LabelZoomOut.Click
         Dim M, N As Integer
-        M = DataGridView1.Rows.Count
+        M = DataGridViewMatrix.Rows.Count
         For I = 1 To M
-            DataGridView1.Rows(I - 1).Height = DataGridView1.Rows(I - 1).Height - 1
+            DataGridViewMatrix.Rows(I - 1).Height = DataGridViewMatrix.Rows(I - 1).Height - 1
         Next
-        N = DataGridView1.Columns.Count
+        N = DataGridViewMatrix.Columns.Count
         For I = 1 To N
-            DataGridView1.Columns(I - 1).Width = DataGridView1.Columns(I - 1).Width - 1
+            DataGridViewMatrix.Columns(I - 1).Width = DataGridViewMatrix.Columns(I - 1).Width - 1
         Next
 
     End Sub
 
-    Private Sub DataGridView1_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellValueChanged
+    Private Sub DataGridViewMatrix_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridViewMatrix.CellValueChanged
         If FormLoading Then Exit Sub
 
         ChangesOccurredInThisForm = True
@@ -560,7 +560,7 @@ Public Class VIPMatrix
         ' matrix element (1,3).
         Dim Row As Integer = e.RowIndex + 1
         Dim Col As Integer = e.ColumnIndex + 1
-        Dim v As Single = Val(DataGridView1.Item(e.ColumnIndex, e.RowIndex).Value)
+        Dim v As Single = Val(DataGridViewMatrix.Item(e.ColumnIndex, e.RowIndex).Value)
 
         ConUpdate(Row, Col, v)
     End Sub
@@ -577,7 +577,7 @@ Public Class VIPMatrix
             For J As Int16 = 1 To Nblocks
                 Col = J - 1 '.Cells, starts from Zero based index
                 Row = I - 1 '.Cells, starts from Zero based index
-                CelZ = DataGridView1.Item(Col, Row)
+                CelZ = DataGridViewMatrix.Item(Col, Row)
                 If I <> J Then
                     If OptionFlow.Checked = True Then
                         VV = MatrixFlow(I, J)
@@ -742,24 +742,24 @@ Public Class VIPMatrix
     ''' The same swapped Row/Col naming applies as in CellEndEdit. After any key, the current value
     ''' is copied to the mirror cell when symmetry is on.
     ''' </summary>
-    Private Sub DataGridView1_KeyUp(sender As Object, e As KeyEventArgs) Handles DataGridView1.KeyUp
+    Private Sub DataGridViewMatrix_KeyUp(sender As Object, e As KeyEventArgs) Handles DataGridViewMatrix.KeyUp
         If FormLoading Then Exit Sub
 
-        Dim cell As DataGridViewCell = DataGridView1.CurrentCell
+        Dim cell As DataGridViewCell = DataGridViewMatrix.CurrentCell
 
-        Dim Row As Integer = DataGridView1.CurrentCell.ColumnIndex
-        Dim Col As Integer = DataGridView1.CurrentCell.RowIndex
+        Dim Row As Integer = DataGridViewMatrix.CurrentCell.ColumnIndex
+        Dim Col As Integer = DataGridViewMatrix.CurrentCell.RowIndex
 
         Dim v As Single = Val(cell.Value)
         If (e.KeyData = Keys.Down Or e.KeyData = Keys.Up _
                   Or e.KeyData = Keys.Right Or e.KeyData = Keys.Left Or e.KeyData = Keys.Tab) _
                       And Row <> Col Then
-            DataGridView1.BeginEdit(True)
+            DataGridViewMatrix.BeginEdit(True)
         End If
 
-        Dim cellS As DataGridViewCell = DataGridView1.CurrentCell
+        Dim cellS As DataGridViewCell = DataGridViewMatrix.CurrentCell
         If CheckSymmetry.Checked = True Then
-            cellS = DataGridView1.Item(Col, Row)
+            cellS = DataGridViewMatrix.Item(Col, Row)
             cellS.Value = Str(v)
         End If
     End Sub
@@ -767,10 +767,10 @@ Public Class VIPMatrix
     ''' <summary>
     ''' Text that fails ValidateNumeric is replaced by "0" before the edit is committed.
     ''' </summary>
-    Private Sub DataGridView1_CellValidating(sender As Object, e As DataGridViewCellValidatingEventArgs) Handles DataGridView1.CellValidating
+    Private Sub DataGridViewMatrix_CellValidating(sender As Object, e As DataGridViewCellValidatingEventArgs) Handles DataGridViewMatrix.CellValidating
 
-        Dim cell As DataGridViewCell = DataGridView1(e.ColumnIndex, e.RowIndex)
-        Dim ctr As Control = DataGridView1.EditingControl
+        Dim cell As DataGridViewCell = DataGridViewMatrix(e.ColumnIndex, e.RowIndex)
+        Dim ctr As Control = DataGridViewMatrix.EditingControl
 
         If cell.IsInEditMode Then
             If Not ValidateNumeric(ctr.Text) Then

@@ -93,7 +93,7 @@ Public Class AttributeTests
         AddModule(4, 12) : AddModule(12, 4)
         ClickOn(Main.LabelMatrices)
         Dim frm = Embedded(Of VIPMatrix)()
-        Dim grid = frm.DataGridView1
+        Dim grid = frm.DataGridViewMatrix
         ClickOn(frm.OptionUnitCost)
         grid.CurrentCell = grid(1, 0)
         grid.BeginEdit(True)
